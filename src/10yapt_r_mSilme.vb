@@ -372,7 +372,7 @@ Public Class Frm10yaptırımSilme
         Dim pd As PdfWriter = PdfWriter.GetInstance(dr, New FileStream(yol.ToString, FileMode.Create))
         ' Tahoma is loaded with IDENTITY_H and embedded so that Turkish letters such as ğ, ş and İ
         ' print correctly.
-        Dim helevetica As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim helevetica As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
         Dim bslık As New Font(helevetica, 16, iTextSharp.text.Font.BOLD)
         Dim bslık2 As New Font(helevetica, 12, iTextSharp.text.Font.BOLD)

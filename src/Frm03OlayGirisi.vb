@@ -643,7 +643,7 @@ b1:
         Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New System.IO.FileStream(kytfile.ToString, System.IO.FileMode.Create))
         ' Tahoma is embedded with Identity-H encoding so Turkish letters render. The font file
         ' must exist at this fixed path.
-        Dim bfTurkish As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf",
+        Dim bfTurkish As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
                                             BaseFont.IDENTITY_H,
                                             BaseFont.EMBEDDED)
         Dim fntHeader As New Font(bfTurkish, 16, iTextSharp.text.Font.BOLD)

@@ -971,7 +971,7 @@ Public Class Frm04OlayögrenciEkle
         PdfWriter.GetInstance(doc, New FileStream(xPdfDosyaYolu.ToString(), FileMode.OpenOrCreate))
         ' IDENTITY_H with embedding lets Turkish letters such as ğ, ş and İ print. The font file
         ' must exist at this fixed path.
-        Dim baseTahoma As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf",
+        Dim baseTahoma As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
                                                        BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         '--------------------------------------------------------------------------------------------
         Dim fntBaligdr As Font = New Font(baseTahoma, 16, Font.BOLD)
@@ -980,10 +980,10 @@ Public Class Frm04OlayögrenciEkle
         Dim fntHead3 As Font = New Font(baseTahoma, 9, Font.BOLD)
         Dim fntHead4 As Font = New Font(baseTahoma, 8, Font.BOLD)
         '---------------------------------------------------------------------------------------------
-        Dim fntT1 As Font = New Font(baseTahoma, 11, Font.NORMAL)
-        Dim fntT2 As Font = New Font(baseTahoma, 10, Font.NORMAL)
-        Dim fntT3 As Font = New Font(baseTahoma, 9, Font.NORMAL)
-        Dim fntT4 As Font = New Font(baseTahoma, 8, Font.NORMAL)
+        Dim fntT1 As Font = New Font(baseTahoma, 11, iTextSharp.text.Font.NORMAL)
+        Dim fntT2 As Font = New Font(baseTahoma, 10, iTextSharp.text.Font.NORMAL)
+        Dim fntT3 As Font = New Font(baseTahoma, 9, iTextSharp.text.Font.NORMAL)
+        Dim fntT4 As Font = New Font(baseTahoma, 8, iTextSharp.text.Font.NORMAL)
 
         Dim basliq As String
         If Not doc.IsOpen Then doc.Open()

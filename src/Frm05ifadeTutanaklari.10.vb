@@ -47,7 +47,7 @@ silme_yeri:
 
         ' IDENTITY_H with embedding keeps Turkish letters such as İ, Ş and Ğ intact in the PDF;
         ' tahoma.ttf must exist at this fixed path or CreateFont throws.
-        bfLegend = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True)
+        bfLegend = iTextSharp.text.pdf.BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True)
 
         ' Font style 1 is bold, 0 normal and 2 italic.
         Dim BaslikFont As New Font(bfLegend, 20, 1)

@@ -37,7 +37,7 @@ te:     Yol = Application.StartupPath & "\" & DosyaAd & DosyaAdNo & ".pdf"
         writer = iTextSharp.text.pdf.PdfWriter.GetInstance(doc, New System.IO.FileStream(Yol.ToString, IO.FileMode.OpenOrCreate))
         ' Tahoma is embedded with IDENTITY_H so that Turkish characters such as İ, Ş and ğ print
         ' correctly. If the file is missing at this fixed path, CreateFont throws.
-        Dim temelfont As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
+        Dim temelfont As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
         Dim font20 As New iTextSharp.text.Font(temelfont, 20, iTextSharp.text.Font.BOLD)
         Dim font9 As New iTextSharp.text.Font(temelfont, 9, iTextSharp.text.Font.BOLD)
         Dim font8 As New iTextSharp.text.Font(temelfont, 8, iTextSharp.text.Font.BOLD)

@@ -39,16 +39,16 @@ dosyasil:
         Dim pdfWrite As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(PdfDosyaAdı.ToString, FileMode.OpenOrCreate))
         ' IDENTITY_H with embedding keeps the Turkish letters in the labels and student data
         ' printable.
-        Dim bf1 As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim bf1 As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim Font11B As New Font(bf1, 12, Font.BOLD)
         Dim Font9B As New Font(bf1, 9, Font.BOLD)
         Dim Font8B As New Font(bf1, 8, Font.BOLD)
         Dim Font7B As New Font(bf1, 7, Font.BOLD)
-        Dim Font8 As New Font(bf1, 8, Font.NORMAL)
-        Dim Font7BI As New Font(bf1, 7, Font.BOLDITALIC)
-        Dim Font7 As New Font(bf1, 7, Font.NORMAL)
+        Dim Font8 As New Font(bf1, 8, iTextSharp.text.Font.NORMAL)
+        Dim Font7BI As New Font(bf1, 7, iTextSharp.text.Font.BOLDITALIC)
+        Dim Font7 As New Font(bf1, 7, iTextSharp.text.Font.NORMAL)
         Dim Font7I As New Font(bf1, 7, Font.ITALIC)
-        Dim Font6 As New Font(bf1, 6, Font.NORMAL)
+        Dim Font6 As New Font(bf1, 6, iTextSharp.text.Font.NORMAL)
         ' The document is opened once, so every ticked student goes into this single PDF.
         If Not doc.IsOpen() Then doc.Open()
 

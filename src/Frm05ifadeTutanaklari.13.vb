@@ -41,7 +41,7 @@ denetAra:
 
         ' Identity-H encoding with embedding is needed so that Turkish letters such as ğ, ş and İ
         ' print. The font is read from a fixed Windows path.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
 
         Dim font10b As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim font10sb As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 10, iTextSharp.text.Font.BOLD)

@@ -160,7 +160,7 @@ do_sil:
         Dim yazı As PdfWriter = PdfWriter.GetInstance(riskpdf, New FileStream(dosya_isim.ToString, FileMode.OpenOrCreate))
 
         ' Identity-H encoding with the font embedded lets Turkish letters render in the PDF.
-        Dim bf = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim dizayn As New iTextSharp.text.Font(bf, 20, iTextSharp.text.Font.BOLD)
         Dim dizayn2 As New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)
         Dim dizayn4 As New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)

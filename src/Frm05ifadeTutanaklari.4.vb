@@ -55,15 +55,15 @@ Bastan:
         PdfWriter.GetInstance(doc, New FileStream(pdfDosya.ToString, FileMode.OpenOrCreate))
         ' Identity-H encoding with Tahoma embedded lets Turkish letters render. CreateFont fails
         ' if the font file is absent at this path.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
         Dim f20Sıra As Font = New Font(bf, 20, Font.BOLD)
         Dim f9Sıra As Font = New Font(bf, 9, Font.BOLD)
         Dim f8Sıra As Font = New Font(bf, 8, Font.BOLD)
         Dim f7Sıra As Font = New Font(bf, 7, Font.BOLD)
-        Dim f8Adi As Font = New Font(bf, 8, Font.NORMAL)
-        Dim f7Adi As Font = New Font(bf, 7, Font.NORMAL)
+        Dim f8Adi As Font = New Font(bf, 8, iTextSharp.text.Font.NORMAL)
+        Dim f7Adi As Font = New Font(bf, 7, iTextSharp.text.Font.NORMAL)
         Dim f7Italik As Font = New Font(bf, 7, Font.ITALIC)
-        Dim f6Adi As Font = New Font(bf, 6, Font.NORMAL)
+        Dim f6Adi As Font = New Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         'Açılış sayfa yapısı için işlemler yapılıyor..
         If Not doc.IsOpen() Then
@@ -366,15 +366,15 @@ Bastan:
 
         'Font işlemleri..
         PdfWriter.GetInstance(doc, New FileStream(pdfDosya.ToString, FileMode.OpenOrCreate))
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
         Dim f16Sıra As Font = New Font(bf, 16, Font.BOLD)
         Dim f9Sıra As Font = New Font(bf, 9, Font.BOLD)
         Dim f8Sıra As Font = New Font(bf, 8, Font.BOLD)
         Dim f7Sıra As Font = New Font(bf, 7, Font.BOLD)
-        Dim f8Adi As Font = New Font(bf, 8, Font.NORMAL)
-        Dim f7Adi As Font = New Font(bf, 7, Font.NORMAL)
+        Dim f8Adi As Font = New Font(bf, 8, iTextSharp.text.Font.NORMAL)
+        Dim f7Adi As Font = New Font(bf, 7, iTextSharp.text.Font.NORMAL)
         Dim f7Italik As Font = New Font(bf, 7, Font.ITALIC)
-        Dim f6Adi As Font = New Font(bf, 6, Font.NORMAL)
+        Dim f6Adi As Font = New Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         'Açılış sayfa yapısı için işlemler yapılıyor..
         If Not doc.IsOpen() Then

@@ -53,16 +53,16 @@ Partial Public Class Frm05ifadeTutanaklari
         PdfWriter.GetInstance(d, New FileStream(dosyaYolu.ToString(), FileMode.OpenOrCreate))
         ' IDENTITY_H with embedding writes the text as Unicode glyphs from Tahoma, so Turkish
         ' letters such as ş, ğ and İ print correctly.
-        baseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf",
+        baseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
        BaseFont.IDENTITY_H, True)
         fn0 = New Font(baseFont, 16, Font.BOLD)
         font1 = New Font(baseFont, 9, Font.BOLD)
         font3 = New Font(baseFont, 8, Font.BOLD)
         font4 = New Font(baseFont, 7, Font.BOLD)
-        font5 = New Font(baseFont, 8, Font.NORMAL)
-        font6 = New Font(baseFont, 7, Font.NORMAL)
+        font5 = New Font(baseFont, 8, iTextSharp.text.Font.NORMAL)
+        font6 = New Font(baseFont, 7, iTextSharp.text.Font.NORMAL)
         font7 = New Font(baseFont, 7, Font.ITALIC)
-        font2 = New Font(baseFont, 6, Font.NORMAL)
+        font2 = New Font(baseFont, 6, iTextSharp.text.Font.NORMAL)
 
         If d.IsOpen = False Then
             d.Open()
@@ -343,16 +343,16 @@ Partial Public Class Frm05ifadeTutanaklari
         d = New Document(PageSize.A4, 30, 20, 20, 20)
         ' Safe to use OpenOrCreate only because the loop above leaves the path absent.
         PdfWriter.GetInstance(d, New FileStream(dosyaYolu.ToString(), FileMode.OpenOrCreate))
-        baseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf",
+        baseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
        BaseFont.IDENTITY_H, True)
         fn0 = New Font(baseFont, 16, Font.BOLD)
         font1 = New Font(baseFont, 9, Font.BOLD)
         font3 = New Font(baseFont, 8, Font.BOLD)
         font4 = New Font(baseFont, 7, Font.BOLD)
-        font5 = New Font(baseFont, 8, Font.NORMAL)
-        font6 = New Font(baseFont, 7, Font.NORMAL)
+        font5 = New Font(baseFont, 8, iTextSharp.text.Font.NORMAL)
+        font6 = New Font(baseFont, 7, iTextSharp.text.Font.NORMAL)
         font7 = New Font(baseFont, 7, Font.ITALIC)
-        font2 = New Font(baseFont, 6, Font.NORMAL)
+        font2 = New Font(baseFont, 6, iTextSharp.text.Font.NORMAL)
 
         If d.IsOpen = False Then
             d.Open()

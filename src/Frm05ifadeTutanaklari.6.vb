@@ -53,7 +53,7 @@ Partial Public Class Frm05ifadeTutanaklari
         PdfWriter.GetInstance(DocumentNesnesi, New FileStream(PDFAdı.ToString(), FileMode.OpenOrCreate))
         ' Tahoma is embedded with Identity-H encoding so Turkish letters such as İ, ş and ğ print
         ' correctly. If the font file is missing at this path, the form cannot be built.
-        FontAyarlamaNesnesi = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        FontAyarlamaNesnesi = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         BslkFontNesnesi = New iTextSharp.text.Font(FontAyarlamaNesnesi, 16, iTextSharp.text.Font.BOLD)
         ' Sizes are set here, not by the names. BaslikFont11 is 9 pt, BaslikFont10 is 8 pt bold,
         ' BaslikFont85 is 7 pt and BaslikFont8 is 8 pt normal.
@@ -338,7 +338,7 @@ Partial Public Class Frm05ifadeTutanaklari
         Dim sonsutun As Integer = 6
         DocumentNesnesi = New Document(PageSize.A4, 30.0F, 20.0F, 20.0F, 20.0F)
         PdfWriter.GetInstance(DocumentNesnesi, New FileStream(PDFAdı.ToString(), FileMode.OpenOrCreate))
-        FontAyarlamaNesnesi = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        FontAyarlamaNesnesi = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         BslkFontNesnesi = New iTextSharp.text.Font(FontAyarlamaNesnesi, 16, iTextSharp.text.Font.BOLD)
         BaslikFont11 = New iTextSharp.text.Font(FontAyarlamaNesnesi, 9, iTextSharp.text.Font.BOLD)
         BaslikFont10 = New iTextSharp.text.Font(FontAyarlamaNesnesi, 8, iTextSharp.text.Font.BOLD)

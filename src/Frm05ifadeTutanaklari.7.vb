@@ -44,7 +44,7 @@ hata0:
 
         ' IDENTITY_H with embedding is needed so Turkish letters such as ğ, ş and İ render in the
         ' PDF. The font is read from the fixed Windows fonts path.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
         Dim BaslikFont As Font = New Font(bf, 16, iTextSharp.text.Font.BOLD)
         Dim FontB1 As Font = New Font(bf, 9, iTextSharp.text.Font.BOLD)

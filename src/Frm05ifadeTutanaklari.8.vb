@@ -45,7 +45,7 @@ Partial Public Class Frm05ifadeTutanaklari
 
         ' IDENTITY_H with an embedded font lets the Turkish letters (Ş, İ, ı, Ü) render. The path
         ' is fixed, so CreateFont fails if tahoma.ttf is not there.
-        Dim bf1 As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf1 As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' The third argument is an iTextSharp style bit set: 0 normal, 1 bold, 2 italic, 4
         ' underline. So 1 + 2 is bold italic.
         Dim font_16_siyahkalın As Font = New Font(bf1, 20, 1)

@@ -49,7 +49,7 @@ sonrakiadım:
         ' The loop above leaves no file at SayfaYolu, so OpenOrCreate starts from an empty file.
         PdfWriter.GetInstance(dizUst, New FileStream(SayfaYolu.ToString, FileMode.OpenOrCreate))
         'Hücre ve Tablo Fontları
-        Dim BF As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim BF As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim fontBaslik = New Font(BF, 20, iTextSharp.text.Font.BOLD)
         Dim fontNormal = New Font(BF, 9, iTextSharp.text.Font.NORMAL)
         Dim fontBold = New Font(BF, 9, iTextSharp.text.Font.BOLD)
@@ -363,7 +363,7 @@ sonrakiadım:
         ' SayfaYolu does not exist when the loop ends, so OpenOrCreate begins an empty file.
         PdfWriter.GetInstance(dizUst, New FileStream(SayfaYolu.ToString, FileMode.OpenOrCreate))
         'Hücre ve Tablo Fontları
-        Dim BF As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim BF As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim fontBaslik = New Font(BF, 20, iTextSharp.text.Font.BOLD)
         Dim fontNormal = New Font(BF, 9, iTextSharp.text.Font.NORMAL)
         Dim fontBold = New Font(BF, 9, iTextSharp.text.Font.BOLD)

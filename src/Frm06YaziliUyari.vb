@@ -472,7 +472,7 @@ RaporAdı:
         Dim OzelDosya As Document = New Document(iTextSharp.text.PageSize.A4, 30, 20, 20, 20)
         Dim yaz As PdfWriter = PdfWriter.GetInstance(OzelDosya, New FileStream(DosyaAdı.ToString, FileMode.Create))
         'türkçe ozel karakterler için (tahoma)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         'font kalınlik ve buyüklü
         Dim ResimUst As Font = New Font(bf, 16, 1)
         Dim BaslikFont As Font = New Font(bf, 12, 1)
@@ -1267,7 +1267,7 @@ RaporAdı:
         Dim OzelDosya As Document = New Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
         Dim yaz As PdfWriter = PdfWriter.GetInstance(OzelDosya, New FileStream(DosyaAdı.ToString, FileMode.Create))
         'türkçe ozel karakterler için (tahoma)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         'font kalınlik ve buyuklu
         Dim ResimUst As Font = New Font(bf, 16, 1)
         Dim BaslikFont As Font = New Font(bf, 12, 1)

@@ -51,7 +51,7 @@ KontrolA:
         Dim pw As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(Dosya.ToString, FileMode.Create))
         ' Identity-H with embedding turned on lets the Turkish letters in the labels and data
         ' render from the embedded Tahoma font.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
         ' Font style 1 is bold, 0 is normal and 2 is italic.
         Dim BaslikFont As New Font(bf, 16, 1)
         Dim BaslikFont9k As New Font(bf, 9, 1)

@@ -67,15 +67,15 @@ Partial Public Class Frm07KararLise2
         ' Identity-H encoding with embedding turned on keeps Turkish letters such as ğ, ş and İ in
         ' the output. The font is read from a fixed Windows path, so CreateFont fails if
         ' tahoma.ttf is not at that location.
-        Dim temelFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim temelFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim yazi As Font = New Font(temelFont, 16, Font.BOLD)
         Dim yazi1 As Font = New Font(temelFont, 9, Font.BOLD)
         Dim yazi2 As Font = New Font(temelFont, 8, Font.BOLD)
         Dim yazi3 As Font = New Font(temelFont, 7, Font.BOLD)
-        Dim yazi4 As Font = New Font(temelFont, 8, Font.NORMAL)
-        Dim yazi5 As Font = New Font(temelFont, 7, Font.NORMAL)
+        Dim yazi4 As Font = New Font(temelFont, 8, iTextSharp.text.Font.NORMAL)
+        Dim yazi5 As Font = New Font(temelFont, 7, iTextSharp.text.Font.NORMAL)
         Dim yazi6 As Font = New Font(temelFont, 7, Font.ITALIC)
-        Dim yazi7 As Font = New Font(temelFont, 6, Font.NORMAL)
+        Dim yazi7 As Font = New Font(temelFont, 6, iTextSharp.text.Font.NORMAL)
 
 
         ' Document.Open has to run before the first Add.

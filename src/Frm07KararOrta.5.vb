@@ -64,16 +64,16 @@ Partial Public Class Frm07KararOrta
             ' Tahoma is loaded with IDENTITY_H encoding and embedded, so Turkish letters such as
             ' ğ, ş and İ print correctly and the PDF does not depend on the reader's installed
             ' fonts. The path is fixed to the Windows fonts folder.
-            bfArialUnicode = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", _
+            bfArialUnicode = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", _
                                                  BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
             Dim f As New Font(bfArialUnicode, 16, Font.BOLD)
             Dim f3 As New Font(bfArialUnicode, 9, Font.BOLD)
             Dim f4 As New Font(bfArialUnicode, 8, Font.BOLD)
             Dim f5 As New Font(bfArialUnicode, 7, Font.BOLD)
-            Dim f6 As New Font(bfArialUnicode, 8, Font.NORMAL)
-            Dim f7 As New Font(bfArialUnicode, 7, Font.NORMAL)
+            Dim f6 As New Font(bfArialUnicode, 8, iTextSharp.text.Font.NORMAL)
+            Dim f7 As New Font(bfArialUnicode, 7, iTextSharp.text.Font.NORMAL)
             Dim f8 As New Font(bfArialUnicode, 7, Font.ITALIC)
-            Dim f9 As New Font(bfArialUnicode, 6, Font.NORMAL)
+            Dim f9 As New Font(bfArialUnicode, 6, iTextSharp.text.Font.NORMAL)
 
             ' Content can be added only to an open document, so this must come before the first
             ' doc.Add.

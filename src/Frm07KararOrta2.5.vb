@@ -40,7 +40,7 @@ Tekrar:
             ' IDENTITY_H with an embedded font is what lets Turkish letters such as ğ, ş and İ
             ' print correctly. The font file must exist at this path, or CreateFont throws before
             ' anything is written.
-            Dim TrTFBaseFont As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+            Dim TrTFBaseFont As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
             Dim TrTFontBaslık = New iTextSharp.text.Font(TrTFBaseFont, 16, iTextSharp.text.Font.BOLD)
             Dim TrTFontBold9 = New iTextSharp.text.Font(TrTFBaseFont, 9, iTextSharp.text.Font.BOLD)
             Dim TrTFontBold8 = New iTextSharp.text.Font(TrTFBaseFont, 8, iTextSharp.text.Font.BOLD)

@@ -276,7 +276,7 @@ Public Class Frm10DavranisPuaniCizelge
         Dim mydocument As New Document(PageSize.A4.Rotate(), 20.0F, 20.0F, 20.0F, 20.0F)
         Dim mywriter As PdfWriter = PdfWriter.GetInstance(mydocument, New FileStream(GeciciPdfdosyaAdı.ToString, FileMode.Create))
         '-----Yazı Tipi foontlarımız tanımladık.........................
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim Arial16kalın As New iTextSharp.text.Font(bf, 16, iTextSharp.text.Font.BOLD)
         Dim Arial12kalın As New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim Arial8 As New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)

@@ -410,7 +410,7 @@ DSRpr:
 
         ' IDENTITY_H with an embedded Tahoma is what lets Turkish letters such as Ğ, Ş and İ show
         ' in the PDF.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim fnt_B12 As New iTextSharp.text.Font(bf, 11, iTextSharp.text.Font.BOLD)
         Dim fnt_B14 As New iTextSharp.text.Font(bf, 13, iTextSharp.text.Font.BOLD) 'BAŞLIK
         Dim fnt_B8 As New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)

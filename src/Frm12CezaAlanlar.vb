@@ -309,7 +309,7 @@ Public Class Frm12CezaAlanlar
         Dim bf As BaseFont
         ' Tahoma is embedded with IDENTITY_H so Turkish letters such as ğ, ş and İ print
         ' correctly. The font path is fixed.
-        bf = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        bf = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
         Dim katalogfont16Kalın As New Font(bf, 16, iTextSharp.text.Font.BOLD)
         Dim katalogfont12Kalın As New Font(bf, 12, iTextSharp.text.Font.BOLD)

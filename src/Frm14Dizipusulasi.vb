@@ -253,7 +253,7 @@ Baslangic:
 
         ' IDENTITY_H with an embedded font lets Turkish letters such as İ, Ş and Ğ print
         ' correctly. The font is loaded from a fixed Windows path.
-        Dim Font10 As iTextSharp.text.pdf.BaseFont = pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", pdf.BaseFont.IDENTITY_H, pdf.BaseFont.EMBEDDED)
+        Dim Font10 As iTextSharp.text.pdf.BaseFont = pdf.BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", pdf.BaseFont.IDENTITY_H, pdf.BaseFont.EMBEDDED)
         ' In the Font styles, 1 is bold, 0 is normal and 2 is italic.
         Dim Font16 = New Font(Font10, 16, 1)
         Dim Font12 = New Font(Font10, 12, 1)

@@ -12,6 +12,8 @@ Module dsp_Modül
     Public YedekKurulBaşkanı As String, YedekÜye1 As String, YedekÜye2 As String, YedekÜye3 As String, YedekÜye4 As String, YedekKurulBaşkanıünvan As String, YedekÜye1ünvan As String, YedekÜye2ünvan As String, YedekÜye3ünvan As String, YedekÜye4ünvan As String
     Public ÖgretimYılı As String
     Public YöneticiSifre As String, VTsifre As String
+    ' The system fonts folder (C:\Windows\Fonts on Windows) where the PDFs' tahoma.ttf is read.
+    Public FontKlasörü As String = Environment.GetFolderPath(Environment.SpecialFolder.Fonts)
 
     Public Sub RealHata(ByRef HataNo As Double, ByRef HataAdi As String)
         MsgBox("HATA OLUŞTU: " & vbNewLine & "Hata kodu: " & HataNo & vbNewLine & "Hata Adı: " & HataAdi, MsgBoxStyle.MsgBoxHelp, "HATA UYARISI")

@@ -1,0 +1,55 @@
+' Frm07Kararlar (decision list) and Frm06CagriPusulasi (call slips).
+Public Class KararlarCagriTests
+    <SetUp>
+    Public Sub Hazırla()
+        YeniVeritabanı()
+        DemoBoolean = True
+        conn.Execute("INSERT INTO olaylar (ögretimyılı, olaykodu, olayadı) VALUES ('2026-2027', 'OLAY001', 'KAVGA')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'ALİ YILMAZ', '9-A', '12')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, kararno, karartarihi, verilenceza) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'AYŞE KAYA', '10-B', '34', '7', '05.10.2026', 'KINAMA')")
+    End Sub
+
+    <Test>
+    Public Sub KaydedilenKararListelenirVeSeçilir()
+        Dim frm As New Frm07Kararlar
+        frm.Show()
+        Assert.AreEqual(1, frm.GridKarar.Rows.Count)
+        frm.TxtAra.Text = "ali"
+        Assert.IsFalse(frm.GridKarar.Rows(0).Visible)
+        frm.TxtAra.Text = "ayş"
+        frm.GridKarar.CurrentCell = frm.GridKarar.Rows(0).Cells(1)
+        frm.BtnSec.PerformClick()
+        Assert.AreEqual(DialogResult.OK, frm.DialogResult)
+        Assert.AreEqual({"7", "05.10.2026", "AYŞE KAYA", "OLAY001"}, {frm.FrmKararNo, frm.FrmKararTarihi, frm.FrmÖgrenciAdı, frm.FrmOlayKodu})
+    End Sub
+
+    <Test>
+    Public Sub İkiPusulaİşaretliÖğrencilerİçinYazılır()
+        For Each kurul As Boolean In {False, True}
+            Dim frm As New Frm06CagriPusulasi
+            frm.Show()
+            frm.BtnYazdir.PerformClick()
+            Assert.IsTrue(Runner.Messages.Any(Function(m) m.Contains("işaretleyiniz")))
+            frm.GridÖgrenci.Rows(0).Cells(1).Value = True
+            frm.GridÖgrenci.Rows(1).Cells(1).Value = True
+            frm.RadioButton2.Checked = kurul
+            frm.TxtTarih.Value = New Date(2026, 10, 5)
+            frm.TxtSaat.Value = New Date(2026, 10, 5, 14, 30, 0)
+            frm.TxtYer.Text = "Toplantı Salonu"
+            frm.BtnYazdir.PerformClick()
+            Dim metin As String = PdfMetni(Path.Combine(Application.StartupPath, "cagri-pusulasi0.pdf"))
+            Assert.That(metin, Does.Contain("ALİ YILMAZ").And.Contain("AYŞE KAYA").And.Contain(New Date(2026, 10, 5).ToShortDateString).And.Contain("14:30"))
+            Assert.AreEqual(2, metin.Count(Function(c) c = ChrW(12)))
+            Assert.AreEqual(kurul, metin.Contains("Toplantı Salonu"))
+            Assert.AreEqual(kurul, metin.Contains("Başkan Hanım"))
+            frm.Close()
+        Next
+    End Sub
+
+    Private Function PdfMetni(dosya As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim metin As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return metin
+    End Function
+End Class
