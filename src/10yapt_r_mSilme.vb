@@ -355,7 +355,7 @@ Public Class Frm10yaptırımSilme
             yol = Application.StartupPath & "\" & isim & iSayı & ".pdf"
             Try
                 If File.Exists(yol) Then   'önceden oluşturulmuşsa siliniyor.
-                    Dim isle = System.Diagnostics.Process.Start(yol) : isle.Kill()
+                    Dim isle = BelgeAç(yol) : isle.Kill()
                     File.Delete(yol)
                 End If
             Catch ex As Exception
@@ -586,11 +586,11 @@ Public Class Frm10yaptırımSilme
                 stamp.Close()
                 pdfR.Close()
                 If File.Exists(yol) Then File.Delete(yol)
-                System.Diagnostics.Process.Start(yeniDosya)
+                BelgeAç(yeniDosya)
             End If
 
         Else
-            System.Diagnostics.Process.Start(yol)
+            BelgeAç(yol)
         End If
         yg = 100
 

@@ -317,7 +317,7 @@ Public Class AnaFrm
         On Error Resume Next
         Dim sAdressWeb As String
         sAdressWeb = "http://www.vendor.example/"
-        Call Process.Start(sAdressWeb)
+        Call BelgeAç(sAdressWeb)
     End Sub
     Private Sub AnaFrm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         GrafikCiz()
@@ -344,7 +344,7 @@ Public Class AnaFrm
         Try
             Dim sAdressWeb As String
             sAdressWeb = "https://www.youtube.com/playlist?list=PLACEHOLDER_PLAYLIST_ID"
-            Call Process.Start(sAdressWeb)
+            Call BelgeAç(sAdressWeb)
         Catch ex As Exception
             Call RealHata(Err.Number, Err.Description)
         End Try

@@ -291,13 +291,13 @@ AtlaSonra:
                             Dim Dizi() As String = {Satır.ToString}
                             .Rows.Add(Dizi)
                             .Rows(Satır - 1).Cells(1).Value = bmp
-                            .Rows(Satır - 1).Cells(2).Value = adsoyadi
-                            .Rows(Satır - 1).Cells(3).Value = ogrno
+                            .Rows(Satır - 1).Cells(2).Value = ogrno
+                            .Rows(Satır - 1).Cells(3).Value = kimlikno
                             .Rows(Satır - 1).Cells(4).Value = sinif
-                            .Rows(Satır - 1).Cells(5).Value = cinsiyet
+                            .Rows(Satır - 1).Cells(5).Value = adsoyadi
                             .Rows(Satır - 1).Cells(6).Value = babaadi
                             .Rows(Satır - 1).Cells(7).Value = anneadi
-                            .Rows(Satır - 1).Cells(8).Value = kimlikno
+                            .Rows(Satır - 1).Cells(8).Value = cinsiyet
                             .Rows(Satır - 1).Cells(9).Value = dogumtarihi
                             .Rows(Satır - 1).Cells(10).Value = True
                         End With
@@ -349,13 +349,13 @@ AtlaSonra:
                     Dim Dizi() As String = {Satır.ToString}
                     .Rows.Add(Dizi)
 
-                    .Rows(Satır - 1).Cells(2).Value = adsoyadi
-                    .Rows(Satır - 1).Cells(3).Value = ogrno
+                    .Rows(Satır - 1).Cells(2).Value = ogrno
+                    .Rows(Satır - 1).Cells(3).Value = kimlikno
                     .Rows(Satır - 1).Cells(4).Value = sinif
-                    .Rows(Satır - 1).Cells(5).Value = cinsiyet
+                    .Rows(Satır - 1).Cells(5).Value = adsoyadi
                     .Rows(Satır - 1).Cells(6).Value = babaadi
                     .Rows(Satır - 1).Cells(7).Value = anneadi
-                    .Rows(Satır - 1).Cells(8).Value = kimlikno
+                    .Rows(Satır - 1).Cells(8).Value = cinsiyet
                     ' Keeps only the first 10 characters of the birth date text.
                     .Rows(Satır - 1).Cells(9).Value = Mid(dogumtarihi, 1, 10)
                     .Rows(Satır - 1).Cells(10).Value = True
@@ -469,13 +469,13 @@ AtlaSonra2:
                         Dim Dizi() As String = {Satır.ToString}
                         .Rows.Add(Dizi)
                         .Rows(Satır - 1).Cells(1).Value = bmp
-                        .Rows(Satır - 1).Cells(2).Value = adsoyadi
-                        .Rows(Satır - 1).Cells(3).Value = ogrno
+                        .Rows(Satır - 1).Cells(2).Value = ogrno
+                        .Rows(Satır - 1).Cells(3).Value = kimlikno
                         .Rows(Satır - 1).Cells(4).Value = sinif
-                        .Rows(Satır - 1).Cells(5).Value = cinsiyet
+                        .Rows(Satır - 1).Cells(5).Value = adsoyadi
                         .Rows(Satır - 1).Cells(6).Value = babaadi
                         .Rows(Satır - 1).Cells(7).Value = anneadi
-                        .Rows(Satır - 1).Cells(8).Value = kimlikno
+                        .Rows(Satır - 1).Cells(8).Value = cinsiyet
                         .Rows(Satır - 1).Cells(9).Value = dogumtarihi
                         .Rows(Satır - 1).Cells(10).Value = True
                     End With
@@ -532,7 +532,7 @@ AtlaSonra:
     ''' </summary>
     Sub TümVerileriAl()
         Me.Cursor = Cursors.WaitCursor
-        Dim klasorYolu As String = System.Windows.Forms.Application.StartupPath & "\Resimler"
+        Dim klasorYolu As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "Resimler")
         Dim yeniTamYolu As String = ""
         Dim yeniDosyaAdi As String = ""
 
@@ -609,7 +609,7 @@ AtlaSonra:
     Sub ResimleriAl()
         Me.Cursor = Cursors.WaitCursor
 
-        Dim klasorYolu As String = System.Windows.Forms.Application.StartupPath & "\Resimler"
+        Dim klasorYolu As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "Resimler")
         Dim yeniTamYolu As String = ""
         Dim yeniDosyaAdi As String = ""
 
@@ -672,7 +672,7 @@ AtlaSonra:
     Sub ResimlerHaricAl()
         Me.Cursor = Cursors.WaitCursor
 
-        Dim klasorYolu As String = System.Windows.Forms.Application.StartupPath & "\Resimler"
+        Dim klasorYolu As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "Resimler")
         Dim yeniTamYolu As String = ""
         Dim yeniDosyaAdi As String = ""
 

@@ -624,7 +624,7 @@ b1:
                         "\" & DosyaAdı & ek & ".pdf"
             Try
                 If File.Exists(kytfile) = True Then
-                    Dim RDpdf As System.Diagnostics.Process = System.Diagnostics.Process.Start(kytfile)
+                    Dim RDpdf As System.Diagnostics.Process = BelgeAç(kytfile)
                     RDpdf.Kill()
                     File.Delete(kytfile)
                 End If
@@ -1058,10 +1058,10 @@ b1:
                 If File.Exists(kytfile) = True Then
                     File.Delete(kytfile)
                 End If
-                System.Diagnostics.Process.Start(kytFileDemo)
+                BelgeAç(kytFileDemo)
             End If
         Else
-            System.Diagnostics.Process.Start(kytfile)
+            BelgeAç(kytfile)
         End If
 
 100:

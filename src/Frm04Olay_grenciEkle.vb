@@ -954,7 +954,7 @@ Public Class Frm04OlayögrenciEkle
             xPdfDosyaYolu = Application.StartupPath & "\" & xPdfDosyaAdı & sayi & ".pdf"
             Try
                 If System.IO.File.Exists(xPdfDosyaYolu) = True Then
-                    Dim proc1 As System.Diagnostics.Process = Process.Start(xPdfDosyaYolu)
+                    Dim proc1 As System.Diagnostics.Process = BelgeAç(xPdfDosyaYolu)
                     proc1.Kill()
                     System.IO.File.Delete(xPdfDosyaYolu)
                 End If
@@ -1203,11 +1203,11 @@ Public Class Frm04OlayögrenciEkle
                 stamper.Close()
                 reader.Close()
                 If System.IO.File.Exists(xPdfDosyaYolu) = True Then System.IO.File.Delete(xPdfDosyaYolu)
-                Process.Start(demopdfdosyaadı)
+                BelgeAç(demopdfdosyaadı)
             End If
         Else
             ' Opens the file with the default PDF viewer.
-            Process.Start(xPdfDosyaYolu)
+            BelgeAç(xPdfDosyaYolu)
         End If
 
         Hata = 100

@@ -25,7 +25,7 @@ silme_yeri:
             ' rebuilds the name, so output moves on to veli-görüsme-tutanagi1.pdf, then 2, and a
             ' file still held open elsewhere is left in place.
             If File.Exists(DosyaAdi5) Then
-                Dim Kill As Process = Process.Start(DosyaAdi5)
+                Dim Kill As Process = BelgeAç(DosyaAdi5)
                 Kill.Kill()
                 File.Delete(DosyaAdi5)
             End If
@@ -275,10 +275,10 @@ silme_yeri:
                 End If
 
                 ' Opens the result with the system's default PDF handler.
-                Process.Start(MyDemoReprotFile)
+                BelgeAç(MyDemoReprotFile)
             End If
         Else
-            Process.Start(DosyaAdi5)
+            BelgeAç(DosyaAdi5)
         End If
 
 100:    Cursor = Cursors.Default 'İmlecin şeklini eski konumuna getiriyoruz.

@@ -20,7 +20,7 @@ te:     Yol = Application.StartupPath & "\" & DosyaAd & DosyaAdNo & ".pdf"
                 ' elsewhere, the exception sends control to the next name. Process.Start returns
                 ' Nothing when no new process is started, and the Kill call then throws, which
                 ' also moves to the next name.
-                Dim Proses As Process = Process.Start(Yol)
+                Dim Proses As Process = BelgeAç(Yol)
                 Proses.Kill()
                 System.IO.File.Delete(Yol)
             End If
@@ -374,11 +374,11 @@ te:     Yol = Application.StartupPath & "\" & DosyaAd & DosyaAdNo & ".pdf"
                 If IO.File.Exists(Yol) Then
                     IO.File.Delete(Yol)
                 End If
-                Process.Start(kayitrapor)
+                BelgeAç(kayitrapor)
             End If
         Else
             ' In this branch the form is opened directly, without any background image.
-            Process.Start(Yol)
+            BelgeAç(Yol)
         End If
         Me.Cursor = Cursors.Default
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class Frm05ifadeTutanaklari
             If System.IO.File.Exists(PdfDosyaAdı) = True Then
                 ' An existing file is opened and the started process is killed before the delete
                 ' is tried.
-                Dim p As Process = Process.Start(PdfDosyaAdı)
+                Dim p As Process = BelgeAç(PdfDosyaAdı)
                 p.Kill()
                 File.Delete(PdfDosyaAdı)
             End If
@@ -318,12 +318,12 @@ dosyasil:
                     File.Delete(PdfDosyaAdı)
                 End If
 
-                Process.Start(yeniPDFAdresi)
+                BelgeAç(yeniPDFAdresi)
             End If
 
         Else
 
-            Process.Start(PdfDosyaAdı)
+            BelgeAç(PdfDosyaAdı)
 
         End If
 

@@ -24,7 +24,7 @@ denetAra:
             ' an empty file.
             If File.Exists(RaporAdı) = True Then
                 Dim dosya_goster As System.Diagnostics.Process
-                dosya_goster = System.Diagnostics.Process.Start(RaporAdı)
+                dosya_goster = BelgeAç(RaporAdı)
                 dosya_goster.Kill()
                 File.Delete(RaporAdı)
             End If
@@ -473,10 +473,10 @@ denetAra:
                 End If
                 ' The stamped file is opened with the system's default PDF handler. The unstamped
                 ' source has already been deleted.
-                System.Diagnostics.Process.Start(DemoRapor)
+                BelgeAç(DemoRapor)
             End If
         Else
-            System.Diagnostics.Process.Start(RaporAdı)
+            BelgeAç(RaporAdı)
         End If
         Say = 100
         Me.Cursor = Cursors.Default

@@ -15,7 +15,7 @@ Partial Public Class Frm05ifadeTutanaklari
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "UYARI")
             Me.Close()
         End If
-        TxtTarih.Text = Now
+        TxtTarih.Value = Now
         If OkulTürü = "LİSE" Then
             BtnSözlüUyarı.Visible = False
             BtnVeliGörüsme.Visible = False

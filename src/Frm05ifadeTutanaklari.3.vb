@@ -145,7 +145,7 @@ do_sil:
         ' was deleted.
         Try
             If File.Exists(dosya_isim) Then
-                Dim pr As Process = Process.Start(dosya_isim)
+                Dim pr As Process = BelgeAç(dosya_isim)
                 pr.Kill()
                 System.IO.File.Delete(dosya_isim)
             End If
@@ -318,10 +318,10 @@ do_sil:
                 ' The unstamped file is removed so only the stamped copy, overwritten on each run,
                 ' remains.
                 If System.IO.File.Exists(dosya_isim) Then System.IO.File.Delete(dosya_isim)
-                Process.Start(outputFile)
+                BelgeAç(outputFile)
             End If
         Else
-            Process.Start(dosya_isim)
+            BelgeAç(dosya_isim)
         End If
 
 100:    Me.Cursor = Cursors.Default

@@ -32,7 +32,7 @@ Bastan:
         'PDF dosyası açık ise kapatıp siliyoruz...
         Try
             If File.Exists(pdfDosya) Then
-                Dim cprocess = Process.Start(pdfDosya)
+                Dim cprocess = BelgeAç(pdfDosya)
                 cprocess.Kill()
                 File.Delete(pdfDosya)
             End If
@@ -319,11 +319,11 @@ Bastan:
                     File.Delete(pdfDosya)
                 End If
 
-                Process.Start(pdfPath)
+                BelgeAç(pdfPath)
             End If
         Else
             ' The unstamped file opens in the system's default PDF viewer.
-            Process.Start(pdfDosya)
+            BelgeAç(pdfDosya)
         End If
 
         Me.Cursor = Cursors.Default
@@ -347,7 +347,7 @@ Bastan:
         'PDF dosyası açık ise kapatıp siliyoruz...
         Try
             If File.Exists(pdfDosya) Then
-                Dim cprocess = Process.Start(pdfDosya)
+                Dim cprocess = BelgeAç(pdfDosya)
                 cprocess.Kill()
                 File.Delete(pdfDosya)
             End If
@@ -589,10 +589,10 @@ Bastan:
                     File.Delete(pdfDosya)
                 End If
 
-                Process.Start(pdfPath)
+                BelgeAç(pdfPath)
             End If
         Else
-            Process.Start(pdfDosya)
+            BelgeAç(pdfDosya)
         End If
 
         Me.Cursor = Cursors.Default

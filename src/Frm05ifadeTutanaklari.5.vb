@@ -37,7 +37,7 @@ Partial Public Class Frm05ifadeTutanaklari
 10:         dosyaYolu = Application.StartupPath & "\" & dosyaAdı & i & ".pdf"
             Try
                 If File.Exists(dosyaYolu) Then
-                    Dim ckontrol As Process = Process.Start(dosyaYolu)
+                    Dim ckontrol As Process = BelgeAç(dosyaYolu)
                     ckontrol.Kill()
                     File.Delete(dosyaYolu)
                 End If
@@ -290,11 +290,11 @@ Partial Public Class Frm05ifadeTutanaklari
                 If File.Exists(dosyaYolu) Then
                     File.Delete(dosyaYolu)
                 End If
-                Process.Start(DemoRaporYeri)
+                BelgeAç(DemoRaporYeri)
             End If
         Else
             ' Process.Start with a file path opens it in the program registered for .pdf files.
-            Process.Start(dosyaYolu)
+            BelgeAç(dosyaYolu)
         End If
 
 100:    Cursor = Cursors.Default
@@ -330,7 +330,7 @@ Partial Public Class Frm05ifadeTutanaklari
 10:         dosyaYolu = Application.StartupPath & "\" & dosyaAdı & i & ".pdf"
             Try
                 If File.Exists(dosyaYolu) Then
-                    Dim ckontrol As Process = Process.Start(dosyaYolu)
+                    Dim ckontrol As Process = BelgeAç(dosyaYolu)
                     ckontrol.Kill()
                     File.Delete(dosyaYolu)
                 End If
@@ -536,13 +536,13 @@ Partial Public Class Frm05ifadeTutanaklari
                 If File.Exists(dosyaYolu) Then
                     File.Delete(dosyaYolu)
                 End If
-                Process.Start(DemoRaporYeri)
+                BelgeAç(DemoRaporYeri)
 
             End If
 
 
         Else
-            Process.Start(dosyaYolu)
+            BelgeAç(dosyaYolu)
         End If
 
 100:    Cursor = Cursors.Default

@@ -33,7 +33,7 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = Process.Start(PDFAdı)
+                    Dim id As Process = BelgeAç(PDFAdı)
                     id.Kill()
                     File.Delete(PDFAdı)
                 End If
@@ -279,7 +279,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 End If
 
 
-                System.Diagnostics.Process.Start(pdfOutputPath) 'rapor açılacak
+                BelgeAç(pdfOutputPath) 'rapor açılacak
 
 
             End If
@@ -288,7 +288,7 @@ Partial Public Class Frm05ifadeTutanaklari
 
             ' Without the watermark pass, the numbered file itself is opened in its associated
             ' program.
-            System.Diagnostics.Process.Start(PDFAdı) ' PDFRaporu Açıyor.
+            BelgeAç(PDFAdı) ' PDFRaporu Açıyor.
 
         End If
 
@@ -322,7 +322,7 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = Process.Start(PDFAdı)
+                    Dim id As Process = BelgeAç(PDFAdı)
                     id.Kill()
                     File.Delete(PDFAdı)
                 End If
@@ -600,14 +600,14 @@ Partial Public Class Frm05ifadeTutanaklari
                 End If
 
 
-                System.Diagnostics.Process.Start(pdfOutputPath) 'rapor açılacak
+                BelgeAç(pdfOutputPath) 'rapor açılacak
 
 
             End If
 
         Else
 
-            System.Diagnostics.Process.Start(PDFAdı) ' PDFRaporu Açıyor.
+            BelgeAç(PDFAdı) ' PDFRaporu Açıyor.
 
         End If
 

@@ -26,7 +26,7 @@ hata0:
             ' An existing file at this path is deleted here. If that fails, the next numbered name
             ' is tried instead.
             If File.Exists(DosyaYolu) Then
-                Dim deposit As Process = Diagnostics.Process.Start(DosyaYolu)
+                Dim deposit As Process = BelgeAç(DosyaYolu)
                 deposit.Kill()
                 File.Delete(DosyaYolu)
             End If
@@ -348,11 +348,11 @@ hata0:
                 ' Only the stamped copy is kept and opened.
                 If File.Exists(DosyaYolu) Then File.Delete(DosyaYolu)
 
-                Process.Start(tubitakPath)
+                BelgeAç(tubitakPath)
             End If
         Else
             ' Without the stamping step, the generated form is opened directly.
-            Process.Start(DosyaYolu)
+            BelgeAç(DosyaYolu)
         End If
         'DEMO
 

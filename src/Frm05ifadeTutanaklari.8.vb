@@ -25,7 +25,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 If System.IO.File.Exists(FileName) = True Then
                     ' The existing file is deleted only after both Start and Kill succeed. If
                     ' either fails, that file stays on disk and the next number is tried.
-                    Dim process1 As Process = Diagnostics.Process.Start(FileName)
+                    Dim process1 As Process = BelgeAç(FileName)
                     process1.Kill()
                     System.IO.File.Delete(FileName)
                 End If
@@ -460,10 +460,10 @@ Partial Public Class Frm05ifadeTutanaklari
                 If File.Exists(FileName) = True Then
                     File.Delete(FileName)
                 End If
-                Process.Start(dosya_demo)
+                BelgeAç(dosya_demo)
             End If
         Else
-            Process.Start(FileName)
+            BelgeAç(FileName)
         End If
 
         Me.Cursor = Cursors.Default

@@ -26,7 +26,7 @@ Partial Public Class Frm05ifadeTutanaklari
             If System.IO.File.Exists(SayfaYolu) = True Then
                 ' Starting and then killing the associated viewer is the step taken before the
                 ' delete; if either call fails, the handler moves on to the next file name.
-                Dim myProcess As Process = Process.Start(SayfaYolu) '13.12.2012 windows update karşıtı denendi
+                Dim myProcess As Process = BelgeAç(SayfaYolu) '13.12.2012 windows update karşıtı denendi
                 myProcess.Kill() '13.12.2012 windows update karşıtı denendi
                 System.IO.File.Delete(SayfaYolu)
             End If
@@ -315,11 +315,11 @@ sonrakiadım:
                 End If
                 ' Opens the stamped copy in the default PDF viewer; the unstamped file has already
                 ' been deleted.
-                Process.Start(resimliPDF)
+                BelgeAç(resimliPDF)
             End If
         Else
             ' Opens the unstamped PDF in the default PDF viewer.
-            Process.Start(SayfaYolu)
+            BelgeAç(SayfaYolu)
         End If
         '-------------------------------------- DEMO Aşkısı Bitti --------------------------------------------------
         Me.Cursor = Cursors.Default
@@ -343,7 +343,7 @@ sonrakiadım:
             On Error GoTo hata
             SayfaYolu = Application.StartupPath & "\" & Sayfakodu & Sayac & ".pdf"
             If System.IO.File.Exists(SayfaYolu) = True Then
-                Dim myProcess As Process = Process.Start(SayfaYolu) '13.12.2012 windows update karşıtı denendi
+                Dim myProcess As Process = BelgeAç(SayfaYolu) '13.12.2012 windows update karşıtı denendi
                 myProcess.Kill() '13.12.2012 windows update karşıtı denendi
                 System.IO.File.Delete(SayfaYolu)
             End If
@@ -628,10 +628,10 @@ sonrakiadım:
                 If System.IO.File.Exists(SayfaYolu) = True Then
                     System.IO.File.Delete(SayfaYolu)
                 End If
-                Process.Start(resimliPDF)
+                BelgeAç(resimliPDF)
             End If
         Else
-            Process.Start(SayfaYolu)
+            BelgeAç(SayfaYolu)
         End If
         '-------------------------------------- DEMO Aşkısı Bitti --------------------------------------------------
         Me.Cursor = Cursors.Default

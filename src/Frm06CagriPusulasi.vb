@@ -173,7 +173,7 @@ Public Class Frm06CagriPusulasi
         Next
         doc.Close()
         Me.Cursor = Cursors.Default
-        Process.Start(DosyaYolu)
+        BelgeAç(DosyaYolu)
     End Sub
 
     Private Sub HücreEkle(tablo As PdfPTable, yazı As String, font As Font, sütun As Integer, yükseklik As Single, hiza As Integer, çizgi As Single)

@@ -459,7 +459,7 @@ RaporAdı:
                 ' process frees it for deletion. Process.Start returns Nothing when an already
                 ' running program takes the file. The resulting exception is caught and also moves
                 ' on to the next name.
-                Dim AçıkRapor As Process = System.Diagnostics.Process.Start(DosyaAdı)
+                Dim AçıkRapor As Process = BelgeAç(DosyaAdı)
                 AçıkRapor.Kill()
                 System.IO.File.Delete(DosyaAdı)
             End If
@@ -880,10 +880,10 @@ RaporAdı:
                 If System.IO.File.Exists(DosyaAdı) = True Then
                     System.IO.File.Delete(DosyaAdı)
                 End If
-                System.Diagnostics.Process.Start(RaporAdıDemo)
+                BelgeAç(RaporAdıDemo)
             End If
         Else
-            System.Diagnostics.Process.Start(DosyaAdı)
+            BelgeAç(DosyaAdı)
         End If
 
         '========================================================
@@ -1254,7 +1254,7 @@ RaporAdı:
 10:     DosyaAdı = Application.StartupPath & "\" & OzelDosyaAdı & CStr(i) & ".pdf"
         Try
             If System.IO.File.Exists(DosyaAdı) = True Then
-                Dim AçıkRapor As Process = System.Diagnostics.Process.Start(DosyaAdı)
+                Dim AçıkRapor As Process = BelgeAç(DosyaAdı)
                 AçıkRapor.Kill()
                 System.IO.File.Delete(DosyaAdı)
             End If
@@ -1471,10 +1471,10 @@ RaporAdı:
                 If System.IO.File.Exists(DosyaAdı) = True Then
                     System.IO.File.Delete(DosyaAdı)
                 End If
-                System.Diagnostics.Process.Start(RaporAdıDemo)
+                BelgeAç(RaporAdıDemo)
             End If
         Else
-            System.Diagnostics.Process.Start(DosyaAdı)
+            BelgeAç(DosyaAdı)
         End If
 
         '========================================================

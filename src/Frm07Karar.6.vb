@@ -32,7 +32,7 @@ KontrolA:
         Try
             If File.Exists(Dosya) Then
                 Dim p As System.Diagnostics.Process
-                p = System.Diagnostics.Process.Start(Dosya)
+                p = BelgeAç(Dosya)
                 p.Kill()
                 File.Delete(Dosya)
             End If
@@ -1144,11 +1144,11 @@ KontrolA:
                 pdfReader.Close()
                 If File.Exists(Dosya) Then File.Delete(Dosya)
                 ' The stamped copy opens in the system's default PDF viewer.
-                Process.Start(geciciDosya)
+                BelgeAç(geciciDosya)
             End If
         Else
             ' Without stamping, the file written above is opened as it is.
-            Process.Start(Dosya)
+            BelgeAç(Dosya)
         End If
 
 100:    Me.Cursor = Cursors.Default

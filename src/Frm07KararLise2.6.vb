@@ -46,7 +46,7 @@ Partial Public Class Frm07KararLise2
             ' Process.Start returning Nothing, or a delete refused because the file is still held
             ' open. The loop ends only at a name that is free or could be deleted.
             If File.Exists(path) Then
-                Dim acilanIslem As Process = Process.Start(path)
+                Dim acilanIslem As Process = BelgeAç(path)
                 acilanIslem.Kill()
                 File.Delete(path)
             End If
@@ -1634,10 +1634,10 @@ Partial Public Class Frm07KararLise2
                 End If
 
                 ' Opens the stamped copy in the default PDF viewer through the shell.
-                Process.Start(demopdfismi)
+                BelgeAç(demopdfismi)
             End If
         Else
-            Process.Start(path)
+            BelgeAç(path)
         End If
         hata = 100
 

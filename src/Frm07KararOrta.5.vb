@@ -34,7 +34,7 @@ Partial Public Class Frm07KararOrta
                 Try
                     Dim varmı As Boolean = File.Exists(dosya)
                     If varmı Then
-                        Dim süreç As Process = Process.Start(dosya)
+                        Dim süreç As Process = BelgeAç(dosya)
                         süreç.Kill()
                         File.Delete(dosya)
                     End If
@@ -1409,11 +1409,11 @@ Partial Public Class Frm07KararOrta
                     If File.Exists(dosya) Then File.Delete(dosya)
 
                     ' Başarılıysa yeni dosyayı göster.
-                    Process.Start(yenidosya)
+                    BelgeAç(yenidosya)
                 End If
             Else
                 ' DEMO DEĞİL, yukarıdaki bloğu göz ardı et
-                Process.Start(dosya)
+                BelgeAç(dosya)
             End If
 100:        Cursor = Cursors.Default
         End If

@@ -22,7 +22,7 @@ Tekrar:
 10:         SonDosya = Application.StartupPath & "\" & RaporAdı & Sayı & ".pdf"
             Try
                 If File.Exists(SonDosya) Then
-                    Dim processName As Process = Process.Start(SonDosya)
+                    Dim processName As Process = BelgeAç(SonDosya)
                     processName.Kill()
                     File.Delete(SonDosya)
                 End If
@@ -1515,11 +1515,11 @@ Tekrar:
                         ' once the stamper has finished writing.
                         If System.IO.File.Exists(SonDosya) = True Then System.IO.File.Delete(SonDosya)
                         'Yeni eklenen bölümler bitti.
-                        Process.Start(SonPdfDosyaAdı)
+                        BelgeAç(SonPdfDosyaAdı)
                     End If
                 Else
                     ' The base file is opened with the default PDF viewer.
-                    Process.Start(SonDosya)
+                    BelgeAç(SonDosya)
                 End If
 100:
             End If

@@ -220,7 +220,7 @@ Public Class Frm08CezaTabligati
             End If
         Next
         doc.Close()
-        Process.Start(DosyaAdi)
+        BelgeAç(DosyaAdi)
         Me.Cursor = Cursors.Default
     End Sub
 End Class

@@ -262,7 +262,7 @@ Public Class Frm10DavranisPuaniCizelge
             GeciciPdfdosyaAdı = Application.StartupPath & "\" & PdfDosyaismi & sayaç & ".pdf"
             Try
                 If System.IO.File.Exists(GeciciPdfdosyaAdı) Then
-                    Process.Start(GeciciPdfdosyaAdı).Kill()
+                    BelgeAç(GeciciPdfdosyaAdı).Kill()
                     System.IO.File.Delete(GeciciPdfdosyaAdı)
                 End If
                 Exit Do
@@ -603,13 +603,13 @@ Public Class Frm10DavranisPuaniCizelge
 
                 ' The unstamped file is removed and only the stamped copy is opened.
                 If System.IO.File.Exists(GeciciPdfdosyaAdı) Then System.IO.File.Delete(GeciciPdfdosyaAdı)
-                Process.Start(GeciciPdfdosyaAdı2)
+                BelgeAç(GeciciPdfdosyaAdı2)
 
             End If
 
         Else
             ' Opens the PDF with the program Windows associates with .pdf files.
-            Process.Start(GeciciPdfdosyaAdı)
+            BelgeAç(GeciciPdfdosyaAdı)
 
         End If
 

@@ -373,7 +373,7 @@ DSRpr:
         Try
             If System.IO.File.Exists(dosyayol) = True Then
                 Dim xprc As System.Diagnostics.Process
-                xprc = System.Diagnostics.Process.Start(dosyayol)
+                xprc = BelgeAç(dosyayol)
 
                 xprc.Kill()
                 System.IO.File.Delete(dosyayol)
@@ -696,10 +696,10 @@ DSRpr:
                 okuyucu.Close()
                 ' Only the stamped copy is opened; the unstamped file is deleted.
                 If System.IO.File.Exists(dosyayol) = True Then System.IO.File.Delete(dosyayol)
-                System.Diagnostics.Process.Start(newFile)
+                BelgeAç(newFile)
             End If
         Else
-            System.Diagnostics.Process.Start(dosyayol)
+            BelgeAç(dosyayol)
         End If
 100:    Me.Cursor = Cursors.Default
     End Sub

@@ -295,7 +295,7 @@ Public Class Frm12CezaAlanlar
             Fvarmı = File.Exists(yol)
             ' If removing an existing file throws, the next number is tried (0, then 1, 2, ...)
             ' until one succeeds.
-            If Fvarmı = True Then Process.Start(yol).Kill() : File.Delete(yol)
+            If Fvarmı = True Then BelgeAç(yol).Kill() : File.Delete(yol)
         Catch ex As Exception
             sayı += 1
             GoTo 10
@@ -592,11 +592,11 @@ Public Class Frm12CezaAlanlar
                 stamper.Close()
                 pdfReader.Close()
                 If File.Exists(yol) = True Then File.Delete(yol)
-                Process.Start(FileNameDemoFile)
+                BelgeAç(FileNameDemoFile)
             End If
         Else
             ' Opens the file with the default PDF viewer.
-            Process.Start(yol)
+            BelgeAç(yol)
         End If
 100:
         Me.Cursor = Cursors.Default

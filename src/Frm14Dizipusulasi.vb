@@ -235,7 +235,7 @@ Baslangic:
 10:     Dim RAPORADI As String = Application.StartupPath & "\" & DosyaAdi & i & ".pdf"
         Try
             If IO.File.Exists(RAPORADI) Then
-                Dim calisiyor As Process = Process.Start(RAPORADI)
+                Dim calisiyor As Process = BelgeAç(RAPORADI)
                 calisiyor.Kill()
                 IO.File.Delete(RAPORADI)
 
@@ -476,10 +476,10 @@ Baslangic:
                 Stamper.Close()
                 Reader.Close()
                 If IO.File.Exists(RAPORADI) Then IO.File.Delete(RAPORADI)
-                Process.Start(CiktiYol)
+                BelgeAç(CiktiYol)
             End If
         Else
-            Process.Start(RAPORADI)
+            BelgeAç(RAPORADI)
         End If
 
 

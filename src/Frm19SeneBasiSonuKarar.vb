@@ -317,7 +317,7 @@ Public Class Frm19SeneBasiSonuKarar
         doc.Add(t)
 
         doc.Close()
-        Process.Start(DosyaAdi)
+        BelgeAç(DosyaAdi)
         Me.Cursor = Cursors.Default
     End Sub
 End Class

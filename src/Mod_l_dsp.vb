@@ -15,6 +15,16 @@ Module dsp_Modül
     ' The system fonts folder (C:\Windows\Fonts on Windows) where the PDFs' tahoma.ttf is read.
     Public FontKlasörü As String = Environment.GetFolderPath(Environment.SpecialFolder.Fonts)
 
+    ''' <summary>
+    ''' Opens a document or web address as Process.Start does on Windows. Mono's Process.Start can't
+    ''' hand a file or an address to the desktop, so elsewhere xdg-open gets it, with "\" as "/".
+    ''' </summary>
+    Public Function BelgeAç(ByVal yol As String) As Process
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Return Process.Start(yol)
+        Process.Start(New ProcessStartInfo("xdg-open", """" & yol.Replace("\", "/") & """") With {.UseShellExecute = False})
+        Return Nothing
+    End Function
+
     Public Sub RealHata(ByRef HataNo As Double, ByRef HataAdi As String)
         MsgBox("HATA OLUŞTU: " & vbNewLine & "Hata kodu: " & HataNo & vbNewLine & "Hata Adı: " & HataAdi, MsgBoxStyle.MsgBoxHelp, "HATA UYARISI")
         ' The message is shown first. Only for 3705 is the global rs dropped afterwards, so the

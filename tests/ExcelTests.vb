@@ -31,13 +31,13 @@ Public Class ExcelTests
 
     ' Sheets: "e-Mesem" (a row a student from row 3), "e-Okul" (A2 names the class; a 21-row card a
     ' student, photo at B(card+6), fields down column H) and "Ortaokul" (photo at B(2+9k), fields on
-    ' the seven rows from it in column H).
+    ' the seven rows from it in column H; A2 names the class too).
     Private Function Kitap(uzantı As String) As String
         Dim kt As IWorkbook = If(uzantı = "xls", CType(New NPOI.HSSF.UserModel.HSSFWorkbook, IWorkbook), New NPOI.XSSF.UserModel.XSSFWorkbook)
         Dim emesem As ISheet = kt.CreateSheet("e-Mesem"), eokul As ISheet = kt.CreateSheet("e-Okul"), orta As ISheet = kt.CreateSheet("Ortaokul")
         Yaz(emesem, 1, 1, "ÖĞRENCİ LİSTESİ")
         Yaz(eokul, 2, 1, "Deneme Lisesi 10. Sınıf / A Şubesi Öğrenci Listesi")
-        Yaz(orta, 1, 1, "Deneme Ortaokulu")
+        Yaz(orta, 2, 1, "Deneme Ortaokulu 6. Sınıf / B Şubesi")
         For i As Integer = 0 To 1
             Dim ö As String() = Öğrenciler(i)
             For Each x In {New With {.s = 2, .d = i + 1}, New With {.s = 3, .d = ö(0)}, New With {.s = 4, .d = ö(1)}, New With {.s = 5, .d = ö(2)}, New With {.s = 6, .d = ö(3)}, New With {.s = 8, .d = ö(5)}, New With {.s = 9, .d = "10-A"}, New With {.s = 10, .d = ö(4)}}
@@ -57,18 +57,22 @@ Public Class ExcelTests
         Return dosya
     End Function
 
-    ' Opens the form, chooses the workbook in its file dialog, selects the sheet and the named
-    ' radio buttons, then reads the sheet into the grid.
-    Private Function Oku(dosya As String, sayfa As String, ParamArray seçimler As String()) As Frm02Excel
+    ' Opens the form on its Excel tab and chooses the file in its file dialog.
+    Private Function Aç(dosya As String) As Frm02Excel
         Dim frm As New Frm02Excel
         frm.Show()
+        frm.TabControl1.SelectedTab = frm.TabPage8
         Runner.OnDialog = Sub(f)
                               f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = dosya
                               f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
                           End Sub
-        frm.TabControl1.SelectedTab = frm.TabPage8
         frm.BtnExcelDosyaAc.PerformClick()
-        Console.WriteLine("DBG msgs=" & String.Join("/", Runner.Messages) & " txt=" & frm.TXTfoto1.Text)
+        Return frm
+    End Function
+
+    ' Chooses the workbook, its sheet and the named radio buttons, then reads the sheet into the grid.
+    Private Function Oku(dosya As String, sayfa As String, ParamArray seçimler As String()) As Frm02Excel
+        Dim frm As Frm02Excel = Aç(dosya)
         Assert.AreEqual({"e-Mesem", "e-Okul", "Ortaokul"}, frm.ListBox1.Items.Cast(Of String).ToArray())
         frm.ListBox1.SelectedItem = sayfa
         For Each ad As String In seçimler
@@ -88,7 +92,10 @@ Public Class ExcelTests
         While Not r.EOF
             liste.Add(String.Join("|", {"okulno", "tcno", "sınıf", "adsoyad", "babaadı", "anneadı", "cinsiyet", "dogumtarihi"}.Select(Function(a) r.Fields(a).Value & "")))
             Dim yol As String = r.Fields("resimyolu").Value & ""
-            If renkler IsNot Nothing Then renkler.Add(If(yol = "", "", New Bitmap(yol).GetPixel(5, 5).Name))
+            If renkler IsNot Nothing AndAlso yol = "" Then renkler.Add("")
+            If renkler IsNot Nothing AndAlso yol <> "" Then
+                Using b As New Bitmap(yol) : renkler.Add(b.GetPixel(5, 5).Name) : End Using
+            End If
             r.MoveNext()
         End While
         Return liste.ToArray()
@@ -135,7 +142,8 @@ Public Class ExcelTests
         YeniVeritabanı("ORTAOKUL")
         Oku(Kitap("xls"), "Ortaokul").BtnDatayaAktar2.PerformClick()
         Dim renkler As New List(Of String)
-        Assert.AreEqual({Ali.Replace("101", "").Replace("|10|", "|6-B|"), Zeynep.Replace("102", "").Replace("|10|", "|6-B|")}, Kayıtlar(renkler))
+        ' The ortaokul card has no school number.
+        Assert.AreEqual({"|11111111110|6-B|ALİ YILMAZ|HASAN|AYŞE|ERKEK|01.02.2009", "|22222222220|6-B|ZEYNEP ŞAHİN|MEHMET|FATMA|KIZ|03.04.2009"}, Kayıtlar(renkler))
         Assert.AreEqual({"ffff0000", "ff0000ff"}, renkler)
     End Sub
 
@@ -143,13 +151,7 @@ Public Class ExcelTests
     Public Sub ExcelOlmayanDosya_HataGösterir()
         Dim dosya As String = Path.Combine(Application.StartupPath, "liste.xls")
         File.WriteAllText(dosya, "Excel değil")
-        Dim frm As New Frm02Excel
-        frm.Show()
-        Runner.OnDialog = Sub(f)
-                              f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = dosya
-                              f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                          End Sub
-        frm.BtnExcelDosyaAc.PerformClick()
+        Dim frm As Frm02Excel = Aç(dosya)
         Assert.AreEqual(0, frm.ListBox1.Items.Count)
         StringAssert.StartsWith("HATA OLUŞTU", Runner.Messages.Single())
     End Sub

@@ -76,6 +76,12 @@ Public Class TebligatToplantiTests
             End If
             frm.Close()
         Next
+        ' In demo mode the about window opens instead.
+        DemoBoolean = False
+        Dim demo As New Frm19SeneBasiSonuKarar
+        demo.Show()
+        demo.BtnYazdir.PerformClick()
+        Assert.AreEqual({"[Frm17Hakkinda]"}, Runner.Messages.ToArray())
     End Sub
 
     Private Function PdfMetni(dosya As String) As String

@@ -9,7 +9,7 @@ Namespace ADODB
         Friend Adlar As New List(Of String)
         Private Okunan As New List(Of Object()), Bekleyen As Mono.Data.Sqlite.SqliteCommand
         Private RowIdler As New List(Of Long)
-        Friend Konum As Integer
+        Private Konum As Integer
         Private Yeni As Boolean
         Private Değişen As New HashSet(Of Integer)
 
@@ -25,11 +25,12 @@ Namespace ADODB
                 Return
             End If
             Dim m As Match = Regex.Match(sql, "^\s*select\s+\*\s+from\s+(\[[^\]]+\]|[^\s\[;]+)(\s+where\s.*)?\s*;?\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim tablo As String = Nothing
             If m.Success Then
-                Kaynak = c.Tablo(m.Groups(1).Value)
+                tablo = c.Tablo(m.Groups(1).Value)
                 sql = "SELECT rowid, * FROM " & m.Groups(1).Value & m.Groups(2).Value
             End If
-            Yükle(c, c.Komut(c.Çevir(sql), değerler), Kaynak)
+            Yükle(c, c.Komut(c.Çevir(sql), değerler), tablo)
         End Sub
 
         ' The column names are read at once, the rows when first needed (many callers only look at the names).

@@ -6,7 +6,7 @@ Imports Mono.Data.Sqlite
 
 Namespace ADODB
     Public Class Connection
-        Friend Db As SqliteConnection
+        Private Db As SqliteConnection
         ' Table names as created, by folded name, and the column names of each table; read again after DDL.
         Private Tablolar As Dictionary(Of String, String)
         Private Kolonlar As Dictionary(Of String, List(Of String))
