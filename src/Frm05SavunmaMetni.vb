@@ -21,7 +21,7 @@ Public Class Frm05SavunmaMetni
         Me.TxtDurumu.Text = Me.nDurum
         Me.TXTSavunmaMetni.Text = Me.nSavunma
         ' Any clipboard format enables Paste, not only text.
-        If Clipboard.GetDataObject().GetFormats.Length > 0 Then
+        If Clipboard.GetDataObject()?.GetFormats.Length > 0 Then
             BtnYapistir.Enabled = True
         Else
             BtnYapistir.Enabled = False
@@ -80,7 +80,7 @@ devam11:
             Clipboard.Clear()
             MsgBox("Savunma metni boş olduğu için Hafıza temizlendi.", MsgBoxStyle.Information, "BİLGİ")
         End If
-        If Clipboard.GetDataObject().GetFormats.Length > 0 Then
+        If Clipboard.GetDataObject()?.GetFormats.Length > 0 Then
             BtnYapistir.Enabled = True
         Else
             BtnYapistir.Enabled = False

@@ -27,7 +27,7 @@ Public Class Frm05ifadeMetni
         TXTifadeMetni.Text = nİfade
 
         ' Paste is enabled for any clipboard format, not only text.
-        If System.Windows.Forms.Clipboard.GetDataObject().GetFormats().Length > 0 Then BtnYapistir.Enabled = True Else BtnYapistir.Enabled = False
+        If System.Windows.Forms.Clipboard.GetDataObject()?.GetFormats().Length > 0 Then BtnYapistir.Enabled = True Else BtnYapistir.Enabled = False
     End Sub
 
     Private Sub TXTifadeMetni_TextChanged(sender As Object, e As EventArgs) Handles TXTifadeMetni.TextChanged
@@ -91,7 +91,7 @@ Public Class Frm05ifadeMetni
             System.Windows.Forms.Clipboard.Clear()
             MsgBox("İfade metni boş olduğu için Hafıza temizlendi.", MsgBoxStyle.Information, "BİLGİ")
         End If
-        If System.Windows.Forms.Clipboard.GetDataObject().GetFormats().Length > 0 Then BtnYapistir.Enabled = True Else BtnYapistir.Enabled = False
+        If System.Windows.Forms.Clipboard.GetDataObject()?.GetFormats().Length > 0 Then BtnYapistir.Enabled = True Else BtnYapistir.Enabled = False
     End Sub
 
     Private Sub BtnYapistir_Click(sender As Object, e As EventArgs) Handles BtnYapistir.Click

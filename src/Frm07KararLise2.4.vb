@@ -237,6 +237,8 @@ Partial Public Class Frm07KararLise2
 
     Private Sub GridÖgrenciBilgileri_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles GridÖgrenciBilgileri.CellValueChanged
         With GridÖgrenciBilgileri
+            ' Mono raises this while Rows.Add builds the 21 rows; nothing to do until they all exist.
+            If .Rows.Count < 21 Then Exit Sub
             If e.ColumnIndex = 1 Then
                 ' A change to the regulation article, the penalty, or the days and date rows calls
                 ' KurulKararı again.

@@ -446,6 +446,8 @@ Partial Public Class Frm07KararOrta2
 
         Dim Grid As DataGridView = Me.GridÖgrenciBilgileri
         Dim CurCol As Integer = e.ColumnIndex : Dim CurRow As Integer = e.RowIndex
+        ' Mono raises this while Rows.Add builds the 17 rows; nothing to do until they all exist.
+        If Grid.Rows.Count < 17 Then Exit Sub
 
         If CurCol = 1 Then
             If CurRow = 12 Then

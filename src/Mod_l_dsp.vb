@@ -157,20 +157,11 @@ Module dsp_Modül
     End Function
 
     ''' <summary>
-    ''' Upper-cases a whole string one character at a time through trkBuyuk. Asc and Chr use the
-    ''' machine's code page, so the result depends on it. An empty string returns an empty string.
+    ''' Upper-cases a whole string by Turkish rules (i to İ, ı to I) whatever the machine's code
+    ''' page (trkBuyuk's codes hold only on a Turkish one). An empty string returns an empty string.
     ''' </summary>
     Public Function TurkceYap(ByVal Mmetin As String)
-        Dim dtr As Integer = 0
-        Dim donenDtr As String = ""
-
-        For i As Integer = 1 To Len(Mmetin)
-            dtr = 0
-            dtr = trkBuyuk(Asc(Mid(Mmetin, i, 1)))
-            donenDtr = donenDtr & Chr(dtr)
-        Next
-
-        Return donenDtr
+        Return (Mmetin & "").ToUpper(New Globalization.CultureInfo("tr-TR"))
     End Function
     Public Sub BaglantıKapat()
         conn.Close()

@@ -14,6 +14,8 @@ Public Module Runner
     <STAThread>
     Public Function Main(args As String()) As Integer
         Dim passed As Integer = 0, failed As Integer = 0
+        ' The documents the program opens (xdg-open) go to a "browser" that does nothing.
+        Environment.SetEnvironmentVariable("BROWSER", "true")
         Dim timer As New Timer With {.Interval = 300}
         AddHandler timer.Tick, AddressOf AnswerDialogs
         timer.Start()
@@ -24,6 +26,7 @@ Public Module Runner
                 Dim name As String = t.Name & "." & m.Name
                 If args.Length > 0 AndAlso Not args.Any(Function(a) name.Contains(a)) Then Continue For
                 Messages.Clear() : Answer = DialogResult.OK : OnDialog = Nothing
+                Internal.TestExecutionContext.CurrentContext.CurrentResult.AssertionResults.Clear()
                 Try
                     Dim instance As Object = Activator.CreateInstance(t)
                     If setUp IsNot Nothing Then setUp.Invoke(instance, Nothing)
