@@ -82,7 +82,8 @@ Public Class Frm10yaptırımSilme
     ''' <summary>
     ''' Places CBoxTümü over the SEÇ header cell. Both controls sit in GroupBox5, so adding the
     ''' grid's location gives coordinates in their shared parent. The 2 px offset and the 4 px
-    ''' shorter height keep the header border visible.
+    ''' shorter height keep the header border visible. The width is the column's own: Mono gives every
+    ''' header cell's Size a width of 100.
     ''' </summary>
     Sub CBOXgöster()
         With GridÖgrenciler
@@ -92,7 +93,7 @@ Public Class Frm10yaptırımSilme
             P.X = P.X + .Location.X
             P.Y = P.Y + .Location.Y + 2
             BS.Height = .Columns(1).HeaderCell.Size.Height - 4
-            BS.Width = .Columns(1).HeaderCell.Size.Width
+            BS.Width = .Columns(1).Width
             CBoxTümü.Location = P
             CBoxTümü.Size = BS
         End With
@@ -238,7 +239,8 @@ Public Class Frm10yaptırımSilme
                     iÖgrenciAd = .Rows(a).Cells(5).Value
                     iÖgrenciSınıf = .Rows(a).Cells(6).Value
                     iÖgrenciNo = .Rows(a).Cells(7).Value
-                    If iÖgrenciKararNo = "" And iÖgrenciKararTarihi = "" Then
+                    ' KARAR NO holds Val(kararno), so a missing number reads back as 0.
+                    If Val(iÖgrenciKararNo) = 0 And iÖgrenciKararTarihi = "" Then
                         MsgBox(iÖgrenciAd & " adlı öğrenci için KARAR NO ve KARAR TARİHİ girilmemiş." & vbNewLine & "KAYIT EDİLMEYECEK.", vbCritical, "UYARI)")
                     Else
 
@@ -355,7 +357,7 @@ Public Class Frm10yaptırımSilme
             yol = Application.StartupPath & "\" & isim & iSayı & ".pdf"
             Try
                 If File.Exists(yol) Then   'önceden oluşturulmuşsa siliniyor.
-                    Dim isle = BelgeAç(yol) : isle.Kill()
+                    Dim isle = AçıkBelge(yol) : isle.Kill()
                     File.Delete(yol)
                 End If
             Catch ex As Exception

@@ -319,7 +319,8 @@ Public Class Frm02ÖgrenciResimEkle
 
                 Dim i As Integer = bulunanbxResim.ImageIndex
                 Dim resim As Image = ListView1.LargeImageList.Images(i)
-                Dim DosyaYolu As String = Application.StartupPath & "\Resimler\"
+                ' Path.Combine, not "\": Image.Save and Image.FromFile below take the path as given.
+                Dim DosyaYolu As String = Path.Combine(Application.StartupPath, "Resimler")
                 ' Kopyalanacak resim dosyasını belirtin
                 If Not Directory.Exists(DosyaYolu) Then
                     Directory.CreateDirectory(DosyaYolu)

@@ -280,8 +280,8 @@ b1:
     End Sub
 
     ''' <summary>
-    ''' Renumbers events in the current grid order, sorted by code, giving grid row 1 the code
-    ''' OLAY001. Every olaylar row with the same name, in any year, is moved to the current
+    ''' Renumbers events in the current grid order, sorted by code, giving the first grid row
+    ''' (index 0) the code OLAY001. Every olaylar row with the same name, in any year, is moved to the current
     ''' ÖgretimYılı and gets the new code. ÖgrenciOlayDüzenle then updates student rows by name and
     ''' current year, using OlayAdı and SSOlayKodu, so both must be set before it is called.
     ''' </summary>
@@ -289,9 +289,9 @@ b1:
 
         With GridOlaylar
 
-            For j = 1 To .Rows.Count - 1
+            For j = 0 To .Rows.Count - 1
                 Dim JJ As String
-                JJ = Convert.ToString(j)
+                JJ = Convert.ToString(j + 1)
 
                 If Len(JJ) = 1 Then
                     JJ = "00" + JJ
@@ -624,7 +624,7 @@ b1:
                         "\" & DosyaAdı & ek & ".pdf"
             Try
                 If File.Exists(kytfile) = True Then
-                    Dim RDpdf As System.Diagnostics.Process = BelgeAç(kytfile)
+                    Dim RDpdf As System.Diagnostics.Process = AçıkBelge(kytfile)
                     RDpdf.Kill()
                     File.Delete(kytfile)
                 End If

@@ -232,6 +232,8 @@ Public Class Frm04OlayögrenciEkle
                     End If
                     cmb.Value = selectedValue
                 End If
+                ' Mono's Cells(i) = cell inserts instead of replacing; the old cell, pushed to i + 1, goes.
+                If e.RowIndex >= 0 AndAlso .Rows(e.RowIndex).Cells.Count > .ColumnCount Then .Rows(e.RowIndex).Cells.RemoveAt(e.ColumnIndex + 1)
             End If
         End With
     End Sub
@@ -954,7 +956,7 @@ Public Class Frm04OlayögrenciEkle
             xPdfDosyaYolu = Application.StartupPath & "\" & xPdfDosyaAdı & sayi & ".pdf"
             Try
                 If System.IO.File.Exists(xPdfDosyaYolu) = True Then
-                    Dim proc1 As System.Diagnostics.Process = BelgeAç(xPdfDosyaYolu)
+                    Dim proc1 As System.Diagnostics.Process = AçıkBelge(xPdfDosyaYolu)
                     proc1.Kill()
                     System.IO.File.Delete(xPdfDosyaYolu)
                 End If
@@ -974,11 +976,11 @@ Public Class Frm04OlayögrenciEkle
         Dim baseTahoma As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
                                                        BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         '--------------------------------------------------------------------------------------------
-        Dim fntBaligdr As Font = New Font(baseTahoma, 16, Font.BOLD)
-        Dim fntHead1 As Font = New Font(baseTahoma, 11, Font.BOLD)
-        Dim fntHead2 As Font = New Font(baseTahoma, 10, Font.BOLD)
-        Dim fntHead3 As Font = New Font(baseTahoma, 9, Font.BOLD)
-        Dim fntHead4 As Font = New Font(baseTahoma, 8, Font.BOLD)
+        Dim fntBaligdr As Font = New Font(baseTahoma, 16, iTextSharp.text.Font.BOLD)
+        Dim fntHead1 As Font = New Font(baseTahoma, 11, iTextSharp.text.Font.BOLD)
+        Dim fntHead2 As Font = New Font(baseTahoma, 10, iTextSharp.text.Font.BOLD)
+        Dim fntHead3 As Font = New Font(baseTahoma, 9, iTextSharp.text.Font.BOLD)
+        Dim fntHead4 As Font = New Font(baseTahoma, 8, iTextSharp.text.Font.BOLD)
         '---------------------------------------------------------------------------------------------
         Dim fntT1 As Font = New Font(baseTahoma, 11, iTextSharp.text.Font.NORMAL)
         Dim fntT2 As Font = New Font(baseTahoma, 10, iTextSharp.text.Font.NORMAL)

@@ -166,7 +166,8 @@ Public Class Frm04OlayÖgrenciEkleOrta
                     End If
                     cmbColumn1.Value = strTarget
                 End If
-
+                ' Mono's Cells(i) = cell inserts instead of replacing; the old cell, pushed to i + 1, goes.
+                If e.RowIndex >= 0 AndAlso .Rows(e.RowIndex).Cells.Count > .ColumnCount Then .Rows(e.RowIndex).Cells.RemoveAt(e.ColumnIndex + 1)
             End If
         End With
 

@@ -20,7 +20,7 @@ te:     Yol = Application.StartupPath & "\" & DosyaAd & DosyaAdNo & ".pdf"
                 ' elsewhere, the exception sends control to the next name. Process.Start returns
                 ' Nothing when no new process is started, and the Kill call then throws, which
                 ' also moves to the next name.
-                Dim Proses As Process = BelgeAç(Yol)
+                Dim Proses As Process = AçıkBelge(Yol)
                 Proses.Kill()
                 System.IO.File.Delete(Yol)
             End If

@@ -23,7 +23,7 @@ Partial Public Class Frm05ifadeTutanaklari
             If System.IO.File.Exists(PdfDosyaAdı) = True Then
                 ' An existing file is opened and the started process is killed before the delete
                 ' is tried.
-                Dim p As Process = BelgeAç(PdfDosyaAdı)
+                Dim p As Process = AçıkBelge(PdfDosyaAdı)
                 p.Kill()
                 File.Delete(PdfDosyaAdı)
             End If
@@ -40,14 +40,14 @@ dosyasil:
         ' IDENTITY_H with embedding keeps the Turkish letters in the labels and student data
         ' printable.
         Dim bf1 As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
-        Dim Font11B As New Font(bf1, 12, Font.BOLD)
-        Dim Font9B As New Font(bf1, 9, Font.BOLD)
-        Dim Font8B As New Font(bf1, 8, Font.BOLD)
-        Dim Font7B As New Font(bf1, 7, Font.BOLD)
+        Dim Font11B As New Font(bf1, 12, iTextSharp.text.Font.BOLD)
+        Dim Font9B As New Font(bf1, 9, iTextSharp.text.Font.BOLD)
+        Dim Font8B As New Font(bf1, 8, iTextSharp.text.Font.BOLD)
+        Dim Font7B As New Font(bf1, 7, iTextSharp.text.Font.BOLD)
         Dim Font8 As New Font(bf1, 8, iTextSharp.text.Font.NORMAL)
         Dim Font7BI As New Font(bf1, 7, iTextSharp.text.Font.BOLDITALIC)
         Dim Font7 As New Font(bf1, 7, iTextSharp.text.Font.NORMAL)
-        Dim Font7I As New Font(bf1, 7, Font.ITALIC)
+        Dim Font7I As New Font(bf1, 7, iTextSharp.text.Font.ITALIC)
         Dim Font6 As New Font(bf1, 6, iTextSharp.text.Font.NORMAL)
         ' The document is opened once, so every ticked student goes into this single PDF.
         If Not doc.IsOpen() Then doc.Open()

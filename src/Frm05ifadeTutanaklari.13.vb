@@ -24,7 +24,7 @@ denetAra:
             ' an empty file.
             If File.Exists(RaporAdı) = True Then
                 Dim dosya_goster As System.Diagnostics.Process
-                dosya_goster = BelgeAç(RaporAdı)
+                dosya_goster = AçıkBelge(RaporAdı)
                 dosya_goster.Kill()
                 File.Delete(RaporAdı)
             End If

@@ -145,7 +145,7 @@ do_sil:
         ' was deleted.
         Try
             If File.Exists(dosya_isim) Then
-                Dim pr As Process = BelgeAç(dosya_isim)
+                Dim pr As Process = AçıkBelge(dosya_isim)
                 pr.Kill()
                 System.IO.File.Delete(dosya_isim)
             End If

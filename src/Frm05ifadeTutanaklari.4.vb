@@ -32,7 +32,7 @@ Bastan:
         'PDF dosyası açık ise kapatıp siliyoruz...
         Try
             If File.Exists(pdfDosya) Then
-                Dim cprocess = BelgeAç(pdfDosya)
+                Dim cprocess = AçıkBelge(pdfDosya)
                 cprocess.Kill()
                 File.Delete(pdfDosya)
             End If
@@ -56,13 +56,13 @@ Bastan:
         ' Identity-H encoding with Tahoma embedded lets Turkish letters render. CreateFont fails
         ' if the font file is absent at this path.
         Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
-        Dim f20Sıra As Font = New Font(bf, 20, Font.BOLD)
-        Dim f9Sıra As Font = New Font(bf, 9, Font.BOLD)
-        Dim f8Sıra As Font = New Font(bf, 8, Font.BOLD)
-        Dim f7Sıra As Font = New Font(bf, 7, Font.BOLD)
+        Dim f20Sıra As Font = New Font(bf, 20, iTextSharp.text.Font.BOLD)
+        Dim f9Sıra As Font = New Font(bf, 9, iTextSharp.text.Font.BOLD)
+        Dim f8Sıra As Font = New Font(bf, 8, iTextSharp.text.Font.BOLD)
+        Dim f7Sıra As Font = New Font(bf, 7, iTextSharp.text.Font.BOLD)
         Dim f8Adi As Font = New Font(bf, 8, iTextSharp.text.Font.NORMAL)
         Dim f7Adi As Font = New Font(bf, 7, iTextSharp.text.Font.NORMAL)
-        Dim f7Italik As Font = New Font(bf, 7, Font.ITALIC)
+        Dim f7Italik As Font = New Font(bf, 7, iTextSharp.text.Font.ITALIC)
         Dim f6Adi As Font = New Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         'Açılış sayfa yapısı için işlemler yapılıyor..
@@ -347,7 +347,7 @@ Bastan:
         'PDF dosyası açık ise kapatıp siliyoruz...
         Try
             If File.Exists(pdfDosya) Then
-                Dim cprocess = BelgeAç(pdfDosya)
+                Dim cprocess = AçıkBelge(pdfDosya)
                 cprocess.Kill()
                 File.Delete(pdfDosya)
             End If
@@ -367,13 +367,13 @@ Bastan:
         'Font işlemleri..
         PdfWriter.GetInstance(doc, New FileStream(pdfDosya.ToString, FileMode.OpenOrCreate))
         Dim bf As BaseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", "Identity-H", True)
-        Dim f16Sıra As Font = New Font(bf, 16, Font.BOLD)
-        Dim f9Sıra As Font = New Font(bf, 9, Font.BOLD)
-        Dim f8Sıra As Font = New Font(bf, 8, Font.BOLD)
-        Dim f7Sıra As Font = New Font(bf, 7, Font.BOLD)
+        Dim f16Sıra As Font = New Font(bf, 16, iTextSharp.text.Font.BOLD)
+        Dim f9Sıra As Font = New Font(bf, 9, iTextSharp.text.Font.BOLD)
+        Dim f8Sıra As Font = New Font(bf, 8, iTextSharp.text.Font.BOLD)
+        Dim f7Sıra As Font = New Font(bf, 7, iTextSharp.text.Font.BOLD)
         Dim f8Adi As Font = New Font(bf, 8, iTextSharp.text.Font.NORMAL)
         Dim f7Adi As Font = New Font(bf, 7, iTextSharp.text.Font.NORMAL)
-        Dim f7Italik As Font = New Font(bf, 7, Font.ITALIC)
+        Dim f7Italik As Font = New Font(bf, 7, iTextSharp.text.Font.ITALIC)
         Dim f6Adi As Font = New Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         'Açılış sayfa yapısı için işlemler yapılıyor..

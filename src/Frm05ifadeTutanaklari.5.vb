@@ -37,7 +37,7 @@ Partial Public Class Frm05ifadeTutanaklari
 10:         dosyaYolu = Application.StartupPath & "\" & dosyaAdı & i & ".pdf"
             Try
                 If File.Exists(dosyaYolu) Then
-                    Dim ckontrol As Process = BelgeAç(dosyaYolu)
+                    Dim ckontrol As Process = AçıkBelge(dosyaYolu)
                     ckontrol.Kill()
                     File.Delete(dosyaYolu)
                 End If
@@ -55,13 +55,13 @@ Partial Public Class Frm05ifadeTutanaklari
         ' letters such as ş, ğ and İ print correctly.
         baseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
        BaseFont.IDENTITY_H, True)
-        fn0 = New Font(baseFont, 16, Font.BOLD)
-        font1 = New Font(baseFont, 9, Font.BOLD)
-        font3 = New Font(baseFont, 8, Font.BOLD)
-        font4 = New Font(baseFont, 7, Font.BOLD)
+        fn0 = New Font(baseFont, 16, iTextSharp.text.Font.BOLD)
+        font1 = New Font(baseFont, 9, iTextSharp.text.Font.BOLD)
+        font3 = New Font(baseFont, 8, iTextSharp.text.Font.BOLD)
+        font4 = New Font(baseFont, 7, iTextSharp.text.Font.BOLD)
         font5 = New Font(baseFont, 8, iTextSharp.text.Font.NORMAL)
         font6 = New Font(baseFont, 7, iTextSharp.text.Font.NORMAL)
-        font7 = New Font(baseFont, 7, Font.ITALIC)
+        font7 = New Font(baseFont, 7, iTextSharp.text.Font.ITALIC)
         font2 = New Font(baseFont, 6, iTextSharp.text.Font.NORMAL)
 
         If d.IsOpen = False Then
@@ -330,7 +330,7 @@ Partial Public Class Frm05ifadeTutanaklari
 10:         dosyaYolu = Application.StartupPath & "\" & dosyaAdı & i & ".pdf"
             Try
                 If File.Exists(dosyaYolu) Then
-                    Dim ckontrol As Process = BelgeAç(dosyaYolu)
+                    Dim ckontrol As Process = AçıkBelge(dosyaYolu)
                     ckontrol.Kill()
                     File.Delete(dosyaYolu)
                 End If
@@ -345,13 +345,13 @@ Partial Public Class Frm05ifadeTutanaklari
         PdfWriter.GetInstance(d, New FileStream(dosyaYolu.ToString(), FileMode.OpenOrCreate))
         baseFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf",
        BaseFont.IDENTITY_H, True)
-        fn0 = New Font(baseFont, 16, Font.BOLD)
-        font1 = New Font(baseFont, 9, Font.BOLD)
-        font3 = New Font(baseFont, 8, Font.BOLD)
-        font4 = New Font(baseFont, 7, Font.BOLD)
+        fn0 = New Font(baseFont, 16, iTextSharp.text.Font.BOLD)
+        font1 = New Font(baseFont, 9, iTextSharp.text.Font.BOLD)
+        font3 = New Font(baseFont, 8, iTextSharp.text.Font.BOLD)
+        font4 = New Font(baseFont, 7, iTextSharp.text.Font.BOLD)
         font5 = New Font(baseFont, 8, iTextSharp.text.Font.NORMAL)
         font6 = New Font(baseFont, 7, iTextSharp.text.Font.NORMAL)
-        font7 = New Font(baseFont, 7, Font.ITALIC)
+        font7 = New Font(baseFont, 7, iTextSharp.text.Font.ITALIC)
         font2 = New Font(baseFont, 6, iTextSharp.text.Font.NORMAL)
 
         If d.IsOpen = False Then

@@ -33,7 +33,7 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = BelgeAç(PDFAdı)
+                    Dim id As Process = AçıkBelge(PDFAdı)
                     id.Kill()
                     File.Delete(PDFAdı)
                 End If
@@ -322,7 +322,7 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = BelgeAç(PDFAdı)
+                    Dim id As Process = AçıkBelge(PDFAdı)
                     id.Kill()
                     File.Delete(PDFAdı)
                 End If

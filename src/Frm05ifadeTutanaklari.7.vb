@@ -26,7 +26,7 @@ hata0:
             ' An existing file at this path is deleted here. If that fails, the next numbered name
             ' is tried instead.
             If File.Exists(DosyaYolu) Then
-                Dim deposit As Process = BelgeAç(DosyaYolu)
+                Dim deposit As Process = AçıkBelge(DosyaYolu)
                 deposit.Kill()
                 File.Delete(DosyaYolu)
             End If

@@ -25,7 +25,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 If System.IO.File.Exists(FileName) = True Then
                     ' The existing file is deleted only after both Start and Kill succeed. If
                     ' either fails, that file stays on disk and the next number is tried.
-                    Dim process1 As Process = BelgeAç(FileName)
+                    Dim process1 As Process = AçıkBelge(FileName)
                     process1.Kill()
                     System.IO.File.Delete(FileName)
                 End If

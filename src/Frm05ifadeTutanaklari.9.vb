@@ -26,7 +26,7 @@ Partial Public Class Frm05ifadeTutanaklari
             If System.IO.File.Exists(SayfaYolu) = True Then
                 ' Starting and then killing the associated viewer is the step taken before the
                 ' delete; if either call fails, the handler moves on to the next file name.
-                Dim myProcess As Process = BelgeAç(SayfaYolu) '13.12.2012 windows update karşıtı denendi
+                Dim myProcess As Process = AçıkBelge(SayfaYolu) '13.12.2012 windows update karşıtı denendi
                 myProcess.Kill() '13.12.2012 windows update karşıtı denendi
                 System.IO.File.Delete(SayfaYolu)
             End If
@@ -343,7 +343,7 @@ sonrakiadım:
             On Error GoTo hata
             SayfaYolu = Application.StartupPath & "\" & Sayfakodu & Sayac & ".pdf"
             If System.IO.File.Exists(SayfaYolu) = True Then
-                Dim myProcess As Process = BelgeAç(SayfaYolu) '13.12.2012 windows update karşıtı denendi
+                Dim myProcess As Process = AçıkBelge(SayfaYolu) '13.12.2012 windows update karşıtı denendi
                 myProcess.Kill() '13.12.2012 windows update karşıtı denendi
                 System.IO.File.Delete(SayfaYolu)
             End If

@@ -22,17 +22,6 @@ Public Class Frm06CagriPusulasi
         If ComboOlaylar.Items.Count > 0 Then ComboOlaylar.SelectedIndex = 0
     End Sub
 
-    ' Values are bound to the ? marks in the order given.
-    Private Function SorguKomutu(xSorgu As String, ParamArray xDegerler() As String) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = conn
-        cmd.CommandText = xSorgu
-        For Each xDeger As String In xDegerler
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, xDeger & ""))
-        Next
-        Return cmd
-    End Function
-
     ''' <summary>
     ''' As in Frm05ifadeTutanaklari: "code-name" items of the current school year, newest code first.
     ''' </summary>
@@ -117,17 +106,7 @@ Public Class Frm06CagriPusulasi
 
         Me.Cursor = Cursors.WaitCursor
         ' A file still open in a viewer can't be deleted; the next number is taken then.
-        Dim Sayac As Integer = 0
-        Dim DosyaYolu As String
-        Do
-            DosyaYolu = Application.StartupPath & "\cagri-pusulasi" & Sayac & ".pdf"
-            Try
-                If File.Exists(DosyaYolu) Then File.Delete(DosyaYolu)
-                Exit Do
-            Catch ex As Exception
-                Sayac += 1
-            End Try
-        Loop
+        Dim DosyaYolu As String = YeniBelgeYolu("cagri-pusulasi")
 
         Dim doc As New Document(PageSize.A4, 30, 20, 20, 20)
         PdfWriter.GetInstance(doc, New FileStream(DosyaYolu, FileMode.Create))

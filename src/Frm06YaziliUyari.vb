@@ -119,7 +119,8 @@ Public Class Frm06YaziliUyari
             ' 66-pixel header a box is 62 pixels tall.
             Konum.Y += .Location.Y + 2
             Büyüklük.Height = .Columns(Col).HeaderCell.Size.Height - 4
-            Büyüklük.Width = .Columns(Col).HeaderCell.Size.Width
+            ' The column's own width: Mono's HeaderCell.Size gives 100 whatever the column.
+            Büyüklük.Width = .Columns(Col).Width
             TXTaramaSınıf.Location = Konum
             TXTaramaSınıf.Size = Büyüklük
             TXTaramaSınıf.Visible = True
@@ -130,7 +131,7 @@ Public Class Frm06YaziliUyari
             Konum.X += .Location.X
             Konum.Y += .Location.Y + 2
             Büyüklük.Height = .Columns(Col).HeaderCell.Size.Height - 4
-            Büyüklük.Width = .Columns(Col).HeaderCell.Size.Width
+            Büyüklük.Width = .Columns(Col).Width
             TxtAramaNo.Location = Konum
             TxtAramaNo.Size = Büyüklük
             TxtAramaNo.Visible = True
@@ -141,7 +142,7 @@ Public Class Frm06YaziliUyari
             Konum.X += .Location.X
             Konum.Y += .Location.Y + 2
             Büyüklük.Height = .Columns(Col).HeaderCell.Size.Height - 4
-            Büyüklük.Width = .Columns(Col).HeaderCell.Size.Width
+            Büyüklük.Width = .Columns(Col).Width
             TxtAramaAd.Location = Konum
             TxtAramaAd.Size = Büyüklük
             TxtAramaAd.Visible = True
@@ -154,7 +155,7 @@ Public Class Frm06YaziliUyari
             ' The label covers the top half of the header, 33 of 66 pixels, so the two column
             ' titles below it stay visible.
             Büyüklük.Height = .Columns(Col).HeaderCell.Size.Height / 2
-            Büyüklük.Width = .Columns(Col).HeaderCell.Size.Width + .Columns(Col + 1).HeaderCell.Size.Width
+            Büyüklük.Width = .Columns(Col).Width + .Columns(Col + 1).Width
             LBLyaziliUyari.Location = Konum
             LBLyaziliUyari.Size = Büyüklük
             LBLyaziliUyari.Visible = True
@@ -459,7 +460,7 @@ RaporAdı:
                 ' process frees it for deletion. Process.Start returns Nothing when an already
                 ' running program takes the file. The resulting exception is caught and also moves
                 ' on to the next name.
-                Dim AçıkRapor As Process = BelgeAç(DosyaAdı)
+                Dim AçıkRapor As Process = AçıkBelge(DosyaAdı)
                 AçıkRapor.Kill()
                 System.IO.File.Delete(DosyaAdı)
             End If
@@ -1254,7 +1255,7 @@ RaporAdı:
 10:     DosyaAdı = Application.StartupPath & "\" & OzelDosyaAdı & CStr(i) & ".pdf"
         Try
             If System.IO.File.Exists(DosyaAdı) = True Then
-                Dim AçıkRapor As Process = BelgeAç(DosyaAdı)
+                Dim AçıkRapor As Process = AçıkBelge(DosyaAdı)
                 AçıkRapor.Kill()
                 System.IO.File.Delete(DosyaAdı)
             End If

@@ -32,7 +32,7 @@ KontrolA:
         Try
             If File.Exists(Dosya) Then
                 Dim p As System.Diagnostics.Process
-                p = BelgeAç(Dosya)
+                p = AçıkBelge(Dosya)
                 p.Kill()
                 File.Delete(Dosya)
             End If

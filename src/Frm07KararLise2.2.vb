@@ -71,15 +71,12 @@ Partial Public Class Frm07KararLise2
         ' BtnKararNoAl, BtnKararlar ve TxtKararTarihi gridin sağdaki sütununa yerleştirilir
         With GridÖgrenciBilgileri
 
-            ' Everything is hidden first, so an early exit leaves no control floating over the
-            ' wrong place.
-            BtnKararlar.Visible = False
-            BtnKararNoAl.Visible = False
-            TxtKararTarihi.Visible = False
-
-            ' Row 1 is needed for the date picker, so at least two rows are required.
-            If .Rows.Count <= 1 Then Exit Sub
-            If .ColumnCount <= 0 Then Exit Sub
+            ' Row 1 is needed for the date picker, so at least two rows are required. Hidden only
+            ' then: hiding and showing again on every CellPainting repaints without end under Mono.
+            If .Rows.Count <= 1 OrElse .ColumnCount <= 0 Then
+                BtnKararlar.Visible = False : BtnKararNoAl.Visible = False : TxtKararTarihi.Visible = False
+                Exit Sub
+            End If
 
             Dim sütunIndex As Integer = 1
             Dim yer As New Point
@@ -101,7 +98,7 @@ Partial Public Class Frm07KararLise2
 
             BtnKararNoAl.Location = yer
             BtnKararNoAl.Size = büyüklük
-            BtnKararNoAl.Visible = True
+            BtnKararNoAl.Visible = .FirstDisplayedScrollingRowIndex <= 0
 
 
             sütunIndex = 1
@@ -113,7 +110,7 @@ Partial Public Class Frm07KararLise2
 
             BtnKararlar.Location = yer
             BtnKararlar.Size = büyüklük
-            BtnKararlar.Visible = True
+            BtnKararlar.Visible = .FirstDisplayedScrollingRowIndex <= 0
 
             ' TxtKararTarihi KARAR TARİHÝ  1.satýr 2.sütun 
             sütunIndex = 1
@@ -127,13 +124,8 @@ Partial Public Class Frm07KararLise2
 
             TxtKararTarihi.Location = yer
             TxtKararTarihi.Size = büyüklük
-            TxtKararTarihi.Visible = True
+            TxtKararTarihi.Visible = .FirstDisplayedScrollingRowIndex <= 1
 
-            ' Once a row scrolls off, its display rectangle no longer matches the cell, so its
-            ' overlay is hidden.
-            If .FirstDisplayedScrollingRowIndex > 0 Then BtnKararNoAl.Visible = False
-            If .FirstDisplayedScrollingRowIndex > 0 Then BtnKararlar.Visible = False
-            If .FirstDisplayedScrollingRowIndex > 1 Then TxtKararTarihi.Visible = False
 
         End With
     End Sub
@@ -443,6 +435,8 @@ Partial Public Class Frm07KararLise2
                     hücre.Value = deðer
                 End If
 
+                ' Mono keeps a replaced cell as CurrentCell, and editing it then throws.
+                .CurrentCell = .Rows(e.RowIndex).Cells(e.ColumnIndex)
                 ' Clicks on the mitigating and aggravating reasons, penalty type, suspension
                 ' length and application date call KurulKararı.
                 If e.RowIndex = 9 Or e.RowIndex = 10 Or e.RowIndex = 15 Or e.RowIndex = 16 Or e.RowIndex = 17 Then

@@ -46,7 +46,7 @@ Partial Public Class Frm07KararLise2
             ' Process.Start returning Nothing, or a delete refused because the file is still held
             ' open. The loop ends only at a name that is free or could be deleted.
             If File.Exists(path) Then
-                Dim acilanIslem As Process = BelgeAç(path)
+                Dim acilanIslem As Process = AçıkBelge(path)
                 acilanIslem.Kill()
                 File.Delete(path)
             End If
@@ -68,13 +68,13 @@ Partial Public Class Frm07KararLise2
         ' the output. The font is read from a fixed Windows path, so CreateFont fails if
         ' tahoma.ttf is not at that location.
         Dim temelFont = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
-        Dim yazi As Font = New Font(temelFont, 16, Font.BOLD)
-        Dim yazi1 As Font = New Font(temelFont, 9, Font.BOLD)
-        Dim yazi2 As Font = New Font(temelFont, 8, Font.BOLD)
-        Dim yazi3 As Font = New Font(temelFont, 7, Font.BOLD)
+        Dim yazi As Font = New Font(temelFont, 16, iTextSharp.text.Font.BOLD)
+        Dim yazi1 As Font = New Font(temelFont, 9, iTextSharp.text.Font.BOLD)
+        Dim yazi2 As Font = New Font(temelFont, 8, iTextSharp.text.Font.BOLD)
+        Dim yazi3 As Font = New Font(temelFont, 7, iTextSharp.text.Font.BOLD)
         Dim yazi4 As Font = New Font(temelFont, 8, iTextSharp.text.Font.NORMAL)
         Dim yazi5 As Font = New Font(temelFont, 7, iTextSharp.text.Font.NORMAL)
-        Dim yazi6 As Font = New Font(temelFont, 7, Font.ITALIC)
+        Dim yazi6 As Font = New Font(temelFont, 7, iTextSharp.text.Font.ITALIC)
         Dim yazi7 As Font = New Font(temelFont, 6, iTextSharp.text.Font.NORMAL)
 
 

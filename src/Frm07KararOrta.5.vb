@@ -34,7 +34,7 @@ Partial Public Class Frm07KararOrta
                 Try
                     Dim varmı As Boolean = File.Exists(dosya)
                     If varmı Then
-                        Dim süreç As Process = BelgeAç(dosya)
+                        Dim süreç As Process = AçıkBelge(dosya)
                         süreç.Kill()
                         File.Delete(dosya)
                     End If
@@ -66,13 +66,13 @@ Partial Public Class Frm07KararOrta
             ' fonts. The path is fixed to the Windows fonts folder.
             bfArialUnicode = BaseFont.CreateFont(FontKlasörü & "\tahoma.ttf", _
                                                  BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-            Dim f As New Font(bfArialUnicode, 16, Font.BOLD)
-            Dim f3 As New Font(bfArialUnicode, 9, Font.BOLD)
-            Dim f4 As New Font(bfArialUnicode, 8, Font.BOLD)
-            Dim f5 As New Font(bfArialUnicode, 7, Font.BOLD)
+            Dim f As New Font(bfArialUnicode, 16, iTextSharp.text.Font.BOLD)
+            Dim f3 As New Font(bfArialUnicode, 9, iTextSharp.text.Font.BOLD)
+            Dim f4 As New Font(bfArialUnicode, 8, iTextSharp.text.Font.BOLD)
+            Dim f5 As New Font(bfArialUnicode, 7, iTextSharp.text.Font.BOLD)
             Dim f6 As New Font(bfArialUnicode, 8, iTextSharp.text.Font.NORMAL)
             Dim f7 As New Font(bfArialUnicode, 7, iTextSharp.text.Font.NORMAL)
-            Dim f8 As New Font(bfArialUnicode, 7, Font.ITALIC)
+            Dim f8 As New Font(bfArialUnicode, 7, iTextSharp.text.Font.ITALIC)
             Dim f9 As New Font(bfArialUnicode, 6, iTextSharp.text.Font.NORMAL)
 
             ' Content can be added only to an open document, so this must come before the first

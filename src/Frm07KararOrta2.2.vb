@@ -334,6 +334,8 @@ Partial Public Class Frm07KararOrta2
                 sec.Value = YaptırımTürü
             End If
 
+            ' Mono keeps a replaced cell as CurrentCell, and editing it then throws.
+            Grid.CurrentCell = Grid.Rows(CurRow).Cells(CurCol)
             If CurRow = 9 Or CurRow = 10 Or CurRow = 15 Then KurulKararı()
             Grid.AutoResizeRow(5, DataGridViewAutoSizeRowMode.AllCells)
             Grid.AutoResizeRow(6, DataGridViewAutoSizeRowMode.AllCells)
@@ -357,12 +359,13 @@ Partial Public Class Frm07KararOrta2
         'vb.net datagridview kararno butonunu,kararını en üstte tutma.
         Dim Grid As DataGridView = GridÖgrenciBilgileri
 
-        ' All three overlays are hidden first, so they stay hidden when the grid has fewer than
-        ' two rows or no columns.
-        BtnKararlar.Visible = False : BtnKararNoAl.Visible = False
-        TxtKararTarihi.Visible = False
-        If Grid.Rows.Count <= 1 Then Exit Sub
-        If Grid.ColumnCount <= 0 Then Exit Sub
+        ' All three overlays are hidden when the grid has fewer than two rows or no columns, and
+        ' only then: hiding and showing again on every CellPainting repaints without end under Mono.
+        If Grid.Rows.Count <= 1 OrElse Grid.ColumnCount <= 0 Then
+            BtnKararlar.Visible = False : BtnKararNoAl.Visible = False
+            TxtKararTarihi.Visible = False
+            Exit Sub
+        End If
 
         ' bu grid kararnobtn kararno text kutu
         Dim Sütün As Integer = 1
@@ -380,7 +383,9 @@ Partial Public Class Frm07KararOrta2
         boyut.Width = Grid.Rows(0).Cells(Sütün).Size.Width / 3
 
         BtnKararNoAl.Location = konum : BtnKararNoAl.Size = boyut
-        BtnKararNoAl.Visible = True
+        ' A row scrolled out of view has an empty display rectangle, which would put its overlay
+        ' at the grid's corner.
+        BtnKararNoAl.Visible = Grid.FirstDisplayedScrollingRowIndex <= 0
 
         Sütün = 1
         konum = Grid.GetCellDisplayRectangle(Sütün, 0, False).Location
@@ -402,12 +407,7 @@ Partial Public Class Frm07KararOrta2
         boyut.Width = Grid.Rows(1).Cells(Sütün).Size.Width
 
         TxtKararTarihi.Location = konum : TxtKararTarihi.Size = boyut
-        TxtKararTarihi.Visible = True
-
-        ' A row scrolled out of view has an empty display rectangle, which would put its overlay
-        ' at the grid's corner.
-        If Grid.FirstDisplayedScrollingRowIndex > 0 Then BtnKararNoAl.Visible = False
-        If Grid.FirstDisplayedScrollingRowIndex > 1 Then TxtKararTarihi.Visible = False
+        TxtKararTarihi.Visible = Grid.FirstDisplayedScrollingRowIndex <= 1
 
         Grid = Nothing
 

@@ -22,7 +22,7 @@ Tekrar:
 10:         SonDosya = Application.StartupPath & "\" & RaporAdı & Sayı & ".pdf"
             Try
                 If File.Exists(SonDosya) Then
-                    Dim processName As Process = BelgeAç(SonDosya)
+                    Dim processName As Process = AçıkBelge(SonDosya)
                     processName.Kill()
                     File.Delete(SonDosya)
                 End If

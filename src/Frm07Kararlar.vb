@@ -17,12 +17,8 @@ Public Class Frm07Kararlar
     Sub KararYükle()
         With GridKarar
             .Rows.Clear()
-            Dim komut As New ADODB.Command
-            komut.ActiveConnection = conn
-            komut.CommandText = "Select * from OlayÖgrenciler where ögretimyılı=? and kararno<>''"
-            komut.Parameters.Append(komut.CreateParameter("ogretimyili", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, ÖgretimYılı & ""))
             rs = New ADODB.Recordset
-            rs.Open(komut, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            rs.Open(SorguKomutu("Select * from OlayÖgrenciler where ögretimyılı=? and kararno<>''", ÖgretimYılı), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While Not rs.EOF
                 .Rows.Add(New String() {(.Rows.Count + 1).ToString, rs.Fields("kararno").Value & "", rs.Fields("karartarihi").Value & "",
                           rs.Fields("adsoyad").Value & "", rs.Fields("sınıf").Value & "", rs.Fields("olaykodu").Value & "", rs.Fields("verilenceza").Value & ""})

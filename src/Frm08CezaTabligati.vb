@@ -15,17 +15,6 @@ Public Class Frm08CezaTabligati
         ÖgrenciYükle()
     End Sub
 
-    Private Function SorguKomutu(xSorgu As String, ParamArray xDegerler() As String) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = conn
-        cmd.CommandText = xSorgu
-        For Each xDeger As String In xDegerler
-            Dim xMetin As String = xDeger & ""
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, xMetin.Length), xMetin))
-        Next
-        Return cmd
-    End Function
-
     ''' <summary>
     ''' Lists the students of the current school year with a decided penalty. Grid columns are 0
     ''' row number, 1 tick, 2 school, 3 name, 4 class, 5 number, 6 karar no, 7 karar tarihi, 8
@@ -92,17 +81,7 @@ Public Class Frm08CezaTabligati
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        ' A file still held open by a viewer can't be deleted; the next number is tried then.
-        Dim i As Integer = 0
-        Dim DosyaAdi As String = Application.StartupPath & "\ceza-tebligati" & i & ".pdf"
-        Do While File.Exists(DosyaAdi)
-            Try
-                File.Delete(DosyaAdi)
-            Catch ex As Exception
-                i += 1
-                DosyaAdi = Application.StartupPath & "\ceza-tebligati" & i & ".pdf"
-            End Try
-        Loop
+        Dim DosyaAdi As String = YeniBelgeYolu("ceza-tebligati")
 
         Dim doc As New Document(PageSize.A4, 50, 50, 50, 50)
         PdfWriter.GetInstance(doc, New FileStream(DosyaAdi, FileMode.Create))

@@ -61,7 +61,8 @@ Public Class Frm09DavranisPuaniGirisi
                 dPoint.X() += .Location.X()
                 dPoint.Y() += .Location.Y() + 2
                 dSize.Height = .Columns.Item(1).HeaderCell.Size.Height - 4
-                dSize.Width = .Columns.Item(1).HeaderCell.Size.Width
+                ' The column's width: under Mono HeaderCell.Size is 100 wide whatever the column.
+                dSize.Width = .Columns.Item(1).Width
                 CBoxTümü.Location() = dPoint
                 CBoxTümü.Size() = dSize
             End If

@@ -262,7 +262,7 @@ Public Class Frm10DavranisPuaniCizelge
             GeciciPdfdosyaAdı = Application.StartupPath & "\" & PdfDosyaismi & sayaç & ".pdf"
             Try
                 If System.IO.File.Exists(GeciciPdfdosyaAdı) Then
-                    BelgeAç(GeciciPdfdosyaAdı).Kill()
+                    AçıkBelge(GeciciPdfdosyaAdı).Kill()
                     System.IO.File.Delete(GeciciPdfdosyaAdı)
                 End If
                 Exit Do

@@ -373,7 +373,7 @@ DSRpr:
         Try
             If System.IO.File.Exists(dosyayol) = True Then
                 Dim xprc As System.Diagnostics.Process
-                xprc = BelgeAç(dosyayol)
+                xprc = AçıkBelge(dosyayol)
 
                 xprc.Kill()
                 System.IO.File.Delete(dosyayol)
@@ -539,10 +539,10 @@ DSRpr:
             End If
             belge.Add(tablo2)
 
-            Dim tablo3 As New PdfPTable(tab2)
+            Dim tablo3 As New PdfPTable(3)
             tablo3.TotalWidth = (belge.PageSize.Width - belge.LeftMargin - belge.RightMargin)
-            tablo3.LockedWidth = True
-            tablo3.SetWidths(tab2Genislik)
+            tablo3.LockedWidth = Not Me.CBgrafikYazdir.Checked
+            tablo3.SetWidths({tab2Genislik(0), tab2Genislik(1), tab2Genislik(2)})
             ' Each grid row gives three cells; bmc steps through the source columns.
             For i As Integer = 0 To .Rows.Count - 1
                 Dim bmc As Integer = 0
@@ -578,24 +578,23 @@ DSRpr:
                 _cell.MinimumHeight = YukseklikAyarı
                 tablo3.AddCell(_cell)
                 bmc = bmc + 1
-
-                If Me.CBgrafikYazdir.Checked = True Then
-                    ' The chart cell must be added right after the first row's three cells; with
-                    ' Rowspan equal to the grid's row count, including the total row, it fills the
-                    ' fourth column for every row.
-                    If i = 0 Then
-                        '4.satır
-                        Dim imgCell As PdfPCell = New PdfPCell(grafikimg)
-                        imgCell.HorizontalAlignment = 1
-                        imgCell.VerticalAlignment = 5
-                        ' The total row is part of the grid, so it is included in the row span.
-                        imgCell.Rowspan = GridAdi.Rows.Count
-                        imgCell.BorderWidth = 0
-                        imgCell.MinimumHeight = YukseklikAyarı
-                        tablo3.AddCell(imgCell)
-                    End If
-                End If
             Next
+            If Me.CBgrafikYazdir.Checked = True Then
+                ' iTextSharp.LGPLv2.Core drops an image cell with a Rowspan and draws the next table
+                ' over the rows, so the rows sit in one cell and the chart in the cell beside it,
+                ' under the GRAFİK column.
+                Dim imgCell As PdfPCell = New PdfPCell(grafikimg)
+                imgCell.HorizontalAlignment = 1
+                imgCell.VerticalAlignment = 5
+                imgCell.BorderWidth = 0
+                Dim tablo3dış As New PdfPTable(2)
+                tablo3dış.TotalWidth = tablo3.TotalWidth
+                tablo3dış.LockedWidth = True
+                tablo3dış.SetWidths({30.0F, 50.0F})
+                tablo3dış.AddCell(New PdfPCell(tablo3) With {.Padding = 0, .BorderWidth = 0})
+                tablo3dış.AddCell(imgCell)
+                tablo3 = tablo3dış
+            End If
             belge.Add(tablo3)
 
             'SONSATIR

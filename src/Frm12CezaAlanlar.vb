@@ -295,7 +295,7 @@ Public Class Frm12CezaAlanlar
             Fvarmı = File.Exists(yol)
             ' If removing an existing file throws, the next number is tried (0, then 1, 2, ...)
             ' until one succeeds.
-            If Fvarmı = True Then BelgeAç(yol).Kill() : File.Delete(yol)
+            If Fvarmı = True Then AçıkBelge(yol).Kill() : File.Delete(yol)
         Catch ex As Exception
             sayı += 1
             GoTo 10

@@ -235,7 +235,7 @@ Baslangic:
 10:     Dim RAPORADI As String = Application.StartupPath & "\" & DosyaAdi & i & ".pdf"
         Try
             If IO.File.Exists(RAPORADI) Then
-                Dim calisiyor As Process = BelgeAç(RAPORADI)
+                Dim calisiyor As Process = AçıkBelge(RAPORADI)
                 calisiyor.Kill()
                 IO.File.Delete(RAPORADI)
 

@@ -12,17 +12,6 @@ Public Class Frm19SeneBasiSonuKarar
         CBoxToplanti.SelectedIndex = 0
     End Sub
 
-    Private Function SorguKomutu(xSorgu As String, ParamArray xDegerler() As String) As ADODB.Command
-        Dim cmd As New ADODB.Command
-        cmd.ActiveConnection = conn
-        cmd.CommandText = xSorgu
-        For Each xDeger As String In xDegerler
-            Dim xMetin As String = xDeger & ""
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, xMetin.Length), xMetin))
-        Next
-        Return cmd
-    End Function
-
     ' gündemmaddeleri has only sıra and madde, so sıra holds the meeting an item belongs to
     ' (school year and meeting name); the items are read back in the order they were written.
     Private Function GündemAnahtarı() As String
@@ -233,17 +222,7 @@ Public Class Frm19SeneBasiSonuKarar
     ''' </summary>
     Sub TutanakYaz()
         Me.Cursor = Cursors.WaitCursor
-        ' A file still held open by a viewer can't be deleted; the next number is tried then.
-        Dim i As Integer = 0
-        Dim DosyaAdi As String = Application.StartupPath & "\kurul-tutanagi" & i & ".pdf"
-        Do While File.Exists(DosyaAdi)
-            Try
-                File.Delete(DosyaAdi)
-            Catch ex As Exception
-                i += 1
-                DosyaAdi = Application.StartupPath & "\kurul-tutanagi" & i & ".pdf"
-            End Try
-        Loop
+        Dim DosyaAdi As String = YeniBelgeYolu("kurul-tutanagi")
 
         Dim doc As New Document(PageSize.A4, 50, 50, 50, 50)
         PdfWriter.GetInstance(doc, New FileStream(DosyaAdi, FileMode.Create))

@@ -25,6 +25,43 @@ Module dsp_Modül
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Process.Start of a document written before, only so that its viewer can be closed (Kill)
+    ''' before the file is written again. Off Windows no viewer holds the file, so nothing is opened
+    ''' and no process comes back.
+    ''' </summary>
+    Public Function AçıkBelge(ByVal yol As String) As Process
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Return Process.Start(yol)
+        Return Nothing
+    End Function
+
+    ' A Command on conn whose ? marks take these values as text, in the order given.
+    Public Function SorguKomutu(ByVal xSorgu As String, ByVal ParamArray xDegerler() As String) As ADODB.Command
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = conn
+        cmd.CommandText = xSorgu
+        For Each xDeger As String In xDegerler
+            Dim xMetin As String = xDeger & ""
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, xMetin.Length), xMetin))
+        Next
+        Return cmd
+    End Function
+
+    ' The first free document name beside the program, <ad>0.pdf, <ad>1.pdf, …: an old file is
+    ' deleted, and one that a viewer still holds moves on to the next number.
+    Public Function YeniBelgeYolu(ByVal ad As String) As String
+        Dim Sayac As Integer = 0
+        Do
+            Dim DosyaYolu As String = Application.StartupPath & "\" & ad & Sayac & ".pdf"
+            Try
+                If File.Exists(DosyaYolu) Then File.Delete(DosyaYolu)
+                Return DosyaYolu
+            Catch ex As Exception
+                Sayac += 1
+            End Try
+        Loop
+    End Function
+
     Public Sub RealHata(ByRef HataNo As Double, ByRef HataAdi As String)
         MsgBox("HATA OLUŞTU: " & vbNewLine & "Hata kodu: " & HataNo & vbNewLine & "Hata Adı: " & HataAdi, MsgBoxStyle.MsgBoxHelp, "HATA UYARISI")
         ' The message is shown first. Only for 3705 is the global rs dropped afterwards, so the

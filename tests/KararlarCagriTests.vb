@@ -3,7 +3,6 @@ Public Class KararlarCagriTests
     <SetUp>
     Public Sub Hazırla()
         YeniVeritabanı()
-        DemoBoolean = True
         conn.Execute("INSERT INTO olaylar (ögretimyılı, olaykodu, olayadı) VALUES ('2026-2027', 'OLAY001', 'KAVGA')")
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'ALİ YILMAZ', '9-A', '12')")
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, kararno, karartarihi, verilenceza) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'AYŞE KAYA', '10-B', '34', '7', '05.10.2026', 'KINAMA')")
@@ -25,7 +24,16 @@ Public Class KararlarCagriTests
 
     <Test>
     Public Sub İkiPusulaİşaretliÖğrencilerİçinYazılır()
+        DemoBoolean = False
+        Dim demo As New Frm06CagriPusulasi
+        demo.Show()
+        demo.BtnYazdir.PerformClick()
+        Assert.Contains("[Frm17Hakkinda]", Runner.Messages)
+        demo.Close()
+        DemoBoolean = True
+        Dim dosya As String = Path.Combine(Application.StartupPath, "cagri-pusulasi0.pdf")
         For Each kurul As Boolean In {False, True}
+            File.Delete(dosya)
             Dim frm As New Frm06CagriPusulasi
             frm.Show()
             frm.BtnYazdir.PerformClick()
@@ -37,13 +45,14 @@ Public Class KararlarCagriTests
             frm.TxtSaat.Value = New Date(2026, 10, 5, 14, 30, 0)
             frm.TxtYer.Text = "Toplantı Salonu"
             frm.BtnYazdir.PerformClick()
-            Dim metin As String = PdfMetni(Path.Combine(Application.StartupPath, "cagri-pusulasi0.pdf"))
+            Dim metin As String = PdfMetni(dosya)
             Assert.That(metin, Does.Contain("ALİ YILMAZ").And.Contain("AYŞE KAYA").And.Contain(New Date(2026, 10, 5).ToShortDateString).And.Contain("14:30"))
             Assert.AreEqual(2, metin.Count(Function(c) c = ChrW(12)))
             Assert.AreEqual(kurul, metin.Contains("Toplantı Salonu"))
-            Assert.AreEqual(kurul, metin.Contains("Başkan Hanım"))
+            Assert.IsTrue(metin.Contains(If(kurul, "Başkan Hanım", "Müdür Bey")))
             frm.Close()
         Next
+        DemoBoolean = False
     End Sub
 
     Private Function PdfMetni(dosya As String) As String

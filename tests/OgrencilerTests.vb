@@ -48,13 +48,13 @@ Public Class OgrencilerTests
         Dim frm = Öğrenciler()
         frm.BtnYeni.PerformClick()
         frm.TxtSınıf.Text = "9-A" : frm.TxtOkulno.Text = "12" : frm.TxtAdSoyad.Text = "ALİ YILMAZ" : frm.TxtTCNO.Text = "11111111110"
-        frm.TxtDogumTarihi.Text = "01.02.2010" : frm.TxtBabaAdi.Text = "VELİ" : frm.TxtAnneAdi.Text = "AYŞE" : frm.CBoxCinsiyet.Text = "Erkek"
+        frm.TxtDogumTarihi.Text = "01.02.2010" : frm.TxtBabaAdi.Text = "VELİ" : frm.TxtAnneAdi.Text = "AYŞE" : frm.CBoxCinsiyet.Text = "ERKEK"
         frm.BtnKaydet.PerformClick()
         frm.TxtSınıf.Text = "9-B" : frm.TxtAnneAdi.Text = "FATMA"
         frm.BtnKaydet.PerformClick()
         Assert.AreEqual({"Yeni kayıt eklendi.", "Kayıt güncellendi."}, Runner.Messages)
         Assert.AreEqual(1, frm.GridÖgrenci.Rows.Count)
-        Assert.AreEqual({"Deneme Lisesi", "9-B", "12", "ALİ YILMAZ", "11111111110", "01.02.2010", "VELİ", "FATMA", "Erkek"},
+        Assert.AreEqual({"Deneme Lisesi", "9-B", "12", "ALİ YILMAZ", "11111111110", "01.02.2010", "VELİ", "FATMA", "ERKEK"},
                         Enumerable.Range(2, 9).Select(Function(i) frm.GridÖgrenci.Rows(0).Cells(i).Value).ToArray())
         Assert.AreEqual("9-B FATMA 2026-2027", Değer("select sınıf, anneadı, ögretimyılı from Ögrenciler"))
     End Sub
@@ -73,7 +73,8 @@ Public Class OgrencilerTests
         Dim frm = Öğrenciler()
         Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
         Kaydet(frm, "9-A", "13", "AYŞE KAYA")
-        frm.GridÖgrenci.Rows(1).Cells(1).Value = True
+        frm.CBoxTümü.Checked = True
+        frm.GridÖgrenci.Rows(0).Cells(1).Value = False
         Runner.Answer = DialogResult.Yes
         frm.BtnSil.PerformClick()
         Assert.AreEqual("Seçili öğrenciler silindi.", Runner.Messages.Last)
@@ -86,13 +87,13 @@ Public Class OgrencilerTests
         Dim frm = Öğrenciler()
         Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
         Kaydet(frm, "9-B", "13", "AYŞE KAYA")
-        Kaydet(frm, "10-A", "120", "ALİ KAYA")
+        Kaydet(frm, "10-A", "120", "AYDIN KAYA")
         Dim görünen = Function() String.Join(",", frm.GridÖgrenci.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells(5).Value))
-        frm.TxtAramaAdSoyad.Text = "ali"
-        Assert.AreEqual("ALİ YILMAZ,ALİ KAYA", görünen())
+        frm.TxtAramaAdSoyad.Text = "ay"
+        Assert.AreEqual("AYŞE KAYA,AYDIN KAYA", görünen())
         frm.TxtAramaNo.Text = "12"
         frm.TxtAramaSınıf.Text = "10"
-        Assert.AreEqual("ALİ KAYA", görünen())
+        Assert.AreEqual("AYDIN KAYA", görünen())
     End Sub
 
     <Test>
@@ -131,7 +132,8 @@ Public Class OgrencilerTests
         Dim yol As String = Değer("select resimyolu from Ögrenciler where okulno='12'")
         Assert.IsTrue(File.Exists(yol), yol)
         Assert.IsNotNull(resim.GrdÖgrenci.Rows(0).Cells(6).Value)
-        resim.GrdÖgrenci.Rows(1).Cells(1).Value = True
+        resim.CBtümünüSec.Checked = True
+        resim.GrdÖgrenci.Rows(0).Cells(1).Value = False
         Runner.Answer = DialogResult.Yes
         resim.BtnSil.PerformClick()
         Assert.AreEqual("", Değer("select resimyolu from Ögrenciler where okulno='13'"))
@@ -152,7 +154,7 @@ Public Class OgrencilerTests
         Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
         frm.TxtFotoYolu.Text = dosya
         frm.BtnKaydet.PerformClick()
-        frm.GridÖgrenci.Rows(0).Cells(1).Value = True
+        frm.CBoxTümü.Checked = True
         Runner.Answer = DialogResult.Yes
         frm.BtnResimleriSil.PerformClick()
         Assert.AreEqual("Seçili öğrencilerin resimleri silindi.", Runner.Messages.Last)
@@ -186,18 +188,19 @@ Public Class OgrencilerTests
 
     <Test>
     Public Sub DahaÖnceAldığıCezaKaydedilirVeListelenir()
+        conn.Execute("INSERT INTO cezamaddeleri (madde, ceza, açıklama, okultürü) VALUES ('8.b', 'KINAMA', 'Kopya çekmek', 'LİSE')")
         Dim frm = Öğrenciler()
         Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
         Runner.OnDialog = Sub(f)
                               Dim ceza = DirectCast(f, Frm02CezaGirisi)
                               ceza.CboxÖgretimYılı.Text = "2025-2026"
                               ceza.CBoxCeza.Text = "KINAMA"
-                              ceza.CBoxMadde.SelectedIndex = 0
+                              ceza.CBoxMadde.Text = "8.b"
                               ceza.BtnKaydet.PerformClick()
                           End Sub
         frm.BtnCezaGirisi.PerformClick()
         Assert.AreEqual("KINAMA 2025-2026 ALİ YILMAZ", Değer("select verilenceza, ögretimyılı, adsoyad from OlayÖgrenciler where okulno='12'"))
         Assert.AreEqual(1, frm.GridCezalar.Rows.Count)
-        Assert.That(frm.GridCezalar.Rows(0).Cells(1).Value, Does.StartWith("KINAMA - Madde: "))
+        Assert.AreEqual("KINAMA - Madde: 8.b (Kopya çekmek)", frm.GridCezalar.Rows(0).Cells(1).Value)
     End Sub
 End Class

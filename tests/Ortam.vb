@@ -1,8 +1,12 @@
-' Shared by the tests: a fresh dsp.mdb beside the program, opened by the program's own start calls.
+' Shared by the tests: a fresh dsp.mdb beside the program (and no documents left from an earlier
+' test), opened by the program's own start calls.
 Public Module Ortam
     Public Sub YeniVeritabanı(Optional okulTürü As String = "LİSE", Optional öğretimYılı As String = "2026-2027")
         If conn IsNot Nothing Then BaglantıKapat()
         File.Delete(Path.Combine(Application.StartupPath, "dsp.mdb"))
+        For Each belge As String In Directory.GetFiles(Application.StartupPath, "*.pdf")
+            File.Delete(belge)
+        Next
         DatabaseTableCopy.TabloyuIkiSutundanBiriDoluKopyala(Path.Combine(Application.StartupPath, "dsp.mdb"), "", "Ögrenciler", "OlayÖgrenciler", "yaziliuyari", "olaykodu")
         Baglan()
         TablolarınKontrolü()

@@ -60,7 +60,6 @@ Public Class TutanakTests
         Assert.IsTrue(frm.GBoxOrta.Enabled And frm.GBoxEkSüre.Enabled)
         Assert.AreEqual("", Yazdır(frm.BtnifadeTutanagi))
         Assert.AreEqual("", Yazdır(frm.BtnSavunmaTutanagi))
-        Console.WriteLine("DBG " & String.Join("/", Runner.Messages) & " " & frm.BtnifadeTutanagi.CanSelect & frm.GridÖgrenci.Rows(2).Cells(1).Value)
         Assert.AreEqual({"Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", "Öğrenciye çift tıklatarak Savunma metnini girip kaydeniz."}, Runner.Messages)
         Tıkla(2, 1)
         Assert.IsFalse(frm.GBoxOrta.Enabled)
@@ -101,22 +100,30 @@ Public Class TutanakTests
     <Test>
     Public Sub İfadeVeSavunmaMetniKaydedilirVeGösterilir()
         Dim görülen As New List(Of String)
+        ' The editor is worked after the runner's timer tick returns, so its copy message is answered.
         Runner.OnDialog = Sub(f)
-                              Dim kutu As TextBox = If(TypeOf f Is Frm05ifadeMetni, CType(f, Frm05ifadeMetni).TXTifadeMetni, CType(f, Frm05SavunmaMetni).TXTSavunmaMetni)
-                              görülen.Add(kutu.Text)
-                              If kutu.Text <> "" Then f.Close() : Return
-                              kutu.Text = f.Text & " sorusu"
-                              CType(f.Controls.Find("BtnKopyala", True)(0), Button).PerformClick()
-                              kutu.Text = ""
-                              CType(f.Controls.Find("BtnYapistir", True)(0), Button).PerformClick()
-                              CType(f.Controls.Find(If(TypeOf f Is Frm05ifadeMetni, "BtnİfadeKaydet", "BtnSavunmaKaydet"), True)(0), Button).PerformClick()
+                              If f.Tag IsNot Nothing Then Return
+                              f.Tag = True
+                              f.BeginInvoke(Sub() MetinYaz(f, görülen))
                           End Sub
         For Each sütun As Integer In {8, 9, 8, 9}
             ÇiftTıkla(2, sütun)
         Next
-        Assert.AreEqual({"", "", "İFADE METNİ sorusu", frm.GridÖgrenci.Rows(2).Cells(9).Value}, görülen)
-        Assert.AreEqual("İFADE METNİ sorusu", frm.GridÖgrenci.Rows(2).Cells(8).Value)
-        Assert.AreEqual(2, Runner.Messages.Where(Function(m) m.Contains("kopyalandı")).Count())
+        Assert.AreEqual({"", "", "İFADE METNİ sorusu", "SAVUNMA METNİ sorusu"}, görülen)
+        Assert.AreEqual({"İfade metni kopyalandı.", "Savunma metni kopyalandı."}, Runner.Messages)
+        Assert.AreEqual({"İFADE METNİ sorusu", "SAVUNMA METNİ sorusu"}, {frm.GridÖgrenci.Rows(2).Cells(8).Value, frm.GridÖgrenci.Rows(2).Cells(9).Value})
+    End Sub
+
+    ' Shows what the editor holds; an empty one gets a text written, copied, pasted back and saved.
+    Private Sub MetinYaz(f As Form, görülen As List(Of String))
+        Dim kutu As TextBox = CType(f.Controls.Find(If(TypeOf f Is Frm05ifadeMetni, "TXTifadeMetni", "TXTSavunmaMetni"), True)(0), TextBox)
+        görülen.Add(kutu.Text)
+        If kutu.Text <> "" Then f.Close() : Return
+        kutu.Text = f.Text & " sorusu"
+        CType(f.Controls.Find("BtnKopyala", True)(0), Button).PerformClick()
+        kutu.Text = ""
+        CType(f.Controls.Find("BtnYapistir", True)(0), Button).PerformClick()
+        CType(f.Controls.Find(If(TypeOf f Is Frm05ifadeMetni, "BtnİfadeKaydet", "BtnSavunmaKaydet"), True)(0), Button).PerformClick()
     End Sub
 
     Private Sub Tıkla(satır As Integer, sütun As Integer)

@@ -17,7 +17,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Enum ChartImageFormat
         Jpeg
         Png
-        Bmp
     End Enum
     Public Enum ChartColorPalette
         None
@@ -46,8 +45,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Enum Docking
         Top
         Right
-        Bottom
-        Left
     End Enum
     Public Enum LegendSeparatorStyle
         None
@@ -55,12 +52,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
     Public Enum LightStyle
         None
-        Simplistic
         Realistic
     End Enum
     Public Enum BreakLineStyle
         None
-        Ragged
     End Enum
     Public Enum MarkerStyle
         None
@@ -229,7 +224,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 End Using
                 Dim biçim As ImageFormat = ImageFormat.Jpeg
                 If format = ChartImageFormat.Png Then biçim = ImageFormat.Png
-                If format = ChartImageFormat.Bmp Then biçim = ImageFormat.Bmp
                 resim.Save(imageStream, biçim)
             End Using
         End Sub
