@@ -817,7 +817,8 @@ AtlaSonra:
             p.X += .Location.X
             p.Y += .Location.Y + 2
             size.Height = .Columns(öndex).HeaderCell.Size.Height - 4
-            size.Width = .Columns(öndex).HeaderCell.Size.Width
+            ' The column's own width: under Mono HeaderCell.Size is 100 wide whatever the column.
+            size.Width = .Columns(öndex).Width
             CBoxTümü.Location = p
             CBoxTümü.Size = size
         End With

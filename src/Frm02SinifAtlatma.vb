@@ -49,7 +49,8 @@ Public Class Frm02SinifAtlatma
             oRectangle.X += .Location.X
             oRectangle.Y += .Location.Y + xEk
             oSize.Height = .Columns(iCLMNindex).HeaderCell.Size.Height - (2 * xEk)
-            oSize.Width = .Columns(iCLMNindex).HeaderCell.Size.Width
+            ' The column's own width: under Mono HeaderCell.Size is 100 wide whatever the column.
+            oSize.Width = .Columns(iCLMNindex).Width
 
             Me.CBoxTümü.Location = oRectangle
             Me.CBoxTümü.Size = oSize

@@ -57,7 +57,8 @@ Public Class Frm02Ögrenciler
             rec.X += .Location.X
             rec.Y += .Location.Y + 2
             siz.Height = .Columns(i).HeaderCell.Size.Height - 4
-            siz.Width = .Columns(i).HeaderCell.Size.Width
+            ' The column's own width: under Mono HeaderCell.Size is 100 wide whatever the column.
+            siz.Width = .Columns(i).Width
             CBoxTümü.Location = rec
             CBoxTümü.Size = siz
 
@@ -67,7 +68,7 @@ Public Class Frm02Ögrenciler
             rec.X += .Location.X
             rec.Y += .Location.Y + 2
             siz.Height = .Columns(i).HeaderCell.Size.Height - 4
-            siz.Width = .Columns(i).HeaderCell.Size.Width
+            siz.Width = .Columns(i).Width
             TxtAramaSınıf.Location = rec
             TxtAramaSınıf.Size = siz
 
@@ -77,7 +78,7 @@ Public Class Frm02Ögrenciler
             rec.X += .Location.X
             rec.Y += .Location.Y + 2
             siz.Height = .Columns(i).HeaderCell.Size.Height - 4
-            siz.Width = .Columns(i).HeaderCell.Size.Width
+            siz.Width = .Columns(i).Width
             TxtAramaNo.Location = rec
             TxtAramaNo.Size = siz
 
@@ -87,7 +88,7 @@ Public Class Frm02Ögrenciler
             rec.X += .Location.X
             rec.Y += .Location.Y + 2
             siz.Height = .Columns(i).HeaderCell.Size.Height - 4
-            siz.Width = .Columns(i).HeaderCell.Size.Width
+            siz.Width = .Columns(i).Width
             TxtAramaAdSoyad.Location = rec
             TxtAramaAdSoyad.Size = siz
         End With

@@ -89,7 +89,8 @@ Public Class Frm02ÖgrenciResimEkle
             pos.X += .Location.X
             pos.Y += .Location.Y + 2
             siz.Height = .Columns(1).HeaderCell.Size.Height - 4
-            siz.Width = .Columns(1).HeaderCell.Size.Width
+            ' The column's own width: under Mono HeaderCell.Size is 100 wide whatever the column.
+            siz.Width = .Columns(1).Width
             Me.CBtümünüSec.Location = pos
             Me.CBtümünüSec.Size = siz
         End With

@@ -49,7 +49,8 @@ Public Class Frm04OgrenciAl
             Txt.Y = Txt.Y + GridÖgrenci.Location.Y + 2
 
             Ölçü.Height = .Columns(xYer).HeaderCell.Size.Height - 4
-            Ölçü.Width = .Columns(xYer).HeaderCell.Size.Width
+            ' The column's own width: under Mono HeaderCell.Size is 100 wide whatever the column.
+            Ölçü.Width = .Columns(xYer).Width
 
             TxtAdSoyad.Location = Txt
             TxtAdSoyad.Size = Ölçü
@@ -61,7 +62,7 @@ Public Class Frm04OgrenciAl
             Txt.Y = Txt.Y + GridÖgrenci.Location.Y + 2
 
             Ölçü.Height = .Columns(xYer).HeaderCell.Size.Height - 4
-            Ölçü.Width = .Columns(xYer).HeaderCell.Size.Width
+            Ölçü.Width = .Columns(xYer).Width
 
             TxtSınıf.Location = Txt
             TxtSınıf.Size = Ölçü
@@ -73,7 +74,7 @@ Public Class Frm04OgrenciAl
             Txt.Y = Txt.Y + GridÖgrenci.Location.Y + 2
 
             Ölçü.Height = .Columns(xYer).HeaderCell.Size.Height - 4
-            Ölçü.Width = .Columns(xYer).HeaderCell.Size.Width
+            Ölçü.Width = .Columns(xYer).Width
 
             TxtOkulNo.Location = Txt
             TxtOkulNo.Size = Ölçü

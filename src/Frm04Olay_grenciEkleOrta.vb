@@ -166,8 +166,15 @@ Public Class Frm04OlayÖgrenciEkleOrta
                     End If
                     cmbColumn1.Value = strTarget
                 End If
-                ' Mono's Cells(i) = cell inserts instead of replacing; the old cell, pushed to i + 1, goes.
-                If e.RowIndex >= 0 AndAlso .Rows(e.RowIndex).Cells.Count > .ColumnCount Then .Rows(e.RowIndex).Cells.RemoveAt(e.ColumnIndex + 1)
+                If e.RowIndex >= 0 AndAlso .Rows(e.RowIndex).Cells.Count > .ColumnCount Then
+                    ' Mono's Cells(i) = cell inserts instead of replacing. The old cell, pushed to i + 1,
+                    ' is taken out from index i, where Mono's mouse tracking still looks for it.
+                    Dim yeni As DataGridViewCell = .Rows(e.RowIndex).Cells(e.ColumnIndex)
+                    .Rows(e.RowIndex).Cells.RemoveAt(e.ColumnIndex)
+                    .Rows(e.RowIndex).Cells.Insert(e.ColumnIndex + 1, yeni)
+                    .Rows(e.RowIndex).Cells.RemoveAt(e.ColumnIndex)
+                    .CurrentCell = yeni
+                End If
             End If
         End With
 

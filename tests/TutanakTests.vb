@@ -66,7 +66,7 @@ Public Class TutanakTests
     End Sub
 
     ' In demo mode the about window opens instead of each document; the other school's letter is
-    ' written and stamped (img.jpg beside the program) or, without img.jpg, refused and deleted.
+    ' written, stamped with img.jpg into DİSİPLİNdemorapor.pdf, and the plain one deleted.
     <Test>
     Public Sub DemoModundaHakkındaAçılır()
         DemoBoolean = False
@@ -76,8 +76,8 @@ Public Class TutanakTests
             Assert.AreEqual("", Yazdır(b))
         Next
         Assert.AreEqual(Enumerable.Repeat("[Frm17Hakkinda]", düğmeler.Length), Runner.Messages)
-        Yazdır(frm.BtnPansiyonDigerOkul)
-        Assert.IsFalse(File.Exists(Path.Combine(Application.StartupPath, "diger-okul-bilgi-talebi0.pdf")))
+        Assert.That(Yazdır(frm.BtnPansiyonDigerOkul), Does.Contain("ALİ YILMAZ"))
+        Assert.IsTrue(File.Exists(Path.Combine(Application.StartupPath, "DİSİPLİNdemorapor.pdf")))
     End Sub
 
     ' Frm07Yazdir: a substitute chosen goes on the document; İPTAL writes nothing.
