@@ -280,8 +280,8 @@ b1:
     End Sub
 
     ''' <summary>
-    ''' Renumbers events in the current grid order, sorted by code, giving the first grid row
-    ''' (index 0) the code OLAY001. Every olaylar row with the same name, in any year, is moved to the current
+    ''' Renumbers events in the current grid order, sorted by code, giving the first grid row the
+    ''' code OLAY001. Every olaylar row with the same name, in any year, is moved to the current
     ''' ÖgretimYılı and gets the new code. ÖgrenciOlayDüzenle then updates student rows by name and
     ''' current year, using OlayAdı and SSOlayKodu, so both must be set before it is called.
     ''' </summary>

@@ -38,6 +38,15 @@ Public Class OlayTests
                End Sub
     End Function
 
+    ' A click on a cell of the details grid, as the grid raises it; the rows with fixed choices
+    ' turn into a combo box cell, which must be the grid's current cell with the row's two cells.
+    Private Function SeçimKutusu(grid As DataGridView, satır As Integer) As DataGridViewComboBoxCell
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, satır)})
+        Assert.AreEqual(2, grid.Rows(satır).Cells.Count)
+        Assert.AreSame(grid.Rows(satır).Cells(1), grid.CurrentCell)
+        Return DirectCast(grid.CurrentCell, DataGridViewComboBoxCell)
+    End Function
+
     <Test>
     Public Sub OlayYeniKodlaKaydedilirVeDeğiştirilir()
         Dim frm As New Frm03OlayGirisi
@@ -120,7 +129,9 @@ Public Class OlayTests
         Runner.OnDialog = ÖğrenciSeç("ALİ")
         frm.BtnÖgrAl.PerformClick()
         Assert.AreEqual({"SUÇLANAN ÖĞRENCİ", "11111111110", "12", "9-A"}, Enumerable.Range(0, 4).Select(Function(i) frm.GridÖgrenciBilgileri.Rows(i).Cells(1).Value).ToArray())
-        frm.GridÖgrenciBilgileri.Rows(12).Cells(1).Value = "İYİ"
+        Dim sağlık = SeçimKutusu(frm.GridÖgrenciBilgileri, 12)
+        Assert.AreEqual({"İYİ", "KÖTÜ"}, sağlık.Items)
+        sağlık.Value = "İYİ"
         frm.BtnKaydet.PerformClick()
         frm.GridÖgrenciBilgileri.Rows(0).Cells(1).Value = "TANIK"
         Runner.Answer = DialogResult.Yes
@@ -146,7 +157,9 @@ Public Class OlayTests
         Runner.OnDialog = ÖğrenciSeç("ALİ")
         frm.BtnÖgrAl.PerformClick()
         Assert.AreEqual({"SUÇLANAN ÖĞRENCİ", "ALİ YILMAZ", "ERKEK", "Deneme Lisesi", "12", "5-A"}, Enumerable.Range(0, 6).Select(Function(i) frm.GridÖgrenciBilgileri.Rows(i).Cells(1).Value).ToArray())
-        frm.GridÖgrenciBilgileri.Rows(12).Cells(1).Value = "LİSE"
+        Dim eğitim = SeçimKutusu(frm.GridÖgrenciBilgileri, 12)
+        Assert.Contains("LİSE", eğitim.Items)
+        eğitim.Value = "LİSE"
         frm.BtnKaydet.PerformClick()
         frm.GridÖgrenciBilgileri.Rows(0).Cells(1).Value = "TANIK"
         Runner.Answer = DialogResult.Yes
