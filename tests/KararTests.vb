@@ -68,11 +68,4 @@ Public Class KararTests
     Private Function Denetim(frm As Form, ad As String) As Object
         Return frm.Controls.Find(ad, True)(0)
     End Function
-
-    Private Function PdfMetni(dosya As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & Path.Combine(Application.StartupPath, dosya) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
-    End Function
 End Class

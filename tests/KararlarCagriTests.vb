@@ -54,11 +54,4 @@ Public Class KararlarCagriTests
         Next
         DemoBoolean = False
     End Sub
-
-    Private Function PdfMetni(dosya As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
-    End Function
 End Class

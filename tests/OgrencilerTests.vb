@@ -23,13 +23,6 @@ Public Class OgrencilerTests
         frm.BtnKaydet.PerformClick()
     End Sub
 
-    Private Function Değer(sql As String) As String
-        Dim r As New ADODB.Recordset
-        r.Open(sql, conn, 2, 3)
-        Değer = If(r.EOF, "(yok)", String.Join(" ", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
-        r.Close()
-    End Function
-
     Private Function Foto(ad As String) As String
         Foto = Path.Combine(Fotolar, ad & ".jpg")
         Using b As New Drawing.Bitmap(60, 80) : b.Save(Foto, Drawing.Imaging.ImageFormat.Jpeg) : End Using

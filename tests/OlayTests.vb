@@ -14,20 +14,6 @@ Public Class OlayTests
         conn.Execute("INSERT INTO Ögrenciler (okul, sınıf, okulno, adsoyad, tcno, ögretimyılı, cinsiyet) VALUES ('Deneme Lisesi', '" & sınıf & "', '" & no & "', '" & ad & "', '11111111110', '2026-2027', 'ERKEK')")
     End Sub
 
-    Private Function Değer(sql As String) As String
-        Dim r As New ADODB.Recordset
-        r.Open(sql, conn, 2, 3)
-        Değer = If(r.EOF, "(yok)", String.Join(" ", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
-        r.Close()
-    End Function
-
-    Private Function PdfMetni(dosya As String) As String
-        Assert.IsTrue(File.Exists(dosya), dosya)
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        PdfMetni = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-    End Function
-
     ' ÖĞRENCİ ARA: the student of that name is chosen in Frm04OgrenciAl.
     Private Function ÖğrenciSeç(ad As String) As Action(Of Form)
         Return Sub(f)

@@ -16,4 +16,27 @@ Public Module Ortam
         KurumBilgiAl()
         OkulAdiGüncelle()
     End Sub
+
+    ' The text of a PDF (a path, or a name beside the program), read back with pdftotext.
+    Public Function PdfMetni(dosya As String) As String
+        Dim yol As String = Path.Combine(Application.StartupPath, dosya)
+        Assert.IsTrue(File.Exists(yol), yol)
+        Return Çalıştır("pdftotext", """" & yol & """ -")
+    End Function
+
+    ' What a program prints.
+    Public Function Çalıştır(program As String, argümanlar As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo(program, argümanlar) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim metin As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return metin
+    End Function
+
+    ' The first row a query gives, its values joined by spaces; "(yok)" when there is none.
+    Public Function Değer(sql As String) As String
+        Dim r As New ADODB.Recordset
+        r.Open(sql, conn, 2, 3)
+        Değer = If(r.EOF, "(yok)", String.Join(" ", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
+        r.Close()
+    End Function
 End Module

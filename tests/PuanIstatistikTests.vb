@@ -85,18 +85,7 @@ Public Class PuanIstatistikTests
         Assert.That(PdfMetni("sınıfcezaalanögrencilistesi1.pdf"), Does.Contain("VERİLEN CEZAYA GÖRE ÖĞRENCİ LİSTESİ").And.Contain("AYŞE KAYA").And.Contain("164.a - Kurallara uymamak"))
     End Sub
 
-    Private Function PdfMetni(dosya As String) As String
-        Return Çalıştır("pdftotext", """" & Path.Combine(Application.StartupPath, dosya) & """ -")
-    End Function
-
     Private Function PdfResimSayısı(dosya As String) As Integer
         Return Çalıştır("pdfimages", "-list """ & Path.Combine(Application.StartupPath, dosya) & """").Trim().Split(ChrW(10)).Length - 2
-    End Function
-
-    Private Function Çalıştır(program As String, argümanlar As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo(program, argümanlar) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
     End Function
 End Class

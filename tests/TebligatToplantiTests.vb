@@ -83,11 +83,4 @@ Public Class TebligatToplantiTests
         demo.BtnYazdir.PerformClick()
         Assert.AreEqual({"[Frm17Hakkinda]"}, Runner.Messages.ToArray())
     End Sub
-
-    Private Function PdfMetni(dosya As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
-    End Function
 End Class

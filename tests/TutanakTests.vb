@@ -142,10 +142,6 @@ Public Class TutanakTests
         Next
         düğme.PerformClick()
         Dim pdf As String = Directory.GetFiles(Application.StartupPath, "*.pdf").SingleOrDefault()
-        If pdf Is Nothing Then Return ""
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
+        Return If(pdf Is Nothing, "", PdfMetni(pdf))
     End Function
 End Class

@@ -80,11 +80,4 @@ Public Class YaziliUyariTests
         frm.BtnListeYaz.PerformClick()
         Assert.That(PdfMetni("yaziliuyariliste0.pdf"), Does.Contain("YAZILI UYARI ALAN ÖĞRENCİLER LİSTESİ").And.Contain("AYŞE KAYA").And.Contain("KARAR VERİLMEMİŞ"))
     End Sub
-
-    Private Function PdfMetni(dosya As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & Path.Combine(Application.StartupPath, dosya) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
-    End Function
 End Class

@@ -111,11 +111,4 @@ Public Class YonetmelikDiziTests
         r.Close()
         Return String.Join(vbLf, sonuç)
     End Function
-
-    Private Function PdfMetni(dosya As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim metin As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return metin
-    End Function
 End Class
