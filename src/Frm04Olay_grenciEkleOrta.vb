@@ -180,7 +180,7 @@ Public Class Frm04OlayÖgrenciEkleOrta
 
         Exit Sub
 L0:
-        dsp_Modül.RealHata(Err.Description, Err.Number)
+        dsp_Modül.RealHata(Err.Number, Err.Description)
     End Sub
 
     ''' <summary>
