@@ -701,9 +701,8 @@ Public Class Frm04OlayögrenciEkle
             rs.Fields("okul").Value = Okul      'Okul : Ögrenciler tablosundan geliyor
             rs.Fields("ögretimyılı").Value = ÖgretimYılı
             rs.Fields("olaykodu").Value = TXTolaykodu.Text & ""
-            ' olayadı receives the whole combo text, code included ("ABC1234-Kavga"), not the
-            ' xOlayAdı argument. Likewise, olaykodu comes from TXTolaykodu rather than xOlayKodu.
-            rs.Fields("olayadı").Value = ComboOlaylar.Text & ""
+            ' olaykodu comes from TXTolaykodu rather than xOlayKodu.
+            rs.Fields("olayadı").Value = xOlayAdı
             rs.Fields("adsoyad").Value = xAdSoyad
             rs.Fields("durumu").Value = GridÖgrenciBilgileri.Rows(0).Cells(1).Value & ""
             rs.Fields("tcno").Value = GridÖgrenciBilgileri.Rows(1).Cells(1).Value & ""
@@ -717,7 +716,7 @@ Public Class Frm04OlayögrenciEkle
             If MsgBox("Bu olayda " & xOkulNo & " - " & xAdSoyad & " adlı bir öğrenci kayıtlı. DEĞİŞTİRİLSİN Mİ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "UYARI") = MsgBoxResult.Yes Then
                 rs.Fields("okul").Value = Okul
                 rs.Fields("olaykodu").Value = TXTolaykodu.Text & ""
-                rs.Fields("olayadı").Value = ComboOlaylar.Text & ""
+                rs.Fields("olayadı").Value = xOlayAdı
                 rs.Fields("adsoyad").Value = xAdSoyad
                 rs.Fields("durumu").Value = GridÖgrenciBilgileri.Rows(0).Cells(1).Value & ""
                 rs.Fields("tcno").Value = GridÖgrenciBilgileri.Rows(1).Cells(1).Value & ""

@@ -643,8 +643,7 @@ L0:
             rs.AddNew()
             rs.Fields("ögretimyılı").Value = ÖgretimYılı
             rs.Fields("olaykodu").Value = TXTolaykodu.Text & ""
-            ' olayadı receives the whole combo text, code and name together.
-            rs.Fields("olayadı").Value = ComboOlaylar.Text & ""
+            rs.Fields("olayadı").Value = xOlayAdı
             rs.Fields("durumu").Value = GridÖgrenciBilgileri.Rows(0).Cells(1).Value & ""
             rs.Fields("adsoyad").Value = GridÖgrenciBilgileri.Rows(1).Cells(1).Value & ""
             rs.Fields("cinsiyet").Value = GridÖgrenciBilgileri.Rows(2).Cells(1).Value & ""
@@ -658,7 +657,7 @@ L0:
         Else
             If MsgBox("Bu olayda " & xOkulNo & " - " & xAdSoyad & " adlı bir öğrenci kayıtlı. DEĞİŞTİRİLSİN Mİ?", vbQuestion + vbYesNo, "UYARI") = vbYes Then
                 rs.Fields("olaykodu").Value = TXTolaykodu.Text & ""
-                rs.Fields("olayadı").Value = ComboOlaylar.Text & ""
+                rs.Fields("olayadı").Value = xOlayAdı
                 rs.Fields("durumu").Value = GridÖgrenciBilgileri.Rows(0).Cells(1).Value & ""
                 rs.Fields("adsoyad").Value = GridÖgrenciBilgileri.Rows(1).Cells(1).Value & ""
                 rs.Fields("cinsiyet").Value = GridÖgrenciBilgileri.Rows(2).Cells(1).Value & ""

@@ -75,7 +75,7 @@ silme_yeri:
                     Dim ÖgrenciSoyadı As String = .Rows(i).Cells(4).Value
                     Dim ÖgrenciSınıfı As String = .Rows(i).Cells(5).Value
 
-                    Me.ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    Me.ÖgrenciOkul = .Rows(i).Cells(2).Value
                     ' Cells 3, 4 and 5 are joined as "c3 (c4-c5)"; CellClick builds the same text
                     ' with spaces around the dash.
                     Me.ÖgrenciSınıfNo = .Rows(i).Cells(3).Value & " (" & .Rows(i).Cells(4).Value & "-" & .Rows(i).Cells(5).Value & ")"

@@ -75,7 +75,7 @@ Bastan:
         For i = 0 To GridÖgrenci.Rows.Count - 1
             If GridÖgrenci.Rows(i).Cells(1).Value = True Then
 
-                ÖgrenciOkul = GridÖgrenci.Rows(0).Cells(2).Value
+                ÖgrenciOkul = GridÖgrenci.Rows(i).Cells(2).Value
                 ÖgrenciSınıfNo = GridÖgrenci.Rows(i).Cells(3).Value & " (" & GridÖgrenci.Rows(i).Cells(4).Value & "-" & GridÖgrenci.Rows(i).Cells(5).Value & ")"
                 OlaydakiDurumu = GridÖgrenci.Rows(i).Cells(6).Value
                 VeliAdi = GridÖgrenci.Rows(i).Cells(7).Value
@@ -387,7 +387,7 @@ Bastan:
             If GridÖgrenci.Rows(i).Cells(1).Value = True Then
 
 
-                ÖgrenciOkul = GridÖgrenci.Rows(0).Cells(2).Value
+                ÖgrenciOkul = GridÖgrenci.Rows(i).Cells(2).Value
                 ÖgrenciSınıfNo = GridÖgrenci.Rows(i).Cells(3).Value & " (" & GridÖgrenci.Rows(i).Cells(4).Value & "-" & GridÖgrenci.Rows(i).Cells(5).Value & ")"
                 OlaydakiDurumu = GridÖgrenci.Rows(i).Cells(6).Value
                 VeliAdi = GridÖgrenci.Rows(i).Cells(7).Value

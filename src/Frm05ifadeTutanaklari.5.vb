@@ -72,7 +72,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 ' Only rows whose check column is ticked produce a form. If no row is ticked, the
                 ' document gets no content.
                 If .Rows(x).Cells(1).Value = True Then
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(x).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(x).Cells(3).Value & " (" & .Rows(x).Cells(4).Value & "-" & .Rows(x).Cells(5).Value & ")"
                     OlaydakiDurumu = .Rows(x).Cells(6).Value
                     VeliAdi = .Rows(x).Cells(7).Value
@@ -360,7 +360,7 @@ Partial Public Class Frm05ifadeTutanaklari
         With GridÖgrenci
             For x = 0 To .Rows.Count - 1
                 If .Rows(x).Cells(1).Value = True Then
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(x).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(x).Cells(3).Value & " (" & .Rows(x).Cells(4).Value & "-" & .Rows(x).Cells(5).Value & ")"
                     OlaydakiDurumu = .Rows(x).Cells(6).Value
                     VeliAdi = .Rows(x).Cells(7).Value

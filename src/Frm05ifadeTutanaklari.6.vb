@@ -81,7 +81,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 ' form.
                 If .Rows(ÖğrenciSırası).Cells(1).Value = True Then ' doğru olanı seçili demektir.
 
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(ÖğrenciSırası).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(ÖğrenciSırası).Cells(3).Value & " (" & .Rows(ÖğrenciSırası).Cells(4).Value & "-" & .Rows(ÖğrenciSırası).Cells(5).Value & ")"
                     OlaydakiDurumu = .Rows(ÖğrenciSırası).Cells(6).Value
                     VeliAdi = .Rows(ÖğrenciSırası).Cells(7).Value
@@ -363,7 +363,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 ' Same tick test as the parent form. Unticked rows add no page.
                 If .Rows(ÖğrenciSırası).Cells(1).Value = True Then ' doğru olanı seçili demektir.
 
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(ÖğrenciSırası).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(ÖğrenciSırası).Cells(3).Value & " (" & .Rows(ÖğrenciSırası).Cells(4).Value & "-" & .Rows(ÖğrenciSırası).Cells(5).Value & ")"
                     OlaydakiDurumu = .Rows(ÖğrenciSırası).Cells(6).Value
                     VeliAdi = .Rows(ÖğrenciSırası).Cells(7).Value

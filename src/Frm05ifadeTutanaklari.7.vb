@@ -63,7 +63,7 @@ hata0:
             For i = 0 To .Rows.Count - 1
                 ' Column 1 holds the tick box. Only ticked rows produce a page.
                 If .Rows(i).Cells(1).Value = True Then
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(i).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(i).Cells(3).Value & " (" & .Rows(i).Cells(4).Value & "-" & .Rows(i).Cells(5).Value & ")"
                     OlaydakiDurumu = .Rows(i).Cells(6).Value
                     VeliAdi = .Rows(i).Cells(7).Value

@@ -77,7 +77,7 @@ sonrakiadım:
                     Dim Soyadı As String = .Rows(i).Cells(4).Value
                     Dim NO As String = .Rows(i).Cells(5).Value
 
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(i).Cells(2).Value
                     ÖgrenciSınıfNo = GridÖgrenci.Rows(i).Cells(3).Value & " (" & GridÖgrenci.Rows(i).Cells(4).Value & "-" & GridÖgrenci.Rows(i).Cells(5).Value & ")"
 
                     OlaydakiDurumu = GridÖgrenci.Rows(i).Cells(6).Value
@@ -386,7 +386,7 @@ sonrakiadım:
                     Dim Adı As String = .Rows(i).Cells(3).Value
                     Dim Soyadı As String = .Rows(i).Cells(4).Value
                     Dim NO As String = .Rows(i).Cells(5).Value
-                    ÖgrenciOkul = .Rows(0).Cells(2).Value
+                    ÖgrenciOkul = .Rows(i).Cells(2).Value
                     ÖgrenciSınıfNo = GridÖgrenci.Rows(i).Cells(3).Value & " (" & GridÖgrenci.Rows(i).Cells(4).Value & "-" & GridÖgrenci.Rows(i).Cells(5).Value & ")"
 
                     OlaydakiDurumu = GridÖgrenci.Rows(i).Cells(6).Value

@@ -178,8 +178,8 @@ Public Class Frm09DavranisPuaniGirisi
                     iÖgrenciSınıf = .Rows(satır).Cells(6).Value
                     iÖgrenciNo = .Rows(satır).Cells(7).Value
                     Dim mesaj As String
-                    ' A row is skipped only when both KARAR NO and KARAR TARİHİ are empty.
-                    If iÖgrenciKararNo = "" And iÖgrenciKararTarihi = "" Then
+                    ' A row is skipped only when both KARAR NO (0 when empty) and KARAR TARİHİ are empty.
+                    If Val(iÖgrenciKararNo) = 0 And iÖgrenciKararTarihi = "" Then
                         mesaj = iÖgrenciAd & " adlı öğrenci için KARAR NO ve KARAR TARİHİ girilmemiş." & vbNewLine & "KAYIT EDİLMEYECEK."
                         MsgBox(mesaj, MsgBoxStyle.Critical, "UYARI)") : Continue For
                     End If

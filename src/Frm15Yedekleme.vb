@@ -29,10 +29,13 @@ Public Class Frm15Yedekleme
         YolAdı = Yedekleme.FileName
         Varmı = False
         Varmı = File.Exists(YolAdı)
-        ' File.Copy does not overwrite, so an existing target is removed only if the user agrees.
+        ' File.Copy does not overwrite, so an existing target is removed only if the user agrees;
+        ' otherwise nothing is copied.
         If Varmı = True Then
             If MsgBox("Bu isimde bir dosya zaten kayıtlı. Değiştirilsin mi?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "UYARI") = vbYes Then
                 File.Delete(YolAdı)
+            Else
+                Exit Sub
             End If
         End If
         YedekYolu = YolAdı

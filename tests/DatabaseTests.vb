@@ -115,6 +115,30 @@ Public Class DatabaseTests
         File.Delete(yedek)
     End Sub
 
+    ' Backing up onto an existing file: the file dialog's own question is answered Yes, the
+    ' program's No; the old copy stays and the program stays connected. The dialog is worked after
+    ' the runner's timer tick returns, so its question is answered.
+    <Test>
+    Public Sub Yedekleme_VarOlanDosyaDeğiştirilmezse()
+        Başlat()
+        Dim yedek As String = Path.Combine(Path.GetTempPath(), "dsp-yedek-" & Guid.NewGuid().ToString("N") & ".mdb")
+        File.WriteAllText(yedek, "eski")
+        Answer = DialogResult.Yes
+        OnDialog = Sub(f)
+                       If f.Tag IsNot Nothing Then Return
+                       f.Tag = True
+                       f.BeginInvoke(Sub()
+                                         DosyaSeç(f, yedek)
+                                         Answer = DialogResult.No
+                                     End Sub)
+                   End Sub
+        Call New Frm15Yedekleme().VeriTabanıYedekle()
+        Assert.AreEqual("Bu isimde bir dosya zaten kayıtlı. Değiştirilsin mi?", Messages.Last)
+        Assert.AreEqual("eski", File.ReadAllText(yedek))
+        Assert.AreEqual(0, Sayı("SELECT COUNT(*) FROM Ögrenciler"))
+        File.Delete(yedek)
+    End Sub
+
     ' Answers Mono's file dialog: the name typed into its box, then its Save / Open button.
     Private Shared Sub DosyaSeç(f As Form, dosya As String)
         Dim hepsi = Kontroller(f)

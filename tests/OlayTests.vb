@@ -119,11 +119,12 @@ Public Class OlayTests
         Assert.AreEqual({"İYİ", "KÖTÜ"}, sağlık.Items)
         sağlık.Value = "İYİ"
         frm.BtnKaydet.PerformClick()
+        Assert.AreEqual("KAVGA", Değer("select olayadı from OlayÖgrenciler"))
         frm.GridÖgrenciBilgileri.Rows(0).Cells(1).Value = "TANIK"
         Runner.Answer = DialogResult.Yes
         frm.BtnKaydet.PerformClick()
         Assert.AreEqual({"Kayıt tamamlandı.", "Bu olayda 12 - ALİ YILMAZ adlı bir öğrenci kayıtlı. DEĞİŞTİRİLSİN Mİ?", "Kayıt tamamlandı."}, Runner.Messages)
-        Assert.AreEqual("TANIK 9-A OLAY001-KAVGA", Değer("select durumu, sınıf, olayadı from OlayÖgrenciler where olaykodu='OLAY001'"))
+        Assert.AreEqual("TANIK 9-A KAVGA", Değer("select durumu, sınıf, olayadı from OlayÖgrenciler where olaykodu='OLAY001'"))
         Assert.AreEqual("İYİ", Değer("select saglıkdurumu from Ögrenciler"))
         Runner.OnDialog = ÖğrenciSeç("ALİ")
         frm.BtnÖgrAl.PerformClick()
@@ -151,7 +152,7 @@ Public Class OlayTests
         Runner.Answer = DialogResult.Yes
         frm.BtnKaydet.PerformClick()
         Assert.AreEqual({"Kayıt tamamlandı.", "Bu olayda 12 - ALİ YILMAZ adlı bir öğrenci kayıtlı. DEĞİŞTİRİLSİN Mİ?", "Kayıt tamamlandı."}, Runner.Messages)
-        Assert.AreEqual("TANIK 5-A OLAY001-KAVGA", Değer("select durumu, sınıf, olayadı from OlayÖgrenciler where olaykodu='OLAY001'"))
+        Assert.AreEqual("TANIK 5-A KAVGA", Değer("select durumu, sınıf, olayadı from OlayÖgrenciler where olaykodu='OLAY001'"))
         Assert.AreEqual("LİSE", Değer("select anneegitim from Ögrenciler"))
         frm.BtnÖgrenciSil.PerformClick()
         Assert.AreEqual("0", Değer("select count(*) from OlayÖgrenciler"))

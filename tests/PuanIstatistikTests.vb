@@ -29,6 +29,21 @@ Public Class PuanIstatistikTests
         Assert.IsEmpty(Runner.Messages)
     End Sub
 
+    ' A ticked student with no decision gets a warning; nothing is written, the row is left as it was.
+    <Test>
+    Public Sub İadeGirişi_KararıOlmayanKaydedilmez()
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, adsoyad, sınıf, okulno, verilenceza, davranışpuanı) VALUES ('2026-2027', 'K000002', 'CAN ÖZ', '9-B', '78', 'KINAMA', '90')")
+        Dim frm As New Frm09DavranisPuaniGirisi
+        frm.Show()
+        Assert.AreEqual("CAN ÖZ", frm.GridÖgrenciler.Rows(0).Cells(5).Value)
+        frm.GridÖgrenciler.Rows(0).Cells(1).Value = True
+        frm.SeçimKontrol()
+        frm.BtnKaydet.PerformClick()
+        Assert.AreEqual({"CAN ÖZ adlı öğrenci için KARAR NO ve KARAR TARİHİ girilmemiş." & vbNewLine & "KAYIT EDİLMEYECEK."}, Runner.Messages)
+        Assert.AreEqual({"", ""}, {frm.GridÖgrenciler.Rows(0).Cells(9).Value, frm.GridÖgrenciler.Rows(0).Cells(10).Value})
+        Assert.AreEqual("(yok)", Değer("select adsoyad from olayÖgrenciler where iadedurumu is not null and adsoyad='CAN ÖZ'"))
+    End Sub
+
     ' The list with the ticked statuses, its PDF with the person who reported the incident.
     <Test>
     Public Sub İadeÇizelgesi_ListeVePdf()

@@ -10,8 +10,8 @@ Public Class TutanakTests
         YeniVeritabanı("ORTAOKUL")
         DemoBoolean = True
         conn.Execute("INSERT INTO olaylar (ögretimyılı, olaykodu, olayadı, tarih, saat, yer, özet) VALUES ('2026-2027', 'OLAY001', 'KAVGA', '05.10.2026', '10:30', 'Bahçe', '" & Olay & "')")
-        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, ifademetni, savunmametni) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'ALİ YILMAZ', '9-A', '12', 'Olayı anlatınız.', 'Neden vurdunuz?')")
-        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, ifademetni, savunmametni) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'MAĞDUR ÖĞRENCİ', 'ÇAĞLA ŞEN', '10-B', '34', 'Ne gördünüz?', 'Ne yaptınız?')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, ifademetni, savunmametni, okul) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'SUÇLANAN ÖĞRENCİ', 'ALİ YILMAZ', '9-A', '12', 'Olayı anlatınız.', 'Neden vurdunuz?', 'Kızılırmak Ortaokulu')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno, ifademetni, savunmametni, okul) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'MAĞDUR ÖĞRENCİ', 'ÇAĞLA ŞEN', '10-B', '34', 'Ne gördünüz?', 'Ne yaptınız?', 'Yamaç Ortaokulu')")
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, durumu, adsoyad, sınıf, okulno) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'TANIK', 'MEHMET ÖZ', '11-C', '56')")
         frm = New Frm05ifadeTutanaklari
         frm.Show()
@@ -25,15 +25,17 @@ Public Class TutanakTests
         Tıkla(0, 1) : Tıkla(1, 1)
         frm.TxtSüre0.Text = "5" : frm.TxtSüre1.Text = "Tanık dinlenecek"
         Dim A As String = "ALİ YILMAZ", Ç As String = "ÇAĞLA ŞEN"
+        ' Each student with the school of that student's row.
+        Dim AOkul As String = A & " (9-A-12) - Kızılırmak Ortaokulu", ÇOkul As String = Ç & " (10-B-34) - Yamaç Ortaokulu"
         Dim belgeler As New Dictionary(Of Button, String()) From {
             {frm.BtnifadeTutanagi, {"İFADE TUTANAĞI", A & " (9-A-12)", Ç & " (10-B-34)", "Olayı anlatınız.", "Ne gördünüz?", "Başkan Hanım"}},
-            {frm.BtnSavunmaTutanagi, {"SAVUNMA TUTANAĞI", A, Ç, "Neden vurdunuz?", "Ne yaptınız?"}},
+            {frm.BtnSavunmaTutanagi, {"SAVUNMA TUTANAĞI", AOkul, ÇOkul, "Neden vurdunuz?", "Ne yaptınız?"}},
             {frm.BtnSözlüUyarı, {"SÖZLÜ UYARI TUTANAĞI", A, Ç, Olay}},
             {frm.BtnSözlesme, {"SÖZLEŞMESİ", A, Ç, Olay}},
             {frm.BtnVeliGörüsme, {"TUTANAĞI", "Veli tarafından doldurulacaktır."}},
             {frm.Button1, {"FORMU", "Velinin Görüşü"}},
             {frm.Button2, {"Okul Rehber Öğretmeni", A, Ç}},
-            {frm.BtnEksüre, {"ÖĞRENCİ DAVRANIŞLARINI DEĞERLENDİRME KURULU", "OLAY001-KAVGA", Olay, A, Ç, "5 GÜN", "Tanık dinlenecek"}},
+            {frm.BtnEksüre, {"ÖĞRENCİ DAVRANIŞLARINI DEĞERLENDİRME KURULU", "OLAY001-KAVGA", Olay, AOkul, ÇOkul, "5 GÜN", "Tanık dinlenecek"}},
             {frm.BtnSikayetFormu, {"ŞİKAYET FORMU", "Şikayet Edilen"}},
             {frm.BtnBilgiÖgrenci, {"DEĞERLENDİRME KURULU BİLGİ TOPLAMA", "FORMU - Öğrenci", A, Ç}},
             {frm.BtnBilgiVeli, {"DEĞERLENDİRME KURULU VELİ BİLGİ", A, Ç}},
