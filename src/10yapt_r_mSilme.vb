@@ -151,6 +151,7 @@ Public Class Frm10yaptırımSilme
                         ' Val turns KARAR NO into a number so that the sort on this column is
                         ' numeric: "9" comes before "12". Empty or non-numeric text becomes 0.
                         .Rows(sr - 1).Cells(3).Value = Val(rs.Fields("kararno").Value & "")
+                        .Rows(sr - 1).Cells(3).Tag = rs.Fields("kararno").Value & ""
                         .Rows(sr - 1).Cells(4).Value = rs.Fields("karartarihi").Value & ""
                         .Rows(sr - 1).Cells(5).Value = rs.Fields("adsoyad").Value & ""
                         .Rows(sr - 1).Cells(6).Value = rs.Fields("sınıf").Value & ""
@@ -199,6 +200,7 @@ Public Class Frm10yaptırımSilme
                     .Rows(sr - 1).Cells(1).Value = False
                     .Rows(sr - 1).Cells(2).Value = iögretimYılı
                     .Rows(sr - 1).Cells(3).Value = Val(rs.Fields("kararno").Value & "")
+                    .Rows(sr - 1).Cells(3).Tag = rs.Fields("kararno").Value & ""
                     .Rows(sr - 1).Cells(4).Value = rs.Fields("karartarihi").Value & ""
                     .Rows(sr - 1).Cells(5).Value = rs.Fields("adsoyad").Value & ""
                     .Rows(sr - 1).Cells(6).Value = rs.Fields("sınıf").Value & ""
@@ -234,12 +236,13 @@ Public Class Frm10yaptırımSilme
             For a = 0 To .Rows.Count - 1
                 If (.Rows(a).Cells(1).Value = True) Then
                     iögretimYılı = .Rows(a).Cells(2).Value
-                    iÖgrenciKararNo = .Rows(a).Cells(3).Value
+                    iÖgrenciKararNo = .Rows(a).Cells(3).Tag & ""
                     iÖgrenciKararTarihi = .Rows(a).Cells(4).Value
                     iÖgrenciAd = .Rows(a).Cells(5).Value
                     iÖgrenciSınıf = .Rows(a).Cells(6).Value
                     iÖgrenciNo = .Rows(a).Cells(7).Value
-                    ' KARAR NO holds Val(kararno), so a missing number reads back as 0.
+                    ' KARAR NO shows Val(kararno); its Tag keeps the stored text, and Val of a
+                    ' missing number is 0.
                     If Val(iÖgrenciKararNo) = 0 And iÖgrenciKararTarihi = "" Then
                         MsgBox(iÖgrenciAd & " adlı öğrenci için KARAR NO ve KARAR TARİHİ girilmemiş." & vbNewLine & "KAYIT EDİLMEYECEK.", vbCritical, "UYARI)")
                     Else
@@ -251,19 +254,20 @@ Public Class Frm10yaptırımSilme
                         rs = New ADODB.Recordset
                         rs.Open(KomutHazırla(dizi, iögretimYılı, iÖgrenciKararNo, iÖgrenciKararTarihi, iÖgrenciAd, iÖgrenciSınıf, iÖgrenciNo), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                         If (rs.EOF And rs.BOF) Then
+                            MsgBox(iÖgrenciAd & " adlı öğrenci için kayıt bulunamadı." & vbNewLine & "KAYIT EDİLMEYECEK.", vbCritical, "UYARI")
                         Else
                             rs.Fields("iadetarih").Value = iTarih
                             rs.Fields("iadedurumu").Value = iDurum
                             rs.Update()
+                            .Rows(a).Cells(10).Value = iTarih
+                            .Rows(a).Cells(11).Value = iDurum
+                            If .Rows(a).Cells(11).Value = "YAPTIRIM KARARI KALDIRILDI" Then
+                                .Rows(a).DefaultCellStyle.BackColor = Color.GreenYellow
+                            ElseIf .Rows(a).Cells(11).Value = "YAPTIRIM KARARI KALDIRILMADI" Then
+                                .Rows(a).DefaultCellStyle.BackColor = Color.LightPink
+                            End If
                         End If
                         rs.Close() : rs = Nothing
-                        .Rows(a).Cells(10).Value = iTarih
-                        .Rows(a).Cells(11).Value = iDurum
-                        If .Rows(a).Cells(11).Value = "YAPTIRIM KARARI KALDIRILDI" Then
-                            .Rows(a).DefaultCellStyle.BackColor = Color.GreenYellow
-                        ElseIf .Rows(a).Cells(11).Value = "YAPTIRIM KARARI KALDIRILMADI" Then
-                            .Rows(a).DefaultCellStyle.BackColor = Color.LightPink
-                        End If
                     End If
                 End If
 
