@@ -67,11 +67,11 @@ Module DatabaseTableCopy
                     Dim columnComparisons As List(Of String) = New List(Of String)()
                     For Each row As DataRow In tablesColumns.Rows
                         Dim columnName As String = row("COLUMN_NAME").ToString()
-                        ' Nz turns Null into '' on both sides because Null = Null is never true in
+                        ' IIf with IS NULL turns Null into '' on both sides because Null = Null is never true in
                         ' Access SQL. A side effect is that a Null and an empty string count as
                         ' the same value. The column list comes from the source table, so the
                         ' target must have every one of those columns.
-                        columnComparisons.Add($"Nz(T.[{columnName}], '') = Nz(S.[{columnName}], '')")
+                        columnComparisons.Add($"IIf(T.[{columnName}] IS NULL, '', T.[{columnName}]) = IIf(S.[{columnName}] IS NULL, '', S.[{columnName}])")
                     Next
                     ' Sütun karşılaştırmalarını birleştir ve SQL'e ekle
                     insertSql &= String.Join(" AND ", columnComparisons) & ")"

@@ -13,7 +13,6 @@ Namespace ADODB
 
         Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(JetKarşılaştır))
-            SqliteFunction.RegisterFunction(GetType(JetNz))
         End Sub
 
         ' Only Data Source is used: the Jet password and provider have no meaning for the SQLite file.
@@ -193,16 +192,6 @@ Namespace ADODB
         Inherits SqliteFunction
         Public Overrides Function Compare(param1 As String, param2 As String) As Integer
             Return String.CompareOrdinal(Connection.Katla(param1), Connection.Katla(param2))
-        End Function
-    End Class
-
-    ' Jet's Nz(value, instead): instead when value is Null ("" when no second value is given).
-    <SqliteFunction(Name:="Nz", FuncType:=FunctionType.Scalar, Arguments:=-1)>
-    Friend Class JetNz
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args As Object()) As Object
-            If args(0) IsNot Nothing AndAlso Not IsDBNull(args(0)) Then Return args(0)
-            Return If(args.Length > 1, args(1), "")
         End Function
     End Class
 End Namespace
