@@ -60,6 +60,7 @@ Public Class Frm02Excel
         If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
         Exit Sub
 L0:         RealHata(Err.Number, Err.Description)
+        ExcelKapat(wb, uyg)
     End Sub
 
     Private Sub BtnGöster2_Click(sender As Object, e As EventArgs) Handles BtnGöster2.Click
@@ -70,6 +71,7 @@ L0:         RealHata(Err.Number, Err.Description)
         Dim wb As Excel.Workbook
         Dim wsx As Excel.Range
 
+        Try
         wb = uyg.Workbooks.Open(dosyay)
         ' The sheet is looked up by the name taken from the list box.
         Dim WS As Microsoft.Office.Interop.Excel.Worksheet = wb.Sheets(sayfa)
@@ -121,7 +123,7 @@ L0:         RealHata(Err.Number, Err.Description)
         ' match wins. "Lise 9. Sınıf" gives " 9", which becomes "9" after the Trim below.
         For i As Integer = 1 To wsx.Value2.ToString.Length
             If Mid(wsx.Value2.ToString, i, 7) = ". Sınıf" Then
-                SINIFADI = Mid(wsx.Value2.ToString, i - 2, 2)
+                SINIFADI = Mid(wsx.Value2.ToString, Math.Max(1, i - 2), Math.Min(2, i - 1))
             End If
         Next
         SINIFADI = SINIFADI.ToString.Trim
@@ -200,6 +202,12 @@ L0:         RealHata(Err.Number, Err.Description)
         ReleaseObject(WS)
         ReleaseObject(wb)
         ReleaseObject(uyg)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            RealHata(Err.Number, Err.Description)
+            ExcelKapat(wb, uyg)
+            Exit Sub
+        End Try
 
 
         If DGVresim.Rows.Count > 0 Then
@@ -437,6 +445,19 @@ L0:         RealHata(Err.Number, Err.Description)
         Finally
             GC.Collect()
         End Try
+    End Sub
+
+    Private Sub ExcelKapat(ByVal wb As Excel.Workbook, ByVal uyg As Excel.Application)
+        Try
+            If wb IsNot Nothing Then wb.Close(False)
+        Catch
+        End Try
+        Try
+            If uyg IsNot Nothing Then uyg.Quit()
+        Catch
+        End Try
+        If wb IsNot Nothing Then ReleaseObject(wb)
+        If uyg IsNot Nothing Then ReleaseObject(uyg)
     End Sub
 
     Private Sub Frm02Excel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
