@@ -245,9 +245,9 @@ Public Class Frm02Ögrenciler
                     ' NULL column.
                     If .Rows(row).Cells(3).Value = "" And .Rows(row).Cells(4).Value = "" Then
                         Sorgu = "DELETE FROM Ögrenciler WHERE (okulno IS NULL OR Trim(okulno) = '') AND " &
-                                  "  (adsoyad IS NULL OR Trim(adsoyad) = '')"
+                                  "  (adsoyad IS NULL OR Trim(adsoyad) = '') AND ögretimyılı='" & Replace(ÖgretimYılı, "'", "''") & "'"
                     Else
-                        Sorgu = "delete from Ögrenciler where okulno='" & Replace(CStr(.Rows(row).Cells(3).Value), "'", "''") & "' and adsoyad='" & Replace(CStr(.Rows(row).Cells(4).Value), "'", "''") & "'"
+                        Sorgu = "delete from Ögrenciler where okulno='" & Replace(CStr(.Rows(row).Cells(3).Value), "'", "''") & "' and adsoyad='" & Replace(CStr(.Rows(row).Cells(4).Value), "'", "''") & "' and ögretimyılı='" & Replace(ÖgretimYılı, "'", "''") & "'"
                     End If
                     rs = New ADODB.Recordset()
                     rs.Open(Sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -378,7 +378,9 @@ Public Class Frm02Ögrenciler
                 ' The image is read through a read-only stream that is closed when the Using block
                 ' ends.
                 Using fs As New System.IO.FileStream(dosya, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Me.image1.Image = Image.FromStream(fs)
+                    Using img As Image = Image.FromStream(fs)
+                        Me.image1.Image = New Bitmap(img)
+                    End Using
                 End Using
             End If
         End With
@@ -522,8 +524,8 @@ L0:
                 rs.MoveFirst()
                 Do While Not rs.EOF
                     ' Scans the whole table and clears the path only on the first row matching
-                    ' name and number, regardless of teaching year.
-                    If rs.Fields("adsoyad").Value & "" = AdSoyad And rs.Fields("okulno").Value & "" = Okulno Then
+                    ' name, number and the current teaching year.
+                    If rs.Fields("adsoyad").Value & "" = AdSoyad And rs.Fields("okulno").Value & "" = Okulno And rs.Fields("ögretimyılı").Value & "" = ÖgretimYılı Then
                         rs.Fields("resimyolu").Value = ""
                         rs.Update()
                         TxtFotoYolu.Text = ""
