@@ -91,9 +91,8 @@ Public Class Frm02SinifAtlatma
                         Next
                         rs.Close()
                         rs = Nothing
-                        ' The target is looked up by the new year and the row's old class, not by
-                        ' YeniSinif.
-                        Sorgu = "Select * from Ögrenciler where ögretimyılı='" & Replace(YeniÖgretimYılı, "'", "''") & "' and sınıf='" & Replace(.Rows(i).Cells(2).Value.ToString, "'", "''") & "' and okulno='" & Replace(.Rows(i).Cells(3).Value.ToString, "'", "''") & "'"
+                        ' The target is looked up by the new year and the new class, YeniSinif.
+                        Sorgu = "Select * from Ögrenciler where ögretimyılı='" & Replace(YeniÖgretimYılı, "'", "''") & "' and sınıf='" & Replace(YeniSinif, "'", "''") & "' and okulno='" & Replace(.Rows(i).Cells(3).Value.ToString, "'", "''") & "'"
                         rs = New ADODB.Recordset
                         rs.Open(Sorgu, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                         If rs.EOF And rs.BOF Then
