@@ -261,9 +261,9 @@ Public Class Frm02Ögrenciler
 
     ''' <summary>
     ''' Deletes every checked row, including rows hidden by the search filter. The key is okulno +
-    ''' adsoyad without the school year, so the pupil is removed from every school year. When both
-    ''' fields are blank, every record whose number and name are both null or blank is deleted at
-    ''' once.
+    ''' adsoyad in the current school year, so the pupil's records of other years stay. When both
+    ''' fields are blank, every record of the year whose number and name are both null or blank is
+    ''' deleted at once.
     ''' </summary>
     Public Sub OgrenciSil()
         Dim sql As String
@@ -272,9 +272,9 @@ Public Class Frm02Ögrenciler
             For i = 0 To .Rows.Count - 1
                 If .Rows(i).Cells(1).Value = True Then
                     If .Rows(i).Cells(4).Value = "" And .Rows(i).Cells(5).Value = "" Then
-                        sql = "DELETE FROM Ögrenciler WHERE (okulno IS NULL OR Trim(okulno) = '') AND   (adsoyad IS NULL OR Trim(adsoyad) = '')"
+                        sql = "DELETE FROM Ögrenciler WHERE (okulno IS NULL OR Trim(okulno) = '') AND   (adsoyad IS NULL OR Trim(adsoyad) = '') AND ögretimyılı='" & Replace(ÖgretimYılı, "'", "''") & "'"
                     Else
-                        sql = "delete from Ögrenciler where okulno='" & Replace(.Rows(i).Cells(4).Value & "", "'", "''") & "' and adsoyad='" & Replace(.Rows(i).Cells(5).Value & "", "'", "''") & "'"
+                        sql = "delete from Ögrenciler where okulno='" & Replace(.Rows(i).Cells(4).Value & "", "'", "''") & "' and adsoyad='" & Replace(.Rows(i).Cells(5).Value & "", "'", "''") & "' and ögretimyılı='" & Replace(ÖgretimYılı, "'", "''") & "'"
                     End If
                     rs = New ADODB.Recordset
                     rs.Open(sql, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -416,7 +416,11 @@ Public Class Frm02Ögrenciler
                 ' The file is read through a stream that is closed at once, so the file is not
                 ' left open by this form and the delete buttons can remove it.
                 Using fstream As New IO.FileStream(dosyaYol, IO.FileMode.Open, IO.FileAccess.Read)
-                    image1.Image = Image.FromStream(fstream)
+                    Dim eskiResim As Image = image1.Image
+                    Using kaynak As Image = Image.FromStream(fstream)
+                        image1.Image = New Bitmap(kaynak)
+                    End Using
+                    If eskiResim IsNot Nothing Then eskiResim.Dispose()
                 End Using
             End If
         End With
@@ -500,7 +504,11 @@ Public Class Frm02Ögrenciler
     End Sub
 
     Private Sub TxtFotoYolu_TextChanged(sender As Object, e As EventArgs) Handles TxtFotoYolu.TextChanged
-        If TxtFotoYolu.Text = "" Then image1.Image = Nothing
+        If TxtFotoYolu.Text = "" Then
+            Dim eskiResim As Image = image1.Image
+            image1.Image = Nothing
+            If eskiResim IsNot Nothing Then eskiResim.Dispose()
+        End If
     End Sub
 
     Private Sub BtnFotoAc_Click(sender As Object, e As EventArgs) Handles BtnFotoAc.Click
@@ -521,7 +529,9 @@ Public Class Frm02Ögrenciler
         If fselect = True Then
             Dim dosyaYol As String = TxtFotoYolu.Text
             Using fstream As New IO.FileStream(dosyaYol, IO.FileMode.Open, IO.FileAccess.Read)
-                image1.Image = Image.FromStream(fstream)
+                Using kaynak As Image = Image.FromStream(fstream)
+                    image1.Image = New Bitmap(kaynak)
+                End Using
             End Using
         End If
         Exit Sub
@@ -553,11 +563,11 @@ L0:
                 rs.MoveFirst()
                 While Not rs.EOF
 
-                    ' This is an exact, case-sensitive comparison on number and name in any school
-                    ' year. Only the first match is cleared. The grid is not reloaded, so hidden
-                    ' column 11 keeps the old path.
+                    ' This is an exact, case-sensitive comparison on number and name in the
+                    ' current school year. Only the first match is cleared. The grid is not
+                    ' reloaded, so hidden column 11 keeps the old path.
                     If rs.Fields("adsoyad").Value & "" = AdSoyad And
-                        rs.Fields("okulno").Value & "" = Okulno Then
+                        rs.Fields("okulno").Value & "" = Okulno And rs.Fields("ögretimyılı").Value & "" = ÖgretimYılı Then
                         rs.Fields("resimyolu").Value = ""
                         rs.Update()
                         TxtFotoYolu.Text = ""
