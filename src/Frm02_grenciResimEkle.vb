@@ -249,6 +249,7 @@ Public Class Frm02ÖgrenciResimEkle
         Me.Cursor = Cursors.Default
         Exit Sub
 99:
+        Me.Cursor = Cursors.Default
         Me.Enabled = True
         RealHata(Err.Number, Err.Description)
     End Sub
@@ -265,6 +266,7 @@ Public Class Frm02ÖgrenciResimEkle
     Sub EslestirKaydet()
         Me.Enabled = False
         Me.Cursor = Cursors.WaitCursor
+        Try
         ' Maximum equals the row count because the value is raised once per row.
         ProgressBar1.Maximum = (GrdÖgrenci.Rows.Count)
         ProgressBar1.Value = 0
@@ -360,6 +362,11 @@ Public Class Frm02ÖgrenciResimEkle
             ProgressBar1.Value += 1
             Application.DoEvents()
         Next
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Me.Enabled = True
+            RealHata(Err.Number, Err.Description)
+        End Try
 
 
         '----------------------------
@@ -450,6 +457,12 @@ Public Class Frm02ÖgrenciResimEkle
 
         Exit Sub
 99:
+        Me.Cursor = Cursors.Default
+        If rs IsNot Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then
+            If rs.EditMode <> EditModeEnum.adEditNone Then rs.CancelUpdate()
+            rs.Close()
+        End If
+        rs = Nothing
         Me.Enabled = True
         RealHata(Err.Number, Err.Description)
     End Sub
@@ -605,7 +618,7 @@ Public Class Frm02ÖgrenciResimEkle
                         ' Görüntüyü MemoryStream üzerinden yükleyin
                         Using ms As New MemoryStream(imgBytes)
                             Dim img As Image = Image.FromStream(ms)
-                            .Rows(Say - 1).Cells(6).Value = img
+                            .Rows(Say - 1).Cells(6).Value = New Bitmap(img)
                         End Using
 
                     End If
@@ -660,7 +673,7 @@ Public Class Frm02ÖgrenciResimEkle
                         ' Görüntüyü MemoryStream üzerinden yükleyin
                         Using ms As New MemoryStream(imgBytes)
                             Dim img As Image = Image.FromStream(ms)
-                            .Rows(Say - 1).Cells(6).Value = img
+                            .Rows(Say - 1).Cells(6).Value = New Bitmap(img)
                         End Using
 
                     End If

@@ -12,6 +12,8 @@ Namespace ADODB
         Private Konum As Integer
         Private Yeni As Boolean
         Private Değişen As New HashSet(Of Integer)
+        Private Açık As Boolean
+        Private Özgün As Object(), ÖncekiKonum As Integer   ' the row before its first change; the row before AddNew
 
         ' Source is Jet SQL or a Command with "?" parameters; a statement that gives no rows is run and leaves
         ' the recordset closed. The cursor and lock types are not needed: every recordset can move both ways.
@@ -36,7 +38,7 @@ Namespace ADODB
         ' The column names are read at once, the rows when first needed (many callers only look at the names).
         Friend Sub Yükle(c As Connection, komut As Mono.Data.Sqlite.SqliteCommand, tablo As String)
             Close()
-            Bağlantı = c : Kaynak = tablo : Bekleyen = komut
+            Bağlantı = c : Kaynak = tablo : Bekleyen = komut : Açık = True
             Using r = komut.ExecuteReader()
                 For i As Integer = If(tablo Is Nothing, 0, 1) To r.FieldCount - 1 : Adlar.Add(r.GetName(i)) : Next
             End Using
@@ -96,6 +98,7 @@ Namespace ADODB
         Public Sub AddNew()
             Yazılabilir()
             Kaydet()
+            ÖncekiKonum = Konum
             Satırlar.Add(Enumerable.Repeat(Of Object)(DBNull.Value, Adlar.Count).ToArray())
             RowIdler.Add(0)
             Konum = Satırlar.Count - 1
@@ -126,7 +129,30 @@ Namespace ADODB
         Public Sub Close()
             Okunan.Clear() : RowIdler.Clear() : Adlar.Clear() : Değişen.Clear()
             Bekleyen = Nothing
+            Yeni = False : Açık = False
+        End Sub
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Açık, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                Return If(Yeni, EditModeEnum.adEditAdd, If(Değişen.Count > 0, EditModeEnum.adEditInProgress, EditModeEnum.adEditNone))
+            End Get
+        End Property
+
+        ' Drops the row that AddNew began, or puts back the current row's values as they were.
+        Public Sub CancelUpdate()
+            If Yeni Then
+                Satırlar.RemoveAt(Konum) : RowIdler.RemoveAt(Konum) : Konum = ÖncekiKonum
+            ElseIf Değişen.Count > 0 Then
+                Satırlar(Konum) = Özgün
+            End If
             Yeni = False
+            Değişen.Clear()
         End Sub
 
         Private Sub Kaydet()
@@ -145,6 +171,7 @@ Namespace ADODB
         Friend Sub DeğerYaz(i As Integer, yazılan As Object)
             Yazılabilir()
             Değer(i)
+            If Not Yeni AndAlso Değişen.Count = 0 Then Özgün = Satırlar(Konum).Clone()
             Satırlar(Konum)(i) = Connection.Metin(yazılan)
             Değişen.Add(i)
         End Sub

@@ -17,6 +17,15 @@ Namespace ADODB
     Public Enum ParameterDirectionEnum
         adParamInput = 1
     End Enum
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
+    End Enum
     Public Enum SchemaEnum
         adSchemaTables = 20
     End Enum
