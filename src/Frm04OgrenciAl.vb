@@ -179,16 +179,19 @@ Public Class Frm04OgrenciAl
     Sub ÖgrenciArama(GridAdi As DataGridView, xSütunno As Integer, Txtbox As System.Windows.Forms.TextBox)
         Try
             For Each row As DataGridViewRow In GridAdi.Rows
-                Dim search As String = row.Cells(xSütunno).Value
+                Dim search As String = row.Cells(xSütunno).Value & ""
                 ' Match only when the box text starts the cell value, ignoring case. Empty text
                 ' gives index 0, so clearing a box shows every row again. Only this column decides
                 ' visibility; text in the other boxes is not applied.
                 Dim i As Int32 = search.IndexOf(Txtbox.Text, StringComparison.InvariantCultureIgnoreCase)
-                If i = 0 Then
-                    row.Visible = True
-                Else
-                    row.Visible = False
-                End If
+                Try
+                    If i = 0 Then
+                        row.Visible = True
+                    Else
+                        row.Visible = False
+                    End If
+                Catch ex As InvalidOperationException
+                End Try
 
             Next
         Catch ex As Exception
