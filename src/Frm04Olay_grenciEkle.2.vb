@@ -423,7 +423,7 @@ Public Class Frm04OlayögrenciEkle
                     ADODB.LockTypeEnum.adLockOptimistic)
             If Not (rs.EOF And rs.BOF) Then
                 ' OlaydakiDurumu opens rs1, leaving this method's rs open and positioned.
-                .Rows(0).Cells(1).Value = OlaydakiDurumu(OlayKodu, ÖgrenciAdı)
+                .Rows(0).Cells(1).Value = OlaydakiDurumu(OlayKodu, xÖgrenciAdı)
                 .Rows(1).Cells(1).Value = rs.Fields("tcno").Value & ""
                 .Rows(2).Cells(1).Value = rs.Fields("okulno").Value & ""
                 .Rows(3).Cells(1).Value = rs.Fields("sınıf").Value & ""
@@ -450,14 +450,16 @@ Public Class Frm04OlayögrenciEkle
                 If System.IO.File.Exists(xResimYolu) Then
                     Dim filePath As String = xResimYolu
                     Using fileStream As New IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.Read)
-                        image1.Image = System.Drawing.Image.FromStream(fileStream)
+                        Using kaynak As System.Drawing.Image = System.Drawing.Image.FromStream(fileStream)
+                            image1.Image = New System.Drawing.Bitmap(kaynak)
+                        End Using
                     End Using
                 End If
             End If
 
             rs.Close() : rs = Nothing
         End With
-        If ÖgrenciAdı <> "" Then
+        If xÖgrenciAdı <> "" Then
             BtnYeniÖgrenci.Enabled = True
             BtnKaydet.Enabled = True
             BtnÖgrenciSil.Enabled = True
@@ -509,7 +511,11 @@ Public Class Frm04OlayögrenciEkle
         MsgBox("Kayıt tamamlandı.", vbInformation, "BİLGİ")
         ' Reloading rebuilds the list and selects its first row. The saved student is then shown
         ' again explicitly.
+        Dim kayıtlıAd As String = ÖgrenciAdı
         OlayÖgrenciYükle(OlayKodu)
+        For Each r As DataGridViewRow In GridÖgrenciler.Rows
+            If r.Cells(1).Value & "" = kayıtlıAd Then GridÖgrenciler.CurrentCell = r.Cells(1) : ÖgrenciAdı = kayıtlıAd : ResimYolu = r.Cells(2).Value & ""
+        Next
         ÖgrenciBilgiYükleGrid(ÖgrenciAdı, ResimYolu)
     End Sub
 
@@ -726,7 +732,9 @@ Public Class Frm04OlayögrenciEkle
             If System.IO.File.Exists(ResimYolu) Then
                 Dim filePath As String = ResimYolu
                 Using fileStream As New IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.Read)
-                    image1.Image = System.Drawing.Image.FromStream(fileStream)
+                    Using kaynak As System.Drawing.Image = System.Drawing.Image.FromStream(fileStream)
+                        image1.Image = New System.Drawing.Bitmap(kaynak)
+                    End Using
                 End Using
             End If
         End If
@@ -757,6 +765,7 @@ Public Class Frm04OlayögrenciEkle
     ''' </summary>
     Private Sub GridÖgrenciler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridÖgrenciler.CellClick
         With GridÖgrenciler
+            If .CurrentCell Is Nothing Then Exit Sub
             ÖgrenciAdı = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             ResimYolu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             ÖgrenciBilgiYükleGrid(ÖgrenciAdı, ResimYolu)
