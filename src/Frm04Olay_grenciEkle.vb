@@ -524,7 +524,9 @@ Public Class Frm04OlayögrenciEkle
                 If System.IO.File.Exists(xResimYolu) Then
                     Dim photoPath As String = xResimYolu
                     Using stream As New FileStream(photoPath, FileMode.Open, FileAccess.Read)
-                        image1.Image = System.Drawing.Image.FromStream(stream)
+                        Using img As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
+                            image1.Image = New System.Drawing.Bitmap(img)
+                        End Using
                     End Using
                 Else
                 End If
@@ -644,7 +646,10 @@ Public Class Frm04OlayögrenciEkle
             .Rows.Add(sp)
             .Rows(sayi - 1).Cells(1).Value = xAdSoyad
             .CurrentCell = .Rows(sayi - 1).Cells(1)
+            Okul = ""
+            ÖgrenciOkulAdı = OkulAdı
             ÖgrenciBilgiYükleGrid(xAdSoyad, "")
+            ÖgrenciAdı = xAdSoyad
             BtnKaydet.Enabled = True
         End With
     End Sub
@@ -679,9 +684,13 @@ Public Class Frm04OlayögrenciEkle
                 ÖgrenciBilgiGüncelle(ÖgrenciAdı, OkulNo)
                 ÖgrenciOlayKaydet(ÖgrenciAdı, OkulNo, OlayKodu, OlayAdı)
                 MsgBox("Kayıt tamamlandı.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "BİLGİ")
-                ' Reloading moves the list's current cell back to the first row; the next line
-                ' shows the saved student's details regardless.
+                ' Reloading moves the list's current cell back to the first row, so the saved
+                ' student is selected and shown again.
+                Dim kayıtAdı As String = ÖgrenciAdı
                 OlayÖgrenciYükle(OlayKodu)
+                For Each r As DataGridViewRow In .Rows
+                    If r.Cells(1).Value & "" = kayıtAdı Then .CurrentCell = r.Cells(1) : ÖgrenciAdı = kayıtAdı : ResimYolu = r.Cells(2).Value & ""
+                Next
                 ÖgrenciBilgiYükleGrid(ÖgrenciAdı, ResimYolu)
             End If
         End With
@@ -834,6 +843,7 @@ Public Class Frm04OlayögrenciEkle
         rs.Open(Sorgu, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.EOF And rs.BOF Then
         Else
+            ÖgrenciOkulAdı = rs.Fields("okul").Value & ""
             With GridÖgrenciBilgileri
                 .Rows(0).Cells(1).Value = "SUÇLANAN ÖĞRENCİ"
                 .Rows(1).Cells(1).Value = rs.Fields("tcno").Value & ""
@@ -865,7 +875,9 @@ Public Class Frm04OlayögrenciEkle
             If System.IO.File.Exists(xResimYolu) Then
                 Dim photoPath As String = xResimYolu
                 Using stream As New FileStream(photoPath, FileMode.Open, FileAccess.Read)
-                    image1.Image = System.Drawing.Image.FromStream(stream)
+                    Using img As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
+                        image1.Image = New System.Drawing.Bitmap(img)
+                    End Using
                 End Using
             Else
             End If
