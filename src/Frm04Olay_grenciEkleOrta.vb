@@ -457,7 +457,7 @@ L0:
                 rs = New ADODB.Recordset
                 rs.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If Not (rs.EOF And rs.BOF) Then
-                    .Rows(0).Cells(1).Value = OlaydakiDurumu(OlayKodu, ÖgrenciAdı)
+                    .Rows(0).Cells(1).Value = OlaydakiDurumu(OlayKodu, xÖgrenciAdı)
                     .Rows(1).Cells(1).Value = rs.Fields("adsoyad").Value & ""
                     .Rows(2).Cells(1).Value = rs.Fields("cinsiyet").Value & ""
                     .Rows(3).Cells(1).Value = rs.Fields("okul").Value & ""
@@ -490,7 +490,9 @@ L0:
                     If System.IO.File.Exists(xResimYolu) Then
                         Dim dosyaYolu As String = xResimYolu
                         Using fs As New System.IO.FileStream(dosyaYolu, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                            image1.Image = System.Drawing.Image.FromStream(fs)
+                            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                                image1.Image = New System.Drawing.Bitmap(img)
+                            End Using
                         End Using
                     End If
                 End If
@@ -625,7 +627,11 @@ L0:
         MsgBox("Kayıt tamamlandı.", vbInformation, "BİLGİ")
         ' Reloading selects the first student, so the saved student's details are loaded again
         ' afterwards.
+        Dim kayıtAdı As String = ÖgrenciAdı
         OlayÖgrenciYükle(OlayKodu)
+        For Each r As DataGridViewRow In GridÖgrenciler.Rows
+            If r.Cells(1).Value & "" = kayıtAdı Then GridÖgrenciler.CurrentCell = r.Cells(1) : ÖgrenciAdı = kayıtAdı : ResimYolu = r.Cells(2).Value & ""
+        Next
 
         ÖgrenciBilgiYükleGrid(ÖgrenciAdı, ResimYolu)
     End Sub
@@ -700,7 +706,7 @@ L0:
         ' number passed in. Editing the name, number or year rows therefore changes the key of the
         ' updated row.
         sql = "update Ögrenciler set " &
-              "durumu='" & SqlMetin(GridÖgrenciBilgileri.Rows(1).Cells(1).Value) &
+              "durumu='" & SqlMetin(GridÖgrenciBilgileri.Rows(0).Cells(1).Value) &
               "', adsoyad='" & SqlMetin(GridÖgrenciBilgileri.Rows(1).Cells(1).Value) &
               "', cinsiyet='" & SqlMetin(GridÖgrenciBilgileri.Rows(2).Cells(1).Value) &
               "', okul='" & SqlMetin(GridÖgrenciBilgileri.Rows(3).Cells(1).Value) &
@@ -845,7 +851,9 @@ L0:
                 If System.IO.File.Exists(resimyolu) Then
                     Dim dosyaYolu As String = resimyolu
                     Using fs As New System.IO.FileStream(dosyaYolu, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        image1.Image = System.Drawing.Image.FromStream(fs)
+                        Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                            image1.Image = New System.Drawing.Bitmap(img)
+                        End Using
                     End Using
                 End If
 
@@ -873,6 +881,7 @@ L0:
 
     Private Sub GridÖgrenciler_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridÖgrenciler.CellClick
         With GridÖgrenciler
+            If .CurrentCell Is Nothing Then Exit Sub
             ÖgrenciAdı = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             ResimYolu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             ÖgrenciBilgiYükleGrid(ÖgrenciAdı, ResimYolu)
