@@ -12,7 +12,9 @@ Partial Public Class Frm05ifadeTutanaklari
     ''' row is checked first, so one missing text stops the run before any file is touched.
     ''' </summary>
     Sub Yazifade()
+        Dim seçiliVar As Boolean = False
         For kntrl = 0 To GridÖgrenci.Rows.Count - 1
+            If GridÖgrenci.Rows(kntrl).Cells(1).Value = True Then seçiliVar = True
             ' Appending "" turns Nothing or DBNull into an empty string, so a missing cell and a
             ' blank one both stop the run.
             If GridÖgrenci.Rows(kntrl).Cells(1).Value = True And GridÖgrenci.Rows(kntrl).Cells(7).Value & "" = "" Then
@@ -20,6 +22,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 Exit Sub
             End If
         Next
+        If Not seçiliVar Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
         Dim sıra As Integer = 0
@@ -152,7 +155,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 End If
             Next
         End With
-        ' If no row was ticked, nothing was added, and iTextSharp raises an error on Close because
+        ' At least one row was ticked, so a page was added; iTextSharp raises an error on Close when
         ' the document has no pages.
         doc.Close()
 
@@ -218,7 +221,9 @@ Partial Public Class Frm05ifadeTutanaklari
     ''' with fewer ruled lines.
     ''' </summary>
     Sub YazSavunma()
+        Dim seçiliVar As Boolean = False
         For kntrl = 0 To GridÖgrenci.Rows.Count - 1
+            If GridÖgrenci.Rows(kntrl).Cells(1).Value = True Then seçiliVar = True
             ' The same check as Yazifade: every ticked student needs the text in column 7 before
             ' anything is generated.
             If GridÖgrenci.Rows(kntrl).Cells(1).Value = True And GridÖgrenci.Rows(kntrl).Cells(7).Value & "" = "" Then
@@ -226,6 +231,7 @@ Partial Public Class Frm05ifadeTutanaklari
                 Exit Sub
             End If
         Next
+        If Not seçiliVar Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Dim sıra As Integer = 0
         Dim Der As String = "savunma-tutanagi"
