@@ -87,7 +87,7 @@ devam11:
         End If
     End Sub
     Private Sub BtnYapistir_Click(sender As Object, e As EventArgs) Handles BtnYapistir.Click
-        TXTSavunmaMetni.Text = Clipboard.GetText()
+        If Clipboard.ContainsText() Then TXTSavunmaMetni.Text = Clipboard.GetText()
     End Sub
     Private Sub TXTSavunmaMetni_TextChanged_1(sender As Object, e As EventArgs) Handles TXTSavunmaMetni.TextChanged
         ' Length counts UTF-16 characters, so each line break adds 2 (CR and LF).
