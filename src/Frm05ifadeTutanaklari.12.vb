@@ -29,9 +29,12 @@ Partial Public Class Frm05ifadeTutanaklari
             End If
             Exit Do
 dosyasil:
+            On Error GoTo -1
             sayac = sayac + 1
         Loop
+        On Error GoTo 0
         Dim iCount As Integer = 6
+        Dim SayfaEklendi As Boolean = False
         Dim doc As New Document(PageSize.A4, 30, 20, 20, 20)
 
         ' The file at this name was deleted or never existed, so OpenOrCreate starts from an empty
@@ -251,9 +254,11 @@ dosyasil:
                 doc.Add(table)
                 ' Each student's form starts on a new page.
                 doc.NewPage()
+                SayfaEklendi = True
             End If
         Next
 
+        If Not SayfaEklendi Then pdfWrite.PageEmpty = False
         doc.Close()
 
         ' Only in this branch is the background image stamped; otherwise the unstamped file opens
