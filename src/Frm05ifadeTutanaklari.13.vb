@@ -37,7 +37,9 @@ denetAra:
         Dim doc As Document = New Document(PageSize.A4, 50, 50, 50, 50)
         ' The writer writes to this file stream. doc.Close must run before PdfReader reopens the
         ' same path further down.
-        Dim write As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(RaporAdı.ToString(), FileMode.Create))
+        Dim raporAkışı As FileStream = New FileStream(RaporAdı.ToString(), FileMode.Create)
+        Try
+        Dim write As PdfWriter = PdfWriter.GetInstance(doc, raporAkışı)
 
         ' Identity-H encoding with embedding is needed so that Turkish letters such as ğ, ş and İ
         ' print. The font is read from a fixed Windows path.
@@ -56,6 +58,7 @@ denetAra:
         Dim font7 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.NORMAL)
         Dim font7u As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.ITALIC)
         Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 6, iTextSharp.text.Font.NORMAL)
+        Dim sayfaVar As Boolean = False
         If Not doc.IsOpen Then
             doc.Open()
         End If
@@ -65,6 +68,7 @@ denetAra:
                 ' page, because NewPage is called at the end of the row's output. Columns 2 to 5
                 ' hold school, name and surname, class and number.
                 If .Rows(satır).Cells(1).Value = True Then
+                    sayfaVar = True
 
                     ÖgrenciOkul = .Rows(satır).Cells(2).Value
                     ÖgrenciAdSoyad = .Rows(satır).Cells(3).Value
@@ -132,8 +136,8 @@ denetAra:
                     ' The date is formatted in the current culture's short date form.
                     yazı = TxtTarih.Value.ToShortDateString
                     cell = New PdfPCell(New Phrase(yazı, font10n))
-                    cell.VerticalAlignment = Element.ALIGN_RIGHT
-                    cell.HorizontalAlignment = Element.ALIGN_TOP
+                    cell.VerticalAlignment = Element.ALIGN_TOP
+                    cell.HorizontalAlignment = Element.ALIGN_RIGHT
                     cell.BorderWidth = 0
                     cell.MinimumHeight = 15
                     table.AddCell(cell)
@@ -408,6 +412,7 @@ denetAra:
                 End If
             Next
         End With
+        If Not sayfaVar Then write.PageEmpty = False
         doc.Close()
 
         If DemoBoolean = False Then
@@ -479,7 +484,10 @@ denetAra:
             BelgeAç(RaporAdı)
         End If
         Say = 100
-        Me.Cursor = Cursors.Default
+        Finally
+            raporAkışı.Close()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
