@@ -49,8 +49,6 @@ dosyadanilkalanoku:
         ' file can be deleted.
         Try
             If IO.File.Exists(SonDosyaİsmi) = True Then
-                Dim yaziciAdi As Process = Process.Start(SonDosyaİsmi)
-                yaziciAdi.Kill()
                 IO.File.Delete(SonDosyaİsmi)
             End If
         Catch ex As Exception
@@ -209,7 +207,13 @@ dosyadanilkalanoku:
             sayfaRectangle = ReadProtectedPdf.GetPageSizeWithRotation(1)
             ' The stamped output always goes to the same file name and replaces the previous run's
             ' file.
-            stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
+            Try
+                stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
+            Catch ex As IOException
+                ReadProtectedPdf.Close()
+                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", 16, "UYARI")
+                GoTo sonrakialan
+            End Try
             If File.Exists(DosyaYolu) = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", 16, "UYARI")
                 ' With no image file, the unstamped file is deleted and the jump skips opening any
@@ -284,8 +288,6 @@ dosyadanilkalanoku:
 10:     SonDosyaİsmi = Application.StartupPath & "\" & MDosyaİsmi & sayac & ".pdf"
         Try
             If IO.File.Exists(SonDosyaİsmi) = True Then
-                Dim yaziciAdi As Process = Process.Start(SonDosyaİsmi)
-                yaziciAdi.Kill()
                 IO.File.Delete(SonDosyaİsmi)
             End If
         Catch ex As Exception
@@ -435,7 +437,13 @@ dosyadanilkalanoku:
             Dim ProtectedPdfFileName As String = Application.StartupPath & "\" & "DİSİPLİNdemorapor.pdf"
             ReadProtectedPdf = New PdfReader(SonDosyaİsmi)
             sayfaRectangle = ReadProtectedPdf.GetPageSizeWithRotation(1)
-            stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
+            Try
+                stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
+            Catch ex As IOException
+                ReadProtectedPdf.Close()
+                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", 16, "UYARI")
+                GoTo sonrakialan
+            End Try
             If File.Exists(DosyaYolu) = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", 16, "UYARI")
                 If File.Exists(SonDosyaİsmi) = True Then File.Delete(SonDosyaİsmi)
