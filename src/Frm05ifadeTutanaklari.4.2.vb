@@ -12,16 +12,19 @@ Partial Public Class Frm05ifadeTutanaklari
     ''' fails the check below.
     ''' </summary>
     Sub YazBilgiToplamaSınıfÖgretmen()
+        Dim SeçiliVar As Boolean = False
         With GridÖgrenci
             For Say = 0 To .Rows.Count - 1
                 ' A checked row (cell 1) must have text in cell 7. Appending "" turns Nothing or
                 ' DBNull into an empty string, so those count as empty. The sub exits before the
                 ' wait cursor is set, so the cursor is never left changed.
+                If .Rows(Say).Cells(1).Value = True Then SeçiliVar = True
                 If .Rows(Say).Cells(1).Value = True And .Rows(Say).Cells(7).Value & "" = "" Then
                     MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", MsgBoxStyle.Critical, "UYARI") : Exit Sub
                 End If
             Next
         End With
+        If Not SeçiliVar Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         '---------------------
         Dim DosyaSay As Integer = 0
@@ -29,14 +32,15 @@ Partial Public Class Frm05ifadeTutanaklari
         Dim DosyaYolu As String
         ' Finds a usable file name by counting upward, for example
         ' bilgitoplamasınıfögretmen-tutanagi0.pdf, then ...1.pdf. An existing file is opened with
-        ' its associated program, that process is killed, and the file is deleted. Any exception
-        ' on the way moves to the next number.
+        ' its associated program, any new process this starts is killed, and the file is deleted.
+        ' Any exception on the way moves to the next number.
         Do
             DosyaYolu = Application.StartupPath & "\" & DosyaAdı & DosyaSay & ".pdf"
             Try
                 If File.Exists(DosyaYolu) = True Then
                     Dim p As Process = Process.Start(DosyaYolu)
-                    p.Kill() : File.Delete(DosyaYolu)
+                    If p IsNot Nothing Then p.Kill()
+                    File.Delete(DosyaYolu)
                 End If
             Catch ex As Exception
                 DosyaSay += 1
@@ -231,13 +235,16 @@ Partial Public Class Frm05ifadeTutanaklari
     ''' two sections and uses its own file-name stem.
     ''' </summary>
     Sub YazBilgiToplamaVeli()
+        Dim SeçiliVar As Boolean = False
         With GridÖgrenci
             For Say = 0 To .Rows.Count - 1
+                If .Rows(Say).Cells(1).Value = True Then SeçiliVar = True
                 If .Rows(Say).Cells(1).Value = True And .Rows(Say).Cells(7).Value & "" = "" Then
                     MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", MsgBoxStyle.Critical, "UYARI") : Exit Sub
                 End If
             Next
         End With
+        If Not SeçiliVar Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         '---------------------
         Dim DosyaSay As Integer = 0
@@ -250,7 +257,8 @@ Partial Public Class Frm05ifadeTutanaklari
             Try
                 If File.Exists(DosyaYolu) = True Then
                     Dim p As Process = Process.Start(DosyaYolu)
-                    p.Kill() : File.Delete(DosyaYolu)
+                    If p IsNot Nothing Then p.Kill()
+                    File.Delete(DosyaYolu)
                 End If
             Catch ex As Exception
                 DosyaSay += 1
