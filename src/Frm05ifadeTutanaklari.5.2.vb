@@ -12,13 +12,16 @@ Partial Public Class Frm05ifadeTutanaklari
     Sub YazBilgiToplamaÖgrenci()
         Dim I, i1, i2, i3 As Integer
         Dim kayityolu, Fileadı As String
+        Dim seciliVar As Boolean = False
         Me.Cursor = Cursors.WaitCursor
         'Var olan dosyanın silinmesi gerek.
         For I = 0 To GridÖgrenci.Rows.Count - 1
             ' Every checked row needs text in cell 7. The check runs before any file is touched,
             ' so one missing entry stops the whole run with no partial PDF.
             If GridÖgrenci.Rows(I).Cells(1).Value = True And GridÖgrenci.Rows(I).Cells(7).Value & "" = "" Then MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", MsgBoxStyle.Critical, "UYARI") : Me.Cursor = Cursors.Default : Return
+            If GridÖgrenci.Rows(I).Cells(1).Value = True Then seciliVar = True
         Next
+        If Not seciliVar Then Me.Cursor = Cursors.Default : Return
         I = 0
         Fileadı = "bilgitoplamaörenci-tutanagi"
         Do
@@ -29,9 +32,6 @@ Partial Public Class Frm05ifadeTutanaklari
             Try
 
                 If File.Exists(kayityolu) = True Then
-                    Dim MyProc As System.Diagnostics.Process
-                    MyProc = System.Diagnostics.Process.Start(kayityolu)
-                    MyProc.Kill()
                     File.Delete(kayityolu)
                 End If
 
