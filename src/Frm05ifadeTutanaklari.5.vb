@@ -16,6 +16,7 @@ Partial Public Class Frm05ifadeTutanaklari
         Cursor = Cursors.WaitCursor
         Dim i As Integer = 0
         Dim dosyaAdı As String = "bilgitoplamaögretmen-tutanagi"
+        Dim formYazıldı As Boolean = False
         Dim dosyaYolu As String
         Dim Sntr As Integer
         Dim d As Document
@@ -70,7 +71,7 @@ Partial Public Class Frm05ifadeTutanaklari
         With GridÖgrenci
             For x = 0 To .Rows.Count - 1
                 ' Only rows whose check column is ticked produce a form. If no row is ticked, the
-                ' document gets no content.
+                ' document gets only a blank paragraph before closing.
                 If .Rows(x).Cells(1).Value = True Then
                     ÖgrenciOkul = .Rows(x).Cells(2).Value
                     ÖgrenciSınıfNo = .Rows(x).Cells(3).Value & " (" & .Rows(x).Cells(4).Value & "-" & .Rows(x).Cells(5).Value & ")"
@@ -227,6 +228,7 @@ Partial Public Class Frm05ifadeTutanaklari
 
                     ' Each selected student starts on a fresh page. iText ignores NewPage on an
                     ' empty page, so the call after the last student adds no blank page.
+                    formYazıldı = True
                     d.NewPage()
                 End If
             Next
@@ -234,6 +236,7 @@ Partial Public Class Frm05ifadeTutanaklari
 
         ' Closing the document also closes its FileStream and finishes the PDF. This has to happen
         ' before PdfReader opens the same path below.
+        If Not formYazıldı Then d.Add(New Paragraph(" "))
         d.Close()
         ' When DemoBoolean is False, a stamped copy is written under a fixed name and the
         ' unstamped file is removed. Otherwise the unstamped file is opened directly.
@@ -311,6 +314,7 @@ Partial Public Class Frm05ifadeTutanaklari
         Cursor = Cursors.WaitCursor
         Dim i As Integer = 0
         Dim dosyaAdı As String = "bilgitoplamasınıfögretmen-tutanagi"
+        Dim formYazıldı As Boolean = False
         Dim dosyaYolu As String
         Dim Sntr As Integer
         Dim d As Document
@@ -484,12 +488,14 @@ Partial Public Class Frm05ifadeTutanaklari
                     table7.AddCell(cll70)
                     d.Add(table7)
 
+                    formYazıldı = True
                     d.NewPage()
                 End If
             Next
         End With
 
         ' Must close before PdfReader reads the file below.
+        If Not formYazıldı Then d.Add(New Paragraph(" "))
         d.Close()
         If DemoBoolean = False Then
             Dim reader As PdfReader = Nothing
