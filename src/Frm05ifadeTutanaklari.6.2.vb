@@ -12,6 +12,7 @@ Partial Public Class Frm05ifadeTutanaklari
     ''' </summary>
     Public Sub YazEksüreTalep()
         'eksüretalep-form
+        Dim seçiliVar As Boolean = False
         For i As Integer = 0 To GridÖgrenci.Rows.Count - 1
             ' Check every ticked row before anything is written, so one ticked student with an
             ' empty column 7 stops the whole run. Appending "" makes an empty or null cell compare
@@ -20,7 +21,14 @@ Partial Public Class Frm05ifadeTutanaklari
                 MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", MsgBoxStyle.Critical, "UYARI")
                 Exit Sub
             End If
+            If GridÖgrenci.Rows(i).Cells(1).Value = True Then
+                seçiliVar = True
+            End If
         Next
+        If Not seçiliVar Then
+            MsgBox("Lütfen en az bir öğrenci seçiniz.", MsgBoxStyle.Critical, "UYARI")
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         Dim eksayi As Integer = 0
         Dim sonek As String = "eksüretalep-form"
@@ -36,7 +44,10 @@ Partial Public Class Frm05ifadeTutanaklari
             Try
                 If File.Exists(dosyadı) Then
                     Dim pro As Process = System.Diagnostics.Process.Start(dosyadı)
-                    pro.Kill()
+                    If pro IsNot Nothing Then
+                        pro.Kill()
+                        pro.WaitForExit()
+                    End If
                     File.Delete(dosyadı)
                 End If
             Catch ex As Exception
