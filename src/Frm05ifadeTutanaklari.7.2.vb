@@ -459,10 +459,11 @@ dosya_sec:
     End Sub
 
     ''' <summary>
-    ''' Every click copies the clicked row's cells 2 to 7 into the form fields, whichever column was
+    ''' Every click on a row copies the clicked row's cells 2 to 7 into the form fields, whichever column was
     ''' clicked. Cells holding A, B and C in columns 2, 3 and 4 give "A (B - C)".
     ''' </summary>
     Private Sub GridÖgrenci_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridÖgrenci.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         With GridÖgrenci
             ÖgrenciSınıfNo = .Rows(e.RowIndex).Cells(2).Value & " (" & .Rows(e.RowIndex).Cells(3).Value & " - " & .Rows(e.RowIndex).Cells(4).Value & ")"
             OlaydakiDurumu = .Rows(e.RowIndex).Cells(5).Value
