@@ -151,7 +151,7 @@ Public Class Frm06YaziliUyari
                         ' The previous student is found again by number and name. If several rows
                         ' match, the last one becomes current. If none match, the earlier
                         ' selection values are still passed to ÖgrenciBilgiGöster.
-                        If ÖgrNo = .Rows(i).Cells(2).Value And ÖgrAdSoyad = .Rows(i).Cells(3).Value Then
+                        If .Rows(i).Visible AndAlso (ÖgrNo = .Rows(i).Cells(2).Value And ÖgrAdSoyad = .Rows(i).Cells(3).Value) Then
                             .CurrentCell = .Rows(i).Cells(1)
                             ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(1).Value
                             ÖgrNo = .Rows(.CurrentCell.RowIndex).Cells(2).Value
@@ -192,9 +192,9 @@ Public Class Frm06YaziliUyari
                     .Rows(i - 1).Cells(1).Value = rs.Fields("sınıf").Value & ""
                     .Rows(i - 1).Cells(2).Value = rs.Fields("okulno").Value & ""
                     .Rows(i - 1).Cells(3).Value = rs.Fields("adsoyad").Value & ""
-                    ' Null fields still give " - ", so column 4 is never empty in this list.
-                    ' Clicking any row here therefore goes through ÖgrenciYaziliUyariGöster.
-                    .Rows(i - 1).Cells(4).Value = rs.Fields("yaziliuyaritarihi").Value & " - " & rs.Fields("yaziliuyarisayisi").Value & ""
+                    ' Column 4 is filled only for ALDI rows. Clicking a row with an empty cell
+                    ' goes through ÖgrenciBilgiGöster, otherwise through ÖgrenciYaziliUyariGöster.
+                    .Rows(i - 1).Cells(4).Value = If((rs.Fields("yaziliuyari").Value & "").Trim = "ALDI", rs.Fields("yaziliuyaritarihi").Value & " - " & rs.Fields("yaziliuyarisayisi").Value & "", "")
                     .Rows(i - 1).Cells(5).Value = rs.Fields("cezagünsayısı").Value & " " & rs.Fields("verilenceza").Value & ""
                     rs.MoveNext()
                 Loop
@@ -876,6 +876,7 @@ tekrar1:
                         MaddeAciklamasi()
                     Else
                         CBoxMadde.Text = rs0.Fields("yaziliuyarimadde").Value & ""
+                        TXTdavranis.Text = rs0.Fields("yaziliuyaridavranis").Value & ""
                     End If
 
                     If (rs0.Fields("yaziliuyaritarihi").Value & "") = "" Then
@@ -1035,7 +1036,12 @@ tekrar1:
             ' Only the current grid row is changed, and nothing is re-queried. Column 4 is written
             ' as "date - sayı - no", the same shape ÖgrencigösterCeza produces.
             .Rows(.CurrentCell.RowIndex).Cells(1).Value = TXTsınıf.Text
+            .Rows(.CurrentCell.RowIndex).Cells(2).Value = TXTno.Text
+            .Rows(.CurrentCell.RowIndex).Cells(3).Value = TXTadsoyad.Text
             .Rows(.CurrentCell.RowIndex).Cells(4).Value = TxtTarih.Value.ToShortDateString & " - " & TXTUyariSayi.Text.ToString & " - " & TXTuyariNo.Text.ToString
+            ÖgrSınıf = TXTsınıf.Text
+            ÖgrNo = TXTno.Text
+            ÖgrAdSoyad = TXTadsoyad.Text
         End With
 
         MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
@@ -1161,6 +1167,7 @@ tekrar1:
             myTable.SetWidths(Fw5)
 
             For i As Integer = 0 To .Rows.Count - 1
+                If Not .Rows(i).Visible Then Continue For
                 For j As Integer = 0 To .ColumnCount - 1
                     YaziArama = .Rows(i).Cells(j).Value
                     myCell = New PdfPCell(New Phrase(YaziArama, Font6))
@@ -1373,7 +1380,7 @@ tekrar1:
             ' This reloads the list, then shows the current row's details from Ögrenciler.
             Göster()
             With GridÖgrenciler
-                If .CurrentCell.RowIndex < 0 Then
+                If .CurrentCell Is Nothing OrElse .CurrentCell.RowIndex < 0 Then
                     Exit Sub
                 End If
 
