@@ -47,9 +47,10 @@ Public Class Frm06YaziliUyari
         dsp_Modül.KurumBilgiAl()
         If dsp_Modül.ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", MsgBoxStyle.Critical, "UYARI")
-            ' Close does not leave this handler, so the lines below still run with an empty school
-            ' year.
+            ' Close does not leave this handler, so it returns here instead of running the lines
+            ' below with an empty school year.
             Me.Close()
+            Return
         End If
 
         TxtTarih.Text = Now.Date
@@ -164,8 +165,8 @@ Public Class Frm06YaziliUyari
 
     ''' <summary>
     ''' Reloads the grid from the option chosen, reapplies the header filters, and reselects the
-    ''' student held in ÖgrNo and ÖgrAdSoyad. When no student was selected before, the first row is
-    ''' taken.
+    ''' student held in ÖgrNo and ÖgrAdSoyad. When no student was selected before, the first visible
+    ''' row is taken.
     ''' </summary>
     Public Sub Göster()
         Me.Cursor = Cursors.WaitCursor
@@ -183,7 +184,7 @@ Public Class Frm06YaziliUyari
                     For xi = 0 To .Rows.Count - 1
                         ' A student is matched by both number and name. Neither one alone is
                         ' treated as unique.
-                        If ÖgrNo = .Rows(xi).Cells(3).Value And ÖgrAdSoyad = .Rows(xi).Cells(4).Value Then
+                        If ÖgrNo = .Rows(xi).Cells(3).Value And ÖgrAdSoyad = .Rows(xi).Cells(4).Value AndAlso .Rows(xi).Visible Then
                             .CurrentCell = .Rows(xi).Cells(1)
                             ÖgrOkul = .Rows(.CurrentCell.RowIndex).Cells(1).Value
                             ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(2).Value
@@ -192,13 +193,16 @@ Public Class Frm06YaziliUyari
                         End If
                     Next
                 Else
-                    .CurrentCell = .Rows(0).Cells(1)
-                    ÖgrOkul = .Rows(.CurrentCell.RowIndex).Cells(1).Value
-                    ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(2).Value
-                    ÖgrNo = .Rows(.CurrentCell.RowIndex).Cells(3).Value
-                    ÖgrAdSoyad = .Rows(.CurrentCell.RowIndex).Cells(4).Value
-                    YaziliUyariT = .Rows(.CurrentCell.RowIndex).Cells(5).Value
-                    YaziliUyariS = .Rows(.CurrentCell.RowIndex).Cells(6).Value
+                    Dim xİlk As Integer = .Rows.GetFirstRow(DataGridViewElementStates.Visible)
+                    If xİlk >= 0 Then
+                        .CurrentCell = .Rows(xİlk).Cells(1)
+                        ÖgrOkul = .Rows(.CurrentCell.RowIndex).Cells(1).Value
+                        ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(2).Value
+                        ÖgrNo = .Rows(.CurrentCell.RowIndex).Cells(3).Value
+                        ÖgrAdSoyad = .Rows(.CurrentCell.RowIndex).Cells(4).Value
+                        YaziliUyariT = .Rows(.CurrentCell.RowIndex).Cells(5).Value
+                        YaziliUyariS = .Rows(.CurrentCell.RowIndex).Cells(6).Value
+                    End If
                 End If
 
                 ÖgrenciSec()
@@ -905,8 +909,9 @@ RaporAdı:
     ''' </summary>
     Sub ÖgrenciSec()
         With GridÖgrenciler
-            ' A negative index means there is no current row, so nothing is loaded.
-            If .CurrentCell.RowIndex < 0 Then Return
+            ' No current cell or a negative index means there is no current row, so nothing is
+            ' loaded.
+            If .CurrentCell Is Nothing OrElse .CurrentCell.RowIndex < 0 Then Return
             ÖgrOkul = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             ÖgrNo = .Rows(.CurrentCell.RowIndex).Cells(3).Value
@@ -939,7 +944,9 @@ RaporAdı:
                 If System.IO.File.Exists(ResimYolu) Then
                     Dim Path As String = ResimYolu
                     Using Stream = New IO.FileStream(Path, IO.FileMode.Open, IO.FileAccess.Read)
-                        image1.Image = System.Drawing.Image.FromStream(Stream)
+                        Using xResim = System.Drawing.Image.FromStream(Stream)
+                            image1.Image = New System.Drawing.Bitmap(xResim)
+                        End Using
                     End Using
                 End If
 
@@ -956,16 +963,16 @@ RaporAdı:
                     CBoxCeza.Text = dsp_Modül.rs0.Fields("yaziliuyariceza").Value & ""
                 End If
                 If dsp_Modül.rs0.Fields("yaziliuyarimadde").Value & "" = "" Then
-                    ' Setting the index to 0 requires at least one article in CBoxMadde. MaddeAl
-                    ' leaves the list empty when cezamaddeleri has no KINAMA articles for this
-                    ' school type.
-                    CBoxMadde.SelectedIndex = 0
+                    ' Index 0 is set only when CBoxMadde has an article. MaddeAl leaves the list
+                    ' empty when cezamaddeleri has no KINAMA articles for this school type.
+                    If CBoxMadde.Items.Count > 0 Then CBoxMadde.SelectedIndex = 0
                     MaddeAciklamasi()
                 Else
                     ' Assigning Text raises SelectedIndexChanged when the article changes, and
                     ' that handler replaces TXTdavranis with the article's stock description,
-                    ' overwriting the stored text loaded just above.
+                    ' so the stored text is loaded again below.
                     CBoxMadde.Text = dsp_Modül.rs0.Fields("yaziliuyarimadde").Value & ""
+                    TXTdavranis.Text = dsp_Modül.rs0.Fields("yaziliuyaridavranis").Value & ""
                 End If
                 If dsp_Modül.rs0.Fields("yaziliuyaritarihi").Value & "" = "" Then
                     TxtTarih.Text = Now.Date
@@ -1017,7 +1024,9 @@ RaporAdı:
                     If System.IO.File.Exists(ResimYolu) Then
                         Dim Path As String = ResimYolu
                         Using Stream = New IO.FileStream(Path, IO.FileMode.Open, IO.FileAccess.Read)
-                            image1.Image = System.Drawing.Image.FromStream(Stream)
+                            Using xResim = System.Drawing.Image.FromStream(Stream)
+                                image1.Image = New System.Drawing.Bitmap(xResim)
+                            End Using
                         End Using
                     End If
 
@@ -1034,13 +1043,14 @@ RaporAdı:
                         CBoxCeza.Text = dsp_Modül.rs0.Fields("yaziliuyariceza").Value & ""
                     End If
                     If dsp_Modül.rs0.Fields("yaziliuyarimadde").Value & "" = "" Then
-                        CBoxMadde.SelectedIndex = 0
+                        If CBoxMadde.Items.Count > 0 Then CBoxMadde.SelectedIndex = 0
                         MaddeAciklamasi()
                     Else
                         ' Same effect as in ÖgrenciBilgiGöster: a changed article selection
-                        ' reloads TXTdavranis from cezamaddeleri and overwrites the stored
-                        ' description.
+                        ' reloads TXTdavranis from cezamaddeleri, so the stored description is
+                        ' set again below.
                         CBoxMadde.Text = dsp_Modül.rs0.Fields("yaziliuyarimadde").Value & ""
+                        TXTdavranis.Text = dsp_Modül.rs0.Fields("yaziliuyaridavranis").Value & ""
                     End If
                     If dsp_Modül.rs0.Fields("yaziliuyaritarihi").Value & "" = "" Then
                         TxtTarih.Text = Now.Date
@@ -1109,7 +1119,7 @@ RaporAdı:
         TXTdavranis.Text = ""
 
         CBoxCeza.SelectedIndex = 0
-        CBoxMadde.SelectedIndex = 0
+        If CBoxMadde.Items.Count > 0 Then CBoxMadde.SelectedIndex = 0
         TxtTarih.Value = Now.Date
         ' Unlike the Load handler, the sayı and the sequence number go into separate boxes here.
         TXTUyariSayi.Text = dsp_Modül.UyariSayi
@@ -1124,6 +1134,7 @@ RaporAdı:
     ''' </summary>
     Private Sub BtnKaydet_Click(sender As Object, e As EventArgs) Handles BtnKaydet.Click
         With GridÖgrenciler
+            If .CurrentCell Is Nothing Then Return
             Dim xYaziliUyari As String = .Rows(.CurrentCell.RowIndex).Cells(5).Value & ""
             If xYaziliUyari <> "" Then
                 MessageBox.Show("YAZILI UYARI ÖĞRETİM YILI BOYUNCA 1 KERE VERİLİR. BU ÖĞRENCİ DAHA ÖNCE YAZILI UYARI ALMIŞ.", "UYARI", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1137,22 +1148,29 @@ RaporAdı:
     End Sub
 
     ''' <summary>
-    ''' The next sequence number is the count of records marked ALDI in this school year plus one.
-    ''' With 7 warnings recorded it returns 8. Deleting a warning lowers the count, so a later
-    ''' warning can get a number already printed.
+    ''' The next sequence number is one more than the larger of the count of records marked ALDI in
+    ''' this school year and the highest sequence number stored in them. With 7 warnings recorded,
+    ''' numbered 1 to 7, it returns 8.
     ''' </summary>
     Public Function UyariNoAl() As Integer
         Dim xceza As String = "ALDI"
         Dim sayi As Integer = 0
+        Dim enBüyük As Integer = 0
         Dim SorguCümlesi As String
-        SorguCümlesi = "SELECT COUNT(*) FROM olayÖgrenciler where yaziliuyari=? and ögretimyılı=?"
+        SorguCümlesi = "SELECT yaziliuyarisayisi FROM olayÖgrenciler where yaziliuyari=? and ögretimyılı=?"
         dsp_Modül.rs1 = New ADODB.Recordset
         dsp_Modül.rs1.Open(SorguKomutu(SorguCümlesi, xceza, dsp_Modül.ÖgretimYılı), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        sayi += dsp_Modül.rs1.Fields(0).Value
+        While Not dsp_Modül.rs1.EOF
+            sayi += 1
+            Dim parçalar() As String = (dsp_Modül.rs1.Fields(0).Value & "").Split(New String() {" - "}, StringSplitOptions.None)
+            Dim xNo As Integer
+            If parçalar.Length > 1 AndAlso Integer.TryParse(parçalar(parçalar.Length - 1).Trim(), xNo) Then enBüyük = Math.Max(enBüyük, xNo)
+            dsp_Modül.rs1.MoveNext()
+        End While
         dsp_Modül.rs1.Close()
         dsp_Modül.rs1 = Nothing
 
-        Return sayi + 1
+        Return Math.Max(sayi, enBüyük) + 1
     End Function
 
     Sub ÖgrenciBilgiGüncelle(xÖgrOkul As String, xÖgrNo As String, xÖgrAd As String, xYeniSınıf As String, xYeniÖgrno As String, xYeniÖgrAd As String, xYeniDogumTarihi As String, xYeniDogumyeri As String)
@@ -1357,6 +1375,7 @@ RaporAdı:
             ListeTablo.LockedWidth = True
             ListeTablo.SetWidths(ListeTabloWidth)
             For SatırSayısı As Integer = 0 To .Rows.Count - 1
+                If Not .Rows(SatırSayısı).Visible Then Continue For
                 'Grid ile yazdırmak için, gridin içindeki kolonlar tekrar gidiyor.
                 For KolonSayısı As Integer = 0 To .ColumnCount - 1
                     xCUMLE = .Rows(SatırSayısı).Cells(KolonSayısı).Value
@@ -1555,7 +1574,7 @@ RaporAdı:
             ' again after the reload.
             Göster()
             With GridÖgrenciler
-                If .CurrentCell.RowIndex < 0 Then Return
+                If .CurrentCell Is Nothing OrElse .CurrentCell.RowIndex < 0 Then Return
                 ÖgrOkul = .Rows(.CurrentCell.RowIndex).Cells(1).Value
                 ÖgrSınıf = .Rows(.CurrentCell.RowIndex).Cells(2).Value
                 ÖgrNo = .Rows(.CurrentCell.RowIndex).Cells(3).Value
