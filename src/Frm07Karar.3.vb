@@ -94,6 +94,7 @@ Partial Public Class Frm07Karar
 
     Private Sub BtnKaydet_Click(sender As System.Object, e As System.EventArgs) Handles BtnKaydet.Click
         ÖgrenciBilgiKaydet()
+        If TxtKararNo.Text = "" AndAlso CMB1.SelectedIndex >= 3 Then Exit Sub
         ÖgrenciBilgiGüncelle(ComboÖgrenciler.Text)
     End Sub
     Sub ÖgrenciBilgiKaydet()
