@@ -71,6 +71,7 @@ Partial Public Class Frm07Karar
         If Module_Pasword.DemoBoolean = False Then
             Dim xShow As New Frm17Hakkinda
             xShow.ShowDialog()
+            xShow.Dispose()
             Exit Sub
         End If
         Dim SendYazdir As New Frm07Yazdir
@@ -86,6 +87,7 @@ Partial Public Class Frm07Karar
             dsp_Modül.Üye4 = SendYazdir.yÜye4
             YazKarar()
         End If
+        SendYazdir.Dispose()
     End Sub
     Public Sub ÖgrenciBilgiAl(ByVal xAdSoyad As String)
         Dim rssql As String = "Select * from Ögrenciler where adsoyad=? and ögretimyılı=?"
