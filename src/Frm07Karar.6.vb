@@ -12,7 +12,7 @@ Partial Public Class Frm07Karar
     ''' then opens the result.
     ''' </summary>
     Sub YazKarar()
-        If TxtKararNo.Text = "" And TxtKararTarihi.Value.ToString = Nothing Then
+        If TxtKararNo.Text = "" Or TxtKararTarihi.Value.ToString = Nothing Then
             MsgBox("Karar No ve Karar Tarihi Boş olamaz.", vbCritical, "UYARI")
             Exit Sub
         End If
@@ -67,10 +67,9 @@ KontrolA:
         End If
         ' The incident text is split by position. The first 7 characters are the code, character 8
         ' is a separator, and the name starts at character 9. For example, "ABC1234 Kavga" gives
-        ' "ABC1234" and "Kavga". Text shorter than 8 characters makes the Mid length negative, and
-        ' Mid then throws.
+        ' "ABC1234" and "Kavga". Text shorter than 9 characters gives an empty name.
         OlayKodu = Mid(ComboOlaylar.Text, 1, 7)
-        OlayAdı = Mid(ComboOlaylar.Text, 9, Len(ComboOlaylar.Text) - 8)
+        OlayAdı = Mid(ComboOlaylar.Text, 9)
         ÖgrenciAdı = ComboÖgrenciler.Text
         ÖgrenciBilgiAl(ÖgrenciAdı)
         ' ADODB binds "?" markers by position, not by parameter name. The four Append calls below
@@ -99,6 +98,8 @@ KontrolA:
             MsgBox("Kayıtlı veri yok.", MsgBoxStyle.Critical, "UYARI")
             rs.Close()
             rs = Nothing
+            pw.PageEmpty = False
+            doc.Close()
             ' The cursor is reset here because this early exit skips the reset at the end of the
             ' method.
             Me.Cursor = Cursors.Default
