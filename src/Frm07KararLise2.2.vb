@@ -44,6 +44,7 @@ Partial Public Class Frm07KararLise2
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", MsgBoxStyle.Critical, "UYARI")
             Close()
+            Exit Sub
         End If
         ' This must run before any click on row 12, because that row's combo copies its choices
         ' from CMB3.
