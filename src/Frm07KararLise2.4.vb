@@ -65,9 +65,9 @@ Partial Public Class Frm07KararLise2
                     If (rs.Fields("cezagünsayısı").Value & "") <> "" Then .Rows(16).Cells(1).Value = (rs.Fields("cezagünsayısı").Value & "")
                     If (rs.Fields("cezauygulamatarihi").Value & "") <> "" Then .Rows(17).Cells(1).Value = (rs.Fields("cezauygulamatarihi").Value & "")
                     If (rs.Fields("inddavranışpuanı").Value & "") <> "" Then .Rows(18).Cells(1).Value = (rs.Fields("inddavranışpuanı").Value & "")
+                    DavPuanı = Val(rs.Fields("davranışpuanı").Value & "")
                     If (rs.Fields("davranışpuanı").Value & "") <> "" Then
                         .Rows(19).Cells(1).Value = (rs.Fields("davranışpuanı").Value & "")
-                        DavPuanı = Val(rs.Fields("davranışpuanı").Value & "")
                     End If
                     If (rs.Fields("karar").Value & "") <> "" Then .Rows(20).Cells(1).Value = (rs.Fields("karar").Value & "")
                 Else
@@ -97,8 +97,8 @@ Partial Public Class Frm07KararLise2
                     DavPuanı = Val(rs.Fields("davranışpuanı").Value & "")
                 End If
                 If System.IO.File.Exists(xResimYolu) = True Then
-                    Using stream As New FileStream(xResimYolu, FileMode.Open, FileAccess.Read)
-                        image1.Image = Image.FromStream(stream)
+                    Using stream As New FileStream(xResimYolu, FileMode.Open, FileAccess.Read), geciciResim As Image = Image.FromStream(stream)
+                        image1.Image = New Bitmap(geciciResim)
                     End Using
                 End If
 
