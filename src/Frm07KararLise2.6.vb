@@ -89,8 +89,8 @@ Partial Public Class Frm07KararLise2
         ' The combo text is split by position. The first seven characters are the code, the eighth
         ' is skipped as a separator, and the rest from position nine is the name. Example: a
         ' 20-character text gives a 7-character code and a 12-character name (20 - 8). A text
-        ' shorter than eight characters gives Mid a negative length and raises an error.
-        OlayAdı = Mid(ComboOlaylar.Text, 9, Len(ComboOlaylar.Text) - 8)
+        ' of eight characters or fewer gives an empty name.
+        OlayAdı = Mid(ComboOlaylar.Text, 9)
 
         ' Karar no and date come from column 1 of grid rows 0 and 1. The & "" turns a Nothing cell
         ' value into an empty string instead of failing.
@@ -122,6 +122,8 @@ Partial Public Class Frm07KararLise2
         ' read below takes the first one, which is the current record after Open.
         If rs.EOF And rs.BOF Then
             MsgBox("Kayıtlı veri yok.", MsgBoxStyle.Critical, "UYARI")
+            writer.PageEmpty = False
+            doc.Close()
         Else
 
         '1
