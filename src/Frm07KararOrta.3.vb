@@ -263,11 +263,19 @@ Partial Public Class Frm07KararOrta
                 TxtKararTarihi.Value = rs("karartarihi").Value & ""
             End If
             ' An empty kararno means no decision has been saved yet. Default statement texts are
-            ' filled in first, and only stored non-empty fields override them or the event
-            ' details.
+            ' filled in first and the decision fields are emptied, and only stored non-empty
+            ' fields override them or the event details.
             If rs("kararno").Value & "" = "" Then
                 TXT3.Text = "DAVRANIŞININ HATALI OLDUĞUNU KABUL EDİYOR"
                 TXT4.Text = "DAVRANIŞIN HATALI OLDUĞU YÖNÜNDE"
+                CMB4.Text = Nothing
+                TXT6.Text = ""
+                CMB0.Text = Nothing
+                CMB1.Text = Nothing
+                CMB3.Text = Nothing
+                LBLCEZA.Text = ""
+                TXT9.Text = ""
+                TXT10.Text = ""
                 If rs("cezayeri").Value & "" <> "" Then TXT0.Text = rs("cezayeri").Value & ""
                 If rs("cezatarihi").Value & "" <> "" Then TXT1.Text = rs("cezatarihi").Value & ""
                 If rs("cezacesidi").Value & "" <> "" Then CMB4.Text = rs("cezacesidi").Value & ""
