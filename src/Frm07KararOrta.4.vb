@@ -56,7 +56,7 @@ Partial Public Class Frm07KararOrta
         CezaMaddeNo = CMB3.Text
         ' These are cleared before the lookup so that an article with no matching row leaves them
         ' empty instead of showing the previous article's values.
-        TXT10.Text = ""
+        TXT9.Text = ""
         LBLCEZA.Text = ""
         Dim sql As String = "Select * from cezamaddeleri where okultürü='" & Replace(OkulTürü, "'", "''") & "' and madde='" & Replace(CezaMaddeNo, "'", "''") & "'"
         rs1 = New ADODB.Recordset
