@@ -58,7 +58,9 @@ Partial Public Class Frm07KararOrta
 
             ' FileMode.Create overwrites any file of this name. The stream is handed to the writer
             ' and closed with doc.Close.
-            Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosya.ToString, FileMode.Create))
+            Dim akış As New FileStream(dosya.ToString, FileMode.Create)
+            Try
+            Dim writer As PdfWriter = PdfWriter.GetInstance(doc, akış)
 
             Dim bfArialUnicode As BaseFont
             ' Tahoma is loaded with IDENTITY_H encoding and embedded, so Turkish letters such as
@@ -81,10 +83,9 @@ Partial Public Class Frm07KararOrta
 
             ' Assumes the combo text is a 7-character event code, one separator character, then
             ' the event name. For a 20-character text the name is characters 9 to 20 (12
-            ' characters). With fewer than 8 characters the length Len - 8 becomes negative, and
-            ' Mid rejects that with an exception.
+            ' characters). With fewer than 9 characters the name is empty.
             OlayKodu = Mid(ComboOlaylar.Text, 1, 7)
-            OlayAdı = Mid(ComboOlaylar.Text, 9, Len(ComboOlaylar.Text) - 8)
+            OlayAdı = Mid(ComboOlaylar.Text, 9)
 
             ÖgrenciAdı = ComboÖgrenciler.Text
 
@@ -106,6 +107,7 @@ Partial Public Class Frm07KararOrta
             ' from the first one, since the cursor is never moved.
             If (rs.EOF And rs.BOF) Then
                 MsgBox("Kayıtlı veri yok.", MsgBoxStyle.Critical, "UYARI")
+                doc.Add(New Paragraph("Kayıtlı veri yok.", f3))
             Else
 
                 Dim satır As String = ""
@@ -1320,6 +1322,9 @@ Partial Public Class Frm07KararOrta
             ' has to happen before PdfReader opens the same file below, because a still-open
             ' stream would leave the file incomplete for the reader.
             doc.Close()
+            Finally
+                akış.Close()
+            End Try
 
             ' The watermark branch runs only when DemoBoolean is False. In the other case the
             ' unstamped report is opened directly.
