@@ -63,6 +63,7 @@ Partial Public Class Frm07KararOrta2
             sorgu = "Select * from OlayÖgrenciler where olaykodu='" & Replace(OlayKodu, "'", "''") & "' and adsoyad='" & Replace(ÖgrenciAdı, "'", "''") & "' and ögretimyılı='" & Replace(ÖgretimYılı, "'", "''") & "'"
             rs = New ADODB.Recordset
             rs.Open(sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Try
             ' EOF and BOF are both true only when no row matched, so a new record is added.
             ' Otherwise the first matching record is updated.
             If rs.EOF And rs.BOF Then
@@ -110,8 +111,11 @@ Partial Public Class Frm07KararOrta2
                 rs.Update()
 
             End If
-            rs.Close()
-            rs = Nothing
+            Finally
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+                rs = Nothing
+            End Try
             MsgBox("Kayıt tamamlandı.", MsgBoxStyle.Information, "BİLGİ")
         End With
 
