@@ -82,7 +82,10 @@ Partial Public Class Frm07KararOrta2
                 If System.IO.File.Exists(xResimYolu) Then
                     Dim xPath = xResimYolu
                     Using fs = New FileStream(xPath, FileMode.Open, FileAccess.Read)
-                        image1.Image = System.Drawing.Image.FromStream(fs)
+                        Dim ms As New MemoryStream()
+                        fs.CopyTo(ms)
+                        ms.Position = 0
+                        image1.Image = System.Drawing.Image.FromStream(ms)
                     End Using
                 End If
 
