@@ -17,6 +17,7 @@ Partial Public Class Frm07KararOrta2
 
 
         With GridÖgrenciler
+            If .CurrentCell Is Nothing Then Exit Sub
             ÖgrenciAdı = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             ResimYolu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
         End With
