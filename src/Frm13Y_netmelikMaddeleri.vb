@@ -164,6 +164,7 @@ AAA:        If K < .Rows.Count AndAlso .Rows(K).Cells(0).Value = "" Then
             Dim MaddeSec As String = "Select * from cezamaddeleri"
             dsp_Modül.rs = New ADODB.Recordset
             dsp_Modül.rs.Open(MaddeSec, dsp_Modül.conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Try
             For i As Integer = 0 To .Rows.Count - 1
                 dsp_Modül.rs.AddNew()
                 dsp_Modül.rs.Fields("okultürü").Value = xOkulTürü
@@ -172,8 +173,11 @@ AAA:        If K < .Rows.Count AndAlso .Rows(K).Cells(0).Value = "" Then
                 dsp_Modül.rs.Fields("açıklama").Value = .Rows(i).Cells(2).Value & ""
                 dsp_Modül.rs.Update()
             Next
-            dsp_Modül.rs.Close()
-            dsp_Modül.rs = Nothing
+            Finally
+                If dsp_Modül.rs.EditMode <> ADODB.EditModeEnum.adEditNone Then dsp_Modül.rs.CancelUpdate()
+                dsp_Modül.rs.Close()
+                dsp_Modül.rs = Nothing
+            End Try
         End With
     End Sub
 
@@ -186,15 +190,15 @@ AAA:        If K < .Rows.Count AndAlso .Rows(K).Cells(0).Value = "" Then
     Sub Arama(GridAdi As DataGridView)
         Try
             For Each Row As DataGridViewRow In GridAdi.Rows
+                Dim Bulundu As Boolean = False
                 For Each cell As DataGridViewCell In Row.Cells
                     If cell.Value IsNot Nothing Then
                         If cell.Value.ToString().ToLower().Contains(TxtArama.Text.ToLower()) Then
-                            Row.Visible = True
-                        Else
-                            Row.Visible = False
+                            Bulundu = True
                         End If
                     End If
                 Next
+                Row.Visible = Bulundu
             Next
         Catch ex As Exception
         End Try
