@@ -171,6 +171,11 @@ Public Class Frm14Dizipusulasi
             Grid2.Rows(Sira - 1).Cells(1).Value = Konu
             .Rows.RemoveAt(.CurrentCell.RowIndex)
 
+            ' Grid1 is renumbered so the list stays 1..n after a removal.
+            For a = 0 To .Rows.Count - 1
+                .Rows(a).Cells(0).Value = a + 1
+            Next
+
             If Grid2.Rows.Count > 0 Then BtnCikar.Enabled = True
             If Not .Rows.Count > 0 Then BtnEkle.Enabled = False
             ' Reordering needs at least two rows. With one row, both move buttons stay off until a
