@@ -17,6 +17,7 @@ Public Class Frm16GeriYükleme
     Private Sub BtnGeriYükle_Click(sender As Object, e As EventArgs) Handles BtnGeriYükle.Click
         On Error GoTo hatavar
         Dim YedekAdı As String
+        Dim Kapatıldı As Boolean = False
         Dim Geriyükleme As New OpenFileDialog
         Geriyükleme.Title = "YEDEK VERİ TABANI KAYDET"
         Geriyükleme.Filter = "Yedek veri tabanı dosyası(*.mdb)|*.mdb|Tüm Dosyalar(*.*)|*.*"
@@ -26,16 +27,19 @@ Public Class Frm16GeriYükleme
         If YedekAdı = "" Then GoTo 10
         YedekYolu = YedekAdı
         BaglantıKapat()
-        ' Deleted first because File.Copy does not overwrite; the connection is closed beforehand
-        ' so the file is not held open.
-        File.Delete(mdbYolu)
-        File.Copy(YedekYolu, mdbYolu)
+        Kapatıldı = True
+        ' The backup is read whole before the working file is written, so a backup that can't be
+        ' read, or the working file itself, leaves it as it was; the connection is closed
+        ' beforehand so the file is not held open.
+        File.WriteAllBytes(mdbYolu, File.ReadAllBytes(YedekYolu))
         Baglan()
+        Kapatıldı = False
         TablolarınKontrolü()
         MsgBox("Veritabanı geri yükleme işlemi tamamlandı.", vbOKOnly + vbInformation, "BİLGİ")
         Exit Sub
 hatavar:
         Call RealHata(Err.Number, Err.Description)
+        If Kapatıldı Then Baglan()
     End Sub
 
     Private Sub Frm16GeriYükleme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
