@@ -105,8 +105,8 @@ Partial Public Class Frm05ifadeTutanaklari
                     ifadeMetni = ""
                     SavunmaMetni = ""
                 End If
-                SeçimKontrol()
             End If
+            SeçimKontrol()
         End With
 
     End Sub
