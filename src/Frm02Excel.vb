@@ -56,6 +56,7 @@ Public Class Frm02Excel
         Exit Sub
 Hata:
         RealHata(Err.Number, Err.Description)
+        ExcelKapat(xlWorkbook, xlApp)
     End Sub
 
 
@@ -91,6 +92,7 @@ Hata:
         Dim SayfaAdı As String = TXTfoto2.Text
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         Dim xlWorkbook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Open(ExcelDosya)
+        Try
         ' The sheet is found by the name in TXTfoto2, so that name must exist in the workbook.
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkbook.Sheets(SayfaAdı)
         Dim xlRange As Microsoft.Office.Interop.Excel.Range = xlWorksheet.UsedRange
@@ -183,6 +185,12 @@ AtlaSonra:
         ReleaseObject(xlWorksheet)
         ReleaseObject(xlWorkbook)
         ReleaseObject(xlApp)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            RealHata(Err.Number, Err.Description)
+            ExcelKapat(xlWorkbook, xlApp)
+            Exit Sub
+        End Try
         SeçimKontrol()
         Me.Cursor = Cursors.Default
         Dim s2 As String = "DATAYA AKTAR butonuna tıklatarak verileri Dataya aktarınız."
@@ -198,6 +206,7 @@ AtlaSonra:
         Dim SayfaAdı As String = TXTfoto2.Text
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         Dim xlWorkbook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Open(ExcelDosya)
+        Try
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkbook.Sheets(SayfaAdı)
         Dim xlRGW As Microsoft.Office.Interop.Excel.Worksheet = xlWorkbook.Sheets(SayfaAdı)
         Dim xlRange As Microsoft.Office.Interop.Excel.Range = xlRGW.UsedRange
@@ -245,7 +254,7 @@ AtlaSonra:
         ' The class is the two characters before ". Sınıf" in A2, trimmed. "… 10. Sınıf …" gives
         ' "10". A2 must hold text, and the last match wins.
         For X As Integer = 1 To xlRGR.Value2.ToString.Length
-            If Mid(xlRGR.Value2.ToString, X, 7) = ". Sınıf" Then sinif = Mid(xlRGR.Value2.ToString, X - 2, 2)
+            If Mid(xlRGR.Value2.ToString, X, 7) = ". Sınıf" Then sinif = Mid(xlRGR.Value2.ToString, Math.Max(1, X - 2), Math.Min(2, X - 1))
         Next
         sinif = sinif.ToString.Trim
 
@@ -379,6 +388,12 @@ AtlaSonra2:
         ReleaseObject(xlWorksheet)
         ReleaseObject(xlWorkbook)
         ReleaseObject(xlApp)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            RealHata(Err.Number, Err.Description)
+            ExcelKapat(xlWorkbook, xlApp)
+            Exit Sub
+        End Try
 
         SeçimKontrol()
         Me.Cursor = Cursors.Default
@@ -396,6 +411,7 @@ AtlaSonra2:
         Dim SayfaAdı As String = TXTfoto2.Text
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         Dim xlWorkbook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Open(ExcelDosya)
+        Try
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkbook.Sheets(SayfaAdı)
         Dim sayı As Integer = 0
         For Each xlshape As Microsoft.Office.Interop.Excel.Shape In xlWorksheet.Shapes
@@ -432,7 +448,7 @@ AtlaSonra2:
         Dim xlRGR As Microsoft.Office.Interop.Excel.Range = xlWorksheet.Cells(2, 1)
         sinif = ""
         For X As Integer = 1 To xlRGR.Value2.ToString.Length
-            If Mid(xlRGR.Value2.ToString, X, 7) = ". Sınıf" Then sinif = Mid(xlRGR.Value2.ToString, X - 2, 2)
+            If Mid(xlRGR.Value2.ToString, X, 7) = ". Sınıf" Then sinif = Mid(xlRGR.Value2.ToString, Math.Max(1, X - 2), Math.Min(2, X - 1))
         Next
         sinif = sinif.ToString.Trim
 
@@ -493,6 +509,12 @@ AtlaSonra:
         ReleaseObject(xlWorksheet)
         ReleaseObject(xlWorkbook)
         ReleaseObject(xlApp)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            RealHata(Err.Number, Err.Description)
+            ExcelKapat(xlWorkbook, xlApp)
+            Exit Sub
+        End Try
 
         SeçimKontrol()
         Me.Cursor = Cursors.Default
@@ -735,6 +757,19 @@ AtlaSonra:
     ''' Releases one COM reference. Errors are ignored so cleanup of the remaining objects
     ''' continues.
     ''' </summary>
+    Private Sub ExcelKapat(ByVal wb As Excel.Workbook, ByVal uyg As Excel.Application)
+        Try
+            If wb IsNot Nothing Then wb.Close(False)
+        Catch
+        End Try
+        Try
+            If uyg IsNot Nothing Then uyg.Quit()
+        Catch
+        End Try
+        If wb IsNot Nothing Then ReleaseObject(wb)
+        If uyg IsNot Nothing Then ReleaseObject(uyg)
+    End Sub
+
     Private Sub ReleaseObject(ByVal obj As Object)
         Try
             System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
