@@ -106,6 +106,7 @@ Public Class Frm09DavranisPuaniGirisi
                         ' Val stores KARAR NO as a number, so the N0 format and the numeric sort
                         ' apply. An empty value shows as 0.
                         .Rows(bSatır - 1).Cells(3).Value = Val(rs.Fields("kararno").Value & "") 'KARAR NO
+                        .Rows(bSatır - 1).Cells(3).Tag = rs.Fields("kararno").Value & ""
                         .Rows(bSatır - 1).Cells(4).Value = rs.Fields("karartarihi").Value & ""                    'KARAR TARİHİ
                         .Rows(bSatır - 1).Cells(5).Value = rs.Fields("adsoyad").Value & ""                    'Ad Soyad
                         .Rows(bSatır - 1).Cells(6).Value = rs.Fields("sınıf").Value & ""                    'Sınıf
@@ -146,6 +147,7 @@ Public Class Frm09DavranisPuaniGirisi
                     .Rows(bSatır - 1).Cells(1).Value = False                               'SEÇ
                     .Rows(bSatır - 1).Cells(2).Value = iögretimYılı                               'ÖĞRETİM YILI
                     .Rows(bSatır - 1).Cells(3).Value = Val(rs.Fields("kararno").Value & "") 'KARAR NO
+                    .Rows(bSatır - 1).Cells(3).Tag = rs.Fields("kararno").Value & ""
                     .Rows(bSatır - 1).Cells(4).Value = rs.Fields("karartarihi").Value & ""                    'KARAR TARİHİ
                     .Rows(bSatır - 1).Cells(5).Value = rs.Fields("adsoyad").Value & ""                    'Ad Soyad
                     .Rows(bSatır - 1).Cells(6).Value = rs.Fields("sınıf").Value & ""                    'Sınıf
@@ -172,7 +174,7 @@ Public Class Frm09DavranisPuaniGirisi
             For satır = 0 To .Rows.Count - 1
                 If .Rows(satır).Cells(1).Value = True Then
                     iögretimYılı = .Rows(satır).Cells(2).Value
-                    iÖgrenciKararNo = .Rows(satır).Cells(3).Value
+                    iÖgrenciKararNo = .Rows(satır).Cells(3).Tag & ""
                     iÖgrenciKararTarihi = .Rows(satır).Cells(4).Value
                     iÖgrenciAd = .Rows(satır).Cells(5).Value
                     iÖgrenciSınıf = .Rows(satır).Cells(6).Value
@@ -190,17 +192,17 @@ Public Class Frm09DavranisPuaniGirisi
                     rs = New Recordset
                     rs.Open(KomutOluştur(sSQL, iögretimYılı, iÖgrenciKararNo, iÖgrenciKararTarihi, iÖgrenciAd, iÖgrenciSınıf, iÖgrenciNo), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     If rs.EOF And rs.BOF Then
+                        MsgBox(iÖgrenciAd & " adlı öğrenci için kayıt bulunamadı." & vbNewLine & "KAYIT EDİLMEYECEK.", MsgBoxStyle.Critical, "UYARI")
                     Else
                         ' Update writes only the current record, so if several records match, only
                         ' the first changes.
                         rs.Fields("iadetarih").Value = iTarih : rs.Fields("iadedurumu").Value = iDurum : rs.Update()
+                        .Rows(satır).Cells(9).Value = iTarih
+                        .Rows(satır).Cells(10).Value = iDurum
+                        If .Rows(satır).Cells(10).Value = "İADE EDİLDİ" Then .Rows.Item(satır).DefaultCellStyle.BackColor = Color.GreenYellow
+                        If .Rows(satır).Cells(10).Value = "İADE EDİLMEDİ" Then .Rows.Item(satır).DefaultCellStyle.BackColor = Color.IndianRed
                     End If
                     rs.Close() : rs = Nothing
-                    ' The grid cells are updated whether or not a record matched.
-                    .Rows(satır).Cells(9).Value = iTarih
-                    .Rows(satır).Cells(10).Value = iDurum
-                    If .Rows(satır).Cells(10).Value = "İADE EDİLDİ" Then .Rows.Item(satır).DefaultCellStyle.BackColor = Color.GreenYellow
-                    If .Rows(satır).Cells(10).Value = "İADE EDİLMEDİ" Then .Rows.Item(satır).DefaultCellStyle.BackColor = Color.IndianRed
                 End If
             Next satır
         End With
