@@ -95,7 +95,7 @@ Public Class Frm05ifadeMetni
     End Sub
 
     Private Sub BtnYapistir_Click(sender As Object, e As EventArgs) Handles BtnYapistir.Click
-        ' This replaces the whole text; non-text clipboard content pastes as empty.
-        TXTifadeMetni.Text = System.Windows.Forms.Clipboard.GetText
+        ' This replaces the whole text; non-text clipboard content leaves it as it is.
+        If System.Windows.Forms.Clipboard.ContainsText() Then TXTifadeMetni.Text = System.Windows.Forms.Clipboard.GetText
     End Sub
 End Class
