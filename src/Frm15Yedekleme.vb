@@ -22,6 +22,7 @@ Public Class Frm15Yedekleme
         On Error GoTo hatavar
         Dim YolAdı As String
         Dim Varmı As Boolean
+        Dim Kapatıldı As Boolean = False
         Dim Yedekleme As New SaveFileDialog
         Yedekleme.Title = "YEDEK VERİ TABANI KAYDET"
         Yedekleme.Filter = "Yedek veri tabanı dosyası(*.mdb)|*.mdb|Tüm Dosyalar(*.*)|*.*"
@@ -29,24 +30,24 @@ Public Class Frm15Yedekleme
         YolAdı = Yedekleme.FileName
         Varmı = False
         Varmı = File.Exists(YolAdı)
-        ' File.Copy does not overwrite, so an existing target is removed only if the user agrees;
-        ' otherwise nothing is copied.
+        ' An existing target is copied over only if the user agrees; otherwise nothing is copied.
         If Varmı = True Then
-            If MsgBox("Bu isimde bir dosya zaten kayıtlı. Değiştirilsin mi?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "UYARI") = vbYes Then
-                File.Delete(YolAdı)
-            Else
+            If MsgBox("Bu isimde bir dosya zaten kayıtlı. Değiştirilsin mi?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "UYARI") <> vbYes Then
                 Exit Sub
             End If
         End If
         YedekYolu = YolAdı
         ' Closed first so the database file is not held open during the copy; Baglan reopens it.
         BaglantıKapat()
-10:     File.Copy(mdbYolu, YedekYolu)
+        Kapatıldı = True
+10:     File.WriteAllBytes(YedekYolu, File.ReadAllBytes(mdbYolu))
         Baglan()
+        Kapatıldı = False
         MsgBox("Veritabanı Yedekleme İşlemi Tamamlandı.", MsgBoxStyle.Information, "BİLGİ")
         Exit Sub
 hatavar:
         Call RealHata(Err.Number, Err.Description)
+        If Kapatıldı Then Baglan()
     End Sub
 
     Private Sub Frm15Yedekleme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
