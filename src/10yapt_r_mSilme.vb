@@ -29,6 +29,7 @@ Public Class Frm10yaptırımSilme
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical, "UYARI")
             Me.Close()
+            Exit Sub
         End If
 
         Dim i As Integer

@@ -24,11 +24,11 @@ Public Class Frm02Ögrenciler
         EnbTrue()
         KurumBilgiAl()
 
-        ' Close does not leave this handler, so the grid loading below still runs when the school
-        ' year is empty.
+        ' Close does not leave this handler, so it exits here when the school year is empty.
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", 16, "UYARI")
             Close()
+            Exit Sub
         End If
 
         OgrenciYukle()

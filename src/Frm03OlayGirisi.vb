@@ -29,10 +29,11 @@ Public Class Frm03OlayGirisi
 
         Me.Location = New Point((OtherWidth - 1070) / 2, OtherHeigth / 8)
 
-        ' Close does not stop Load, so the lines after it still run.
+        ' Close does not stop Load, so it exits here.
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical, "UYARI")
             Me.Close()
+            Exit Sub
         End If
 
         ' TXTolayadi_TextChanged enables these again once a name is typed.

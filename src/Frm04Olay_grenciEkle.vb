@@ -57,11 +57,11 @@ Public Class Frm04OlayögrenciEkle
         Me.Location = New System.Drawing.Point(screenWidth / 6, screenHeight / 10)
 
         dsp_Modül.KurumBilgiAl()
-        ' Close does not end this handler; the grid setup and event loading below still run before
-        ' the form closes.
+        ' Close does not end this handler, so it exits here.
         If dsp_Modül.ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", MsgBoxStyle.Critical, "UYARI")
             Me.Close()
+            Exit Sub
         End If
 
         GridÖgrenciBilgileriDüzenle()

@@ -41,7 +41,7 @@ Public Class Frm04OlayÖgrenciEkleOrta
         Me.Location = New Point(EkranGenişliği / 6, EkranYüksekliği / 10)
 
         KurumBilgiAl()
-        If ÖgretimYılı = "" Then : MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical, "UYARI") : Me.Close() : End If
+        If ÖgretimYılı = "" Then : MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical, "UYARI") : Me.Close() : Exit Sub : End If
 
 
         GridÖgrenciBilgileriDüzenle()

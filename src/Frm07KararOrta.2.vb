@@ -32,6 +32,7 @@ Partial Public Class Frm07KararOrta
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical + vbOKOnly, "UYARI")
             Me.Close()
+            Exit Sub
         End If
 
 

@@ -48,9 +48,9 @@ Partial Public Class Frm07KararOrta2
         If ÖgretimYılı = "" Then
             MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve " &
                    "diğer bilgileri doldurun.", MsgBoxStyle.Critical, "UYARI")
-            ' Close does not leave this method, so the loads below still run before the form
-            ' closes.
+            ' Close does not leave this method, so it exits here.
             Me.Close()
+            Exit Sub
         End If
 
         ' CMB3 must be filled before the article row is clicked, because row 12's combo copies its
