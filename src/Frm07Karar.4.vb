@@ -218,13 +218,13 @@ Partial Public Class Frm07Karar
 
     Private Sub CMB3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMB3.SelectedIndexChanged
         CezaMaddeNo = CMB3.Text
-        TXT10.Text = ""
+        TXT9.Text = ""
         LBLCEZA.Text = ""
         Dim sqlcezamaddeleri As String = "Select * from cezamaddeleri where madde='" & Replace(CezaMaddeNo, "'", "''") & "'"
         rs1 = New Recordset
         rs1.Open(sqlcezamaddeleri, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
-        ' With no matching article, LBLCEZA stays empty and TXT9 keeps its previous text.
+        ' With no matching article, LBLCEZA and TXT9 stay empty.
         If rs1.EOF = True And rs1.BOF = True Then
         Else
             rs1.MoveFirst()

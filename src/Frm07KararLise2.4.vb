@@ -180,6 +180,7 @@ Partial Public Class Frm07KararLise2
     Private Sub GridÖgrenciler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridÖgrenciler.CellClick
         ' In the student list, column 1 holds the name and column 2 the photo path.
         With GridÖgrenciler
+            If .CurrentCell Is Nothing Then Exit Sub
             ÖgrenciAdı = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             ResimYolu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
         End With
@@ -307,6 +308,7 @@ Partial Public Class Frm07KararLise2
     ''' </summary>
     Private Sub BtnKaydet_Click(sender As Object, e As EventArgs) Handles BtnKaydet.Click
         Call ÖgrenciBilgiKaydet()
+        If GridÖgrenciBilgileri.Rows(0).Cells(1).Value & "" = "" Then Exit Sub
         Call ÖgrenciBilgiGüncelle(LBLögrenci.Text)
     End Sub
 

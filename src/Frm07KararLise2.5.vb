@@ -112,6 +112,7 @@ Partial Public Class Frm07KararLise2
         If DemoBoolean = False Then
             Dim FrmHakkinda As New Frm17Hakkinda
             FrmHakkinda.ShowDialog()
+            FrmHakkinda.Dispose()
         Else
             Dim FrmOgrenciYazdir As New Frm07Yazdir
             Dim DiaRes As DialogResult = FrmOgrenciYazdir.ShowDialog
@@ -125,6 +126,7 @@ Partial Public Class Frm07KararLise2
                 Üye4 = FrmOgrenciYazdir.yÜye4
                 Call YazKarar()
             End If
+            FrmOgrenciYazdir.Dispose()
         End If
     End Sub
 

@@ -107,6 +107,7 @@ Partial Public Class Frm07KararOrta
         If DemoBoolean = False Then
             Dim HakkımdaForm As New Frm17Hakkinda
             HakkımdaForm.ShowDialog()
+            HakkımdaForm.Dispose()
             Exit Sub
         End If
         Dim YenidenAl As New Frm07Yazdir
@@ -122,6 +123,7 @@ Partial Public Class Frm07KararOrta
             ' The board members are assigned before YazKarar runs.
             Call YazKarar()
         End If
+        YenidenAl.Dispose()
     End Sub
 
     Public Sub ÖgrenciBilgiAl(ByVal xAdSoyad As String)

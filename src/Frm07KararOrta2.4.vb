@@ -159,6 +159,7 @@ Partial Public Class Frm07KararOrta2
         If DemoBoolean = False Then
             Dim NewFrm As New Frm17Hakkinda
             NewFrm.ShowDialog()
+            NewFrm.Dispose()
             Exit Sub
         End If
         Dim NewFrm1 As New Frm07Yazdir
@@ -174,6 +175,7 @@ Partial Public Class Frm07KararOrta2
             Üye4 = NewFrm1.yÜye4
             YazKarar()
         End If
+        NewFrm1.Dispose()
     End Sub
     Sub ÖgrenciBilgiAl(xAdSoyad As String)
         Dim YeniSQL As String

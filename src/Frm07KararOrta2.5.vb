@@ -85,9 +85,11 @@ Tekrar:
             rs = New Recordset
             rs.Open(Komut, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             ' Both BOF and EOF are true only when no row matched all four keys. In that case no
-            ' table content is added and no PDF is opened.
+            ' table content is added, the document is closed blank and no PDF is opened.
             If rs.EOF And rs.BOF Then
                 MsgBox("Kayıtlı veri yok.", MsgBoxStyle.Critical, "UYARI")
+                oWrite.PageEmpty = False
+                oDoc.Close()
             Else
 
                 Dim Str As String = ""
