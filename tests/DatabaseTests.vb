@@ -139,6 +139,25 @@ Public Class DatabaseTests
         File.Delete(yedek)
     End Sub
 
+    ' The working database chosen as the backup's target, then as the backup to restore: it stays,
+    ' with its row, and the program stays connected.
+    <Test>
+    Public Sub YedeklemeVeGeriYükleme_ÇalışanVeritabanıSeçilinceKalır()
+        Başlat()
+        ÖğrenciEkle("Ali Veli", "", "")
+        Answer = DialogResult.Yes
+        OnDialog = Sub(f)
+                       If f.Tag IsNot Nothing Then Return
+                       f.Tag = True
+                       f.BeginInvoke(Sub() DosyaSeç(f, Dosya))
+                   End Sub
+        Call New Frm15Yedekleme().VeriTabanıYedekle()
+        Assert.AreEqual(1, Sayı("SELECT COUNT(*) FROM Ögrenciler"))
+        Dim geri As New Frm16GeriYükleme
+        GetType(Frm16GeriYükleme).GetMethod("BtnGeriYükle_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(geri, {Nothing, EventArgs.Empty})
+        Assert.AreEqual(1, Sayı("SELECT COUNT(*) FROM Ögrenciler"))
+    End Sub
+
     ' Answers Mono's file dialog: the name typed into its box, then its Save / Open button.
     Private Shared Sub DosyaSeç(f As Form, dosya As String)
         Dim hepsi = Kontroller(f)

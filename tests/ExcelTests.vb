@@ -37,7 +37,7 @@ Public Class ExcelTests
         Dim emesem As ISheet = kt.CreateSheet("e-Mesem"), eokul As ISheet = kt.CreateSheet("e-Okul"), orta As ISheet = kt.CreateSheet("Ortaokul")
         Yaz(emesem, 1, 1, "ÖĞRENCİ LİSTESİ")
         Yaz(eokul, 2, 1, "Deneme Lisesi 10. Sınıf / A Şubesi Öğrenci Listesi")
-        Yaz(orta, 2, 1, "Deneme Ortaokulu 6. Sınıf / B Şubesi")
+        Yaz(orta, 2, 1, "6. Sınıf / B Şubesi")
         For i As Integer = 0 To 1
             Dim ö As String() = Öğrenciler(i)
             For Each x In {New With {.s = 2, .d = i + 1}, New With {.s = 3, .d = ö(0)}, New With {.s = 4, .d = ö(1)}, New With {.s = 5, .d = ö(2)}, New With {.s = 6, .d = ö(3)}, New With {.s = 8, .d = ö(5)}, New With {.s = 9, .d = "10-A"}, New With {.s = 10, .d = ö(4)}}

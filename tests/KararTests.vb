@@ -58,10 +58,17 @@ Public Class KararTests
             Runner.Messages.Clear()
             DemoBoolean = True
             Runner.OnDialog = Sub(d) CType(d, Frm07Yazdir).BtnYazdir.PerformClick()
+            Denetim(frm, "GridÖgrenciBilgileri").Rows(15).Cells(1).Value = "KINAMA"
             Denetim(frm, "BtnKaydet").PerformClick()
             Denetim(frm, "BtnYazdir").PerformClick()
             Assert.AreEqual({"Karar no girilmelidir. İŞLEM İPTAL EDİLDİ...", "Karar No BOŞ OLAMAZ."}, Runner.Messages.ToArray)
             Assert.IsFalse(File.Exists(Path.Combine(Application.StartupPath, "karar-tutanak0.pdf")))
+            Assert.AreEqual("100", Değer("select davranışpuanı from Ögrenciler"), tür)
+            ' A number taken but not saved: no record, and the document is closed, not left empty.
+            Denetim(frm, "BtnKararNoAl").PerformClick()
+            Denetim(frm, "BtnYazdir").PerformClick()
+            Assert.AreEqual("Kayıtlı veri yok.", Runner.Messages.Last, tür)
+            Assert.Greater(New FileInfo(Path.Combine(Application.StartupPath, "karar-tutanak0.pdf")).Length, 0, tür)
         Next
     End Sub
 

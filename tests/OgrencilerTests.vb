@@ -66,13 +66,15 @@ Public Class OgrencilerTests
         Dim frm = Öğrenciler()
         Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
         Kaydet(frm, "9-A", "13", "AYŞE KAYA")
+        conn.Execute("INSERT INTO Ögrenciler (ögretimyılı, sınıf, okulno, adsoyad) VALUES ('2027-2028', '10-A', '13', 'AYŞE KAYA')")
         frm.CBoxTümü.Checked = True
         frm.GridÖgrenci.Rows(0).Cells(1).Value = False
         Runner.Answer = DialogResult.Yes
         frm.BtnSil.PerformClick()
         Assert.AreEqual("Seçili öğrenciler silindi.", Runner.Messages.Last)
         Assert.AreEqual(1, frm.GridÖgrenci.Rows.Count)
-        Assert.AreEqual("ALİ YILMAZ", Değer("select adsoyad from Ögrenciler"))
+        Assert.AreEqual("ALİ YILMAZ", Değer("select adsoyad from Ögrenciler where ögretimyılı='2026-2027'"))
+        Assert.AreEqual("AYŞE KAYA", Değer("select adsoyad from Ögrenciler where ögretimyılı='2027-2028'"))
     End Sub
 
     <Test>
@@ -137,6 +139,25 @@ Public Class OgrencilerTests
         Assert.IsFalse(File.Exists(yol))
     End Sub
 
+    ' A listed picture spoilt before matching: the error is shown and the form can be used again.
+    <Test>
+    Public Sub TopluResimOkunamayınca_FormKullanılırKalır()
+        Dim frm = Öğrenciler()
+        Kaydet(frm, "9-A", "12", "ALİ YILMAZ")
+        Foto("12")
+        Dim resim As New Frm02ÖgrenciResimEkle
+        resim.Show()
+        resim.FolderBrowserDialog1.SelectedPath = Fotolar
+        Runner.OnDialog = Sub(f) f.Controls.OfType(Of Button).First(Function(c) c.Text = "OK").PerformClick()
+        resim.Button3.PerformClick()
+        File.WriteAllText(Path.Combine(Fotolar, "12.jpg"), "resim değil")
+        resim.OptEs1.Checked = True
+        resim.BtnOtoEsleme.PerformClick()
+        Assert.IsTrue(Runner.Messages.Any(Function(m) m.StartsWith("HATA OLUŞTU")))
+        Assert.IsTrue(resim.Enabled)
+        Assert.AreEqual(Cursors.Default, resim.Cursor)
+    End Sub
+
     <Test>
     Public Sub SeçiliÖğrencilerinResimleriVeResimlerKlasörüSilinir()
         Dim frm = Öğrenciler()
@@ -177,6 +198,12 @@ Public Class OgrencilerTests
         Assert.AreEqual("ALİ YILMAZ 10-A", Değer("select adsoyad, sınıf from Ögrenciler where ögretimyılı='2027-2028'"))
         Assert.AreEqual("1", Değer("select count(*) from Ögrenciler where ögretimyılı='2027-2028'"))
         Assert.AreEqual("3", Değer("select count(*) from Ögrenciler where ögretimyılı='2026-2027'"))
+        ' Saved again into the same year and class: the record is overwritten, not added twice.
+        atlat.CBoxEYeniÖYılı.Text = "2027-2028"
+        atlat.TBoxYeniSinif.Text = "10-A"
+        atlat.GridÖgrenciler.Rows(1).Cells(1).Value = False
+        atlat.BtnKaydet.PerformClick()
+        Assert.AreEqual("1", Değer("select count(*) from Ögrenciler where ögretimyılı='2027-2028'"))
     End Sub
 
     <Test>

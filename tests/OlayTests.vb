@@ -148,6 +148,7 @@ Public Class OlayTests
         Assert.Contains("LİSE", eğitim.Items)
         eğitim.Value = "LİSE"
         frm.BtnKaydet.PerformClick()
+        Assert.AreEqual("SUÇLANAN ÖĞRENCİ", Değer("select durumu from Ögrenciler"))
         frm.GridÖgrenciBilgileri.Rows(0).Cells(1).Value = "TANIK"
         Runner.Answer = DialogResult.Yes
         frm.BtnKaydet.PerformClick()
@@ -156,6 +157,28 @@ Public Class OlayTests
         Assert.AreEqual("LİSE", Değer("select anneegitim from Ögrenciler"))
         frm.BtnÖgrenciSil.PerformClick()
         Assert.AreEqual("0", Değer("select count(*) from OlayÖgrenciler"))
+    End Sub
+
+    ' A second student saved stays selected and shown, in both screens; saving again adds nothing.
+    <Test>
+    Public Sub KaydedilenÖğrenciSeçiliKalır()
+        For Each tür As String In {"LİSE", "ORTAOKUL"}
+            YeniVeritabanı(tür)
+            Olay("2026-2027", "OLAY001", "KAVGA")
+            Öğrenci("9-A", "12", "ALİ YILMAZ")
+            Öğrenci("9-B", "34", "AYŞE KAYA")
+            conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, adsoyad, okulno, durumu) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'ALİ YILMAZ', '12', 'TANIK')")
+            Dim frm As Form = If(tür = "LİSE", New Frm04OlayögrenciEkle, CType(New Frm04OlayÖgrenciEkleOrta, Form))
+            frm.Show()
+            Dim denetim = Function(ad As String) CObj(frm.Controls.Find(ad, True)(0))
+            Runner.OnDialog = ÖğrenciSeç("AYŞE")
+            denetim("BtnÖgrAl").PerformClick()
+            denetim("BtnKaydet").PerformClick()
+            Assert.AreEqual({"AYŞE KAYA", 1}, {denetim("LBLögrenci").Text, denetim("GridÖgrenciler").CurrentCell.RowIndex}, tür)
+            Runner.Answer = DialogResult.Yes
+            denetim("BtnKaydet").PerformClick()
+            Assert.AreEqual("2 2", Değer("select (select count(*) from OlayÖgrenciler), count(*) from Ögrenciler"), tür)
+        Next
     End Sub
 
     <Test>
@@ -201,5 +224,31 @@ Public Class OlayTests
         frm.BtnYazdir.PerformClick()
         Dim metin As String = PdfMetni(Path.Combine(Application.StartupPath, "Ögrenci-bilgi-formu0.pdf"))
         Assert.That(metin, Does.Contain("ÖĞRENCİ BİLGİ FORMU").And.Contain("ALİ YILMAZ").And.Contain("11111111110").And.Contain("9-A").And.Contain("Deneme Lisesi"))
+    End Sub
+
+    ' The form of a student picked by ÖĞRENCİ ARA gives that student's school; the form of one
+    ' typed in by hand gives that student's name and the institution's school.
+    <Test>
+    Public Sub LiseÖğrenciBilgiFormuSeçilenÖğrenciyiYazar()
+        Olay("2026-2027", "OLAY001", "KAVGA")
+        Öğrenci("9-A", "12", "ALİ YILMAZ")
+        Öğrenci("9-B", "34", "AYŞE KAYA")
+        conn.Execute("UPDATE Ögrenciler SET okul='Yamaç Lisesi' WHERE adsoyad='ALİ YILMAZ'")
+        conn.Execute("UPDATE Ögrenciler SET okul='Kızılırmak Lisesi' WHERE adsoyad='AYŞE KAYA'")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, adsoyad, okulno, durumu) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'ALİ YILMAZ', '12', 'TANIK')")
+        DemoBoolean = True
+        Dim frm As New Frm04OlayögrenciEkle
+        frm.Show()
+        Runner.OnDialog = ÖğrenciSeç("AYŞE")
+        frm.BtnÖgrAl.PerformClick()
+        frm.BtnYazdir.PerformClick()
+        Assert.That(PdfMetni("Ögrenci-bilgi-formu0.pdf"), Does.Contain("AYŞE KAYA").And.Contain("Kızılırmak Lisesi").And.Not.Contain("Yamaç"))
+        Runner.OnDialog = Sub(f)
+                              f.Controls.OfType(Of TextBox).First().Text = "CAN ER"
+                              f.AcceptButton.PerformClick()
+                          End Sub
+        frm.BtnYeniÖgrenci.PerformClick()
+        frm.BtnYazdir.PerformClick()
+        Assert.That(PdfMetni("Ögrenci-bilgi-formu1.pdf"), Does.Contain("CAN ER").And.Not.Contain("AYŞE KAYA").And.Not.Contain("Kızılırmak"))
     End Sub
 End Class

@@ -11,9 +11,11 @@ Public Class PuanIstatistikTests
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, adsoyad, sınıf, okulno, verilenceza, yaziliuyari, davranışpuanı) VALUES ('2026-2027', 'K000002', 'VELİ DEMİR', '9-A', '56', 'SÖZLÜ OLARAK UYARMA', 'ALDI', '100')")
     End Sub
 
-    ' The ticked student's return date and status are saved; a full score (100) is not listed.
+    ' The ticked student's return date and status are saved, found by the stored decision number
+    ' ("01", shown as 1); a full score (100) is not listed.
     <Test>
     Public Sub İadeGirişi_İşaretliÖğrenciKaydedilir()
+        conn.Execute("UPDATE OlayÖgrenciler SET kararno='01' WHERE adsoyad='ALİ YILMAZ'")
         Dim frm As New Frm09DavranisPuaniGirisi
         frm.Show()
         Assert.AreEqual({"ALİ YILMAZ", "AYŞE KAYA"}, frm.GridÖgrenciler.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(5).Value).ToArray())

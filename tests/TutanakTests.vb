@@ -65,6 +65,25 @@ Public Class TutanakTests
         Assert.AreEqual({"Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", "Öğrenciye çift tıklatarak Savunma metnini girip kaydeniz."}, Runner.Messages)
         Tıkla(2, 1)
         Assert.IsFalse(frm.GBoxOrta.Enabled)
+        ' A student ticked, then an incident with no students chosen: the buttons are off again.
+        conn.Execute("INSERT INTO olaylar (ögretimyılı, olaykodu, olayadı) VALUES ('2026-2027', 'OLAY002', 'SÖZ')")
+        frm.Close()
+        frm = New Frm05ifadeTutanaklari
+        frm.Show()
+        frm.ComboOlaylar.SelectedIndex = frm.ComboOlaylar.FindString("OLAY001")
+        Tıkla(0, 1)
+        frm.ComboOlaylar.SelectedIndex = frm.ComboOlaylar.FindString("OLAY002")
+        Assert.IsFalse(frm.GBoxOrta.Enabled Or frm.GBoxEkSüre.Enabled)
+    End Sub
+
+    ' The Rehber Öğretmen form written three times in a row, its earlier files left in place.
+    <Test>
+    Public Sub RehberÖğretmenFormuÜstÜsteYazılır()
+        Tıkla(0, 1)
+        For k As Integer = 0 To 2
+            frm.Button2.PerformClick()
+        Next
+        Assert.AreEqual(3, Directory.GetFiles(Application.StartupPath, "rehber-ögretmen-görüs-form*.pdf").Length)
     End Sub
 
     ' In demo mode the about window opens instead of each document; the other school's letter is

@@ -57,6 +57,27 @@ Public Class YaziliUyariTests
         Assert.AreEqual(0, New AnaFrm().GrafikYazılıUyarıSay("ALDI"))
     End Sub
 
+    ' A stored warning under another article keeps its own text, and the next number follows the
+    ' highest one stored (2, after a warning numbered 1 was removed).
+    <Test>
+    Public Sub KayıtlıUyarınınMetniVeNumarasıKorunur()
+        conn.Execute("INSERT INTO cezamaddeleri (okultürü, ceza, madde, açıklama) VALUES ('LİSE', 'KINAMA', '164.b', 'Kavga etmek')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, okul, sınıf, okulno, adsoyad, yaziliuyari, yaziliuyaritarihi, yaziliuyarisayisi, yaziliuyarimadde, yaziliuyaridavranis) VALUES ('2026-2027', 'Deneme Lisesi', '9-A', '12', 'ALİ YILMAZ', 'ALDI', '" & New Date(2026, 10, 5).ToShortDateString & "', 'E-45-1 - 2', '164.b', 'Özel metin')")
+        Dim frm As New Frm06YaziliUyari
+        frm.Show()
+        Assert.AreEqual({"164.b", "Özel metin"}, {frm.CBoxMadde.Text, frm.TXTdavranis.Text})
+        Assert.AreEqual(3, frm.UyariNoAl())
+    End Sub
+
+    ' A lise with no KINAMA article yet: the screen opens on its first student.
+    <Test>
+    Public Sub MaddesizOkulTüründeAçılır()
+        conn.Execute("DELETE FROM cezamaddeleri WHERE okultürü='LİSE'")
+        Dim frm As New Frm06YaziliUyari
+        frm.Show()
+        Assert.AreEqual("ALİ YILMAZ", frm.TXTadsoyad.Text)
+    End Sub
+
     <Test>
     Public Sub BildirimOkulTürününYönetmeliğiyleYazılır()
         For Each tür As String In {"LİSE", "ORTAOKUL"}

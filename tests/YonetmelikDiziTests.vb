@@ -29,6 +29,8 @@ Public Class YonetmelikDiziTests
         Assert.AreEqual({"KINAMA", "164.b.2", "Kavga etmek"}, frm.GridYönMaddeLise.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray())
         Assert.AreEqual(orta, frm.GridYönMaddeOrta.Rows.Count)
         Assert.AreEqual("KINAMA|164.b.2|Kavga etmek", Satırlar("SELECT ceza, madde, açıklama FROM cezamaddeleri WHERE okultürü='LİSE'"))
+        frm.TxtArama.Text = "164.b"
+        Assert.IsTrue(frm.GridYönMaddeLise.Rows(0).Visible)
     End Sub
 
     <Test>
@@ -50,6 +52,7 @@ Public Class YonetmelikDiziTests
         frm.BtnAsagi.PerformClick()
         frm.BtnCikar.PerformClick()
         Assert.AreEqual("Ödül ve Disiplin Kurulu Kararı", frm.Grid1.Rows(frm.Grid1.Rows.Count - 1).Cells(1).Value)
+        Assert.AreEqual(Enumerable.Range(1, frm.Grid1.Rows.Count), frm.Grid1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells(0).Value)))
         DemoBoolean = False
         frm.BtnYazdir.PerformClick()
         Assert.AreEqual({"[Frm17Hakkinda]"}, Runner.Messages)
@@ -66,7 +69,7 @@ Public Class YonetmelikDiziTests
     Public Sub YaptırımKaldırmaKaydedilirVeYazdırılır()
         YeniVeritabanı("ORTAOKUL")
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, adsoyad, sınıf, okulno, kararno, karartarihi, verilenceza, yönmaddesi) VALUES ('2026-2027', 'AYŞE KAYA', '6-B', '34', '12', '10.10.2026', 'KINAMA', '55.b.14')")
-        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, adsoyad, sınıf, okulno, kararno, karartarihi, verilenceza, yönmaddesi) VALUES ('2026-2027', 'CAN ER', '7-C', '56', '9', '01.10.2026', 'UYARMA', '55.a.5')")
+        conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, adsoyad, sınıf, okulno, kararno, karartarihi, verilenceza, yönmaddesi) VALUES ('2026-2027', 'CAN ER', '7-C', '56', '09', '01.10.2026', 'UYARMA', '55.a.5')")
         conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, adsoyad, sınıf, okulno) VALUES ('2026-2027', 'ALİ YILMAZ', '5-A', '12')")
         Dim dosya As String = Path.Combine(Application.StartupPath, "yaptirim-karari-kaldirma-raporu0.pdf")
         File.Delete(dosya)
