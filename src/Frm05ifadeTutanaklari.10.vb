@@ -25,8 +25,8 @@ silme_yeri:
             ' rebuilds the name, so output moves on to veli-görüsme-tutanagi1.pdf, then 2, and a
             ' file still held open elsewhere is left in place.
             If File.Exists(DosyaAdi5) Then
-                Dim Kill As Process = AçıkBelge(DosyaAdi5)
-                Kill.Kill()
+                Dim görüntüleyici As Process = AçıkBelge(DosyaAdi5)
+                görüntüleyici.Kill()
                 File.Delete(DosyaAdi5)
             End If
 

@@ -33,8 +33,8 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = AçıkBelge(PDFAdı)
-                    id.Kill()
+                    Dim görüntüleyici As Process = AçıkBelge(PDFAdı)
+                    görüntüleyici.Kill()
                     File.Delete(PDFAdı)
                 End If
 
@@ -322,8 +322,8 @@ Partial Public Class Frm05ifadeTutanaklari
             PDFAdı = Application.StartupPath & "\" & PDFDosyaAdı & Sayfa & ".pdf"
             Try
                 If File.Exists(PDFAdı) Then
-                    Dim id As Process = AçıkBelge(PDFAdı)
-                    id.Kill()
+                    Dim görüntüleyici As Process = AçıkBelge(PDFAdı)
+                    görüntüleyici.Kill()
                     File.Delete(PDFAdı)
                 End If
 

@@ -26,8 +26,8 @@ hata0:
             ' An existing file at this path is deleted here. If that fails, the next numbered name
             ' is tried instead.
             If File.Exists(DosyaYolu) Then
-                Dim deposit As Process = AçıkBelge(DosyaYolu)
-                deposit.Kill()
+                Dim görüntüleyici As Process = AçıkBelge(DosyaYolu)
+                görüntüleyici.Kill()
                 File.Delete(DosyaYolu)
             End If
         Catch ex As Exception

@@ -22,8 +22,8 @@ Tekrar:
 10:         SonDosya = Application.StartupPath & "\" & RaporAdı & Sayı & ".pdf"
             Try
                 If File.Exists(SonDosya) Then
-                    Dim processName As Process = AçıkBelge(SonDosya)
-                    processName.Kill()
+                    Dim görüntüleyici As Process = AçıkBelge(SonDosya)
+                    görüntüleyici.Kill()
                     File.Delete(SonDosya)
                 End If
             Catch ex As Exception
