@@ -26,7 +26,7 @@ Public Class Frm02Ögrenciler
 
         ' Close does not leave this handler, so it exits here when the school year is empty.
         If ÖgretimYılı = "" Then
-            MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", 16, "UYARI")
+            MsgBox("Öğretim yılı girilmemiş. Genel bilgi girişinden öğretim yılını ve diğer bilgileri doldurun.", vbCritical, "UYARI")
             Close()
             Exit Sub
         End If
@@ -133,7 +133,7 @@ Public Class Frm02Ögrenciler
 
         ' The check rejects only empty strings, so a value made of spaces is accepted.
         If Okulno = "" Or AdSoyad = "" Then
-            MsgBox("Okul No ve Ad Soyad alanları boş olamaz.", 16, "UYARI") : Exit Sub
+            MsgBox("Okul No ve Ad Soyad alanları boş olamaz.", vbCritical, "UYARI") : Exit Sub
         End If
 
         ' A pupil is identified by okulno + adsoyad + ögretimyılı. Editing the number or the name
@@ -157,7 +157,7 @@ Public Class Frm02Ögrenciler
             rs0.Fields("ögretimyılı").Value = ÖgretimYılı
             rs0.Fields("resimyolu").Value = ResimYolu
             rs0.Update()
-            MsgBox("Yeni kayıt eklendi.", 64, "BİLGİ")
+            MsgBox("Yeni kayıt eklendi.", vbInformation, "BİLGİ")
         Else
             ' Only the first matching record is updated when duplicates exist.
             rs0.Fields("okul").Value = Okul
@@ -172,7 +172,7 @@ Public Class Frm02Ögrenciler
             rs0.Fields("ögretimyılı").Value = ÖgretimYılı
             rs0.Fields("resimyolu").Value = ResimYolu
             rs0.Update()
-            MsgBox("Kayıt güncellendi.", 64, "BİLGİ")
+            MsgBox("Kayıt güncellendi.", vbInformation, "BİLGİ")
         End If
         ' rs0 must be closed before OgrenciYukle, because that method opens its own recordset on
         ' the same connection.
@@ -249,12 +249,12 @@ Public Class Frm02Ögrenciler
 
     Private Sub BtnSil_Click(sender As Object, e As EventArgs) Handles BtnSil.Click
 
-        If MsgBox("Seçili öğrenciler silinecek. Emin misiniz?", 36, "Silme Onayı") = vbYes Then
+        If MsgBox("Seçili öğrenciler silinecek. Emin misiniz?", vbYesNo + vbQuestion, "Silme Onayı") = vbYes Then
             OgrenciSil()
             Temizle()
             OgrenciYukle()
             BtnSil.Enabled = False
-            MsgBox("Seçili öğrenciler silindi.", 64, "BİLGİ")
+            MsgBox("Seçili öğrenciler silindi.", vbInformation, "BİLGİ")
 
         End If
     End Sub
@@ -583,12 +583,12 @@ L0:
     End Sub
 
     Private Sub BtnResimleriSil_Click(sender As Object, e As EventArgs) Handles BtnResimleriSil.Click
-        If MsgBox("Seçili öğrencilere ait resimler silinecek. Emin misiniz?", 36, "Silme Onayı") = vbYes Then
+        If MsgBox("Seçili öğrencilere ait resimler silinecek. Emin misiniz?", vbYesNo + vbQuestion, "Silme Onayı") = vbYes Then
             OgrenciResimleriSil()
             Temizle()
             OgrenciYukle()
             BtnSil.Enabled = False
-            MsgBox("Seçili öğrencilerin resimleri silindi.", 64, "BİLGİ")
+            MsgBox("Seçili öğrencilerin resimleri silindi.", vbInformation, "BİLGİ")
 
         End If
     End Sub
@@ -632,7 +632,7 @@ L0:
     End Sub
 
     Private Sub BtnResimKlasorBosalt_Click(sender As Object, e As EventArgs) Handles BtnResimKlasorBosalt.Click
-        If MsgBox("Resimlerin kayıtlı olduğu Resimler klasörü silinecek. Bu işlem tüm öğrencilerin resimlerini siler. Devam edelim mi?", 36, "KAYIT ONAYLA") <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox("Resimlerin kayıtlı olduğu Resimler klasörü silinecek. Bu işlem tüm öğrencilerin resimlerini siler. Devam edelim mi?", vbYesNo + vbQuestion, "KAYIT ONAYLA") <> MsgBoxResult.Yes Then Exit Sub
         ' Folder under the program directory.
         Dim KlasorYolu As String = Application.StartupPath & "\Resimler\"
 

@@ -34,7 +34,7 @@ Partial Public Class Frm05ifadeTutanaklari
             ' starts. The Exit Sub therefore leaves nothing to undo. Appending "" turns an unset
             ' (Nothing) cell into an empty string so the comparison does not fail.
             If (GridÖgrenci.Rows(i).Cells(1).Value = True) And GridÖgrenci.Rows(i).Cells(7).Value & "" = "" Then
-                MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", 16, "UYARI")
+                MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", vbCritical, "UYARI")
                 Exit Sub
             End If
         Next
@@ -211,7 +211,7 @@ dosyadanilkalanoku:
                 stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
             Catch ex As IOException
                 ReadProtectedPdf.Close()
-                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", 16, "UYARI")
+                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", vbCritical, "UYARI")
                 GoTo sonrakialan
             End Try
             If File.Exists(DosyaYolu) = False Then
@@ -279,7 +279,7 @@ sonrakialan:
             ' Rows are checked for a missing statement before any file work or cursor change
             ' starts. The Exit Sub therefore leaves nothing to undo.
             If (GridÖgrenci.Rows(i).Cells(1).Value = True) And GridÖgrenci.Rows(i).Cells(7).Value & "" = "" Then
-                MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", 16, "UYARI")
+                MsgBox("Öğrenciye çift tıklatarak İfade metnini girip kaydeniz.", vbCritical, "UYARI")
                 Exit Sub
             End If
         Next
@@ -441,7 +441,7 @@ dosyadanilkalanoku:
                 stamper = New PdfStamper(ReadProtectedPdf, New FileStream(ProtectedPdfFileName, FileMode.Create))
             Catch ex As IOException
                 ReadProtectedPdf.Close()
-                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", 16, "UYARI")
+                MsgBox("Rapor dosyası başka bir programda açık. Dosyayı kapatıp tekrar deneyin.", vbCritical, "UYARI")
                 GoTo sonrakialan
             End Try
             If File.Exists(DosyaYolu) = False Then
