@@ -222,7 +222,7 @@ Public Class Frm01Genelbilgiler
 
         ' In ADODB, 2 and 3 are adOpenDynamic and adLockOptimistic. The recordset must be
         ' updatable for AddNew and Update to work.
-        dsp_Modül.rs.Open(sorgu, dsp_Modül.conn, 2, 3)
+        dsp_Modül.rs.Open(sorgu, dsp_Modül.conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' When the recordset is empty, a blank row is added and saved so that MoveFirst and the
         ' field writes have a row to work on. Only the first row is ever written. Any further rows
         ' are left as they are.
@@ -347,7 +347,7 @@ Public Class Frm01Genelbilgiler
         komut.Parameters.Append(komut.CreateParameter("okul", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Len(TXT2.Text) + 1, TXT2.Text))
         dsp_Modül.rs0 = New ADODB.Recordset
         ' Opening the recordset with the command runs the UPDATE statement.
-        dsp_Modül.rs0.Open(komut, , 2, 3)
+        dsp_Modül.rs0.Open(komut, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         'OLAY ÖĞRENCİ TABLOSU için
         sorgu = "update OlayÖgrenciler set okul=?"
@@ -357,7 +357,7 @@ Public Class Frm01Genelbilgiler
         komut.CommandText = sorgu
         komut.Parameters.Append(komut.CreateParameter("okul", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Len(TXT2.Text) + 1, TXT2.Text))
         dsp_Modül.rs0 = New ADODB.Recordset
-        dsp_Modül.rs0.Open(komut, , 2, 3)
+        dsp_Modül.rs0.Open(komut, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 
 

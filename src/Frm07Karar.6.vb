@@ -92,7 +92,7 @@ KontrolA:
         rs = New ADODB.Recordset
         ' Cursor type 2 is adOpenDynamic and lock type 3 is adLockOptimistic. Only the first
         ' matching row is read below.
-        rs.Open(cmd, , 2, 3)
+        rs.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         'Kayıtlı veri yoksa işlem iptal edilsin.
         If rs.EOF And rs.BOF Then
             MsgBox("Kayıtlı veri yok.", MsgBoxStyle.Critical, "UYARI")

@@ -65,7 +65,7 @@ Partial Public Class Frm07KararOrta
         cmd.Parameters.Append(cmd.CreateParameter("ögretimyılı", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, ÖgretimYılı & ""))
         rs = New ADODB.Recordset
         ' The connection comes from cmd. 2 is adOpenDynamic and 3 is adLockOptimistic.
-        rs.Open(cmd, , 2, 3)
+        rs.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' EOF and BOF both true means no rows, so the loop is skipped.
         If rs.EOF And rs.BOF Then
         Else
@@ -133,7 +133,7 @@ Partial Public Class Frm07KararOrta
         cmd.CommandText = SQL
         cmd.Parameters.Append(cmd.CreateParameter("okultürü", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, OkulTürü & ""))
         rs = New ADODB.Recordset
-        rs.Open(cmd, , 2, 3)
+        rs.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF And rs.BOF Then
         Else
             rs.MoveFirst()

@@ -99,7 +99,7 @@ Module dsp_Modül
         rs = New ADODB.Recordset
         ' 2 and 3 are the ADO values for a dynamic cursor and optimistic locking. The same pair is
         ' used wherever this module opens a recordset.
-        rs.Open("Select * from genelbilgiler", conn, 2, 3)
+        rs.Open("Select * from genelbilgiler", conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' With an empty genelbilgiler table the globals keep their previous values and the form is
         ' not touched. Only the first row is ever read.
         If rs.EOF And rs.BOF Then
@@ -244,7 +244,7 @@ Module dsp_Modül
         ' The global rs2 is replaced and set to Nothing below, so a caller must not be using rs2
         ' across this call.
         rs2 = New ADODB.Recordset
-        rs2.Open(SQLstr0, Baglantiadi, 2, 3)
+        rs2.Open(SQLstr0, Baglantiadi, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         For t As Integer = 0 To rs2.Fields.Count - 1
             If rs2.Fields(t).Name = KolonAdi Then kolonvar = True : Exit For
         Next
@@ -269,7 +269,7 @@ Module dsp_Modül
         Dim selstr As String
         selstr = "Select * from cezamaddeleri"
         rs = New ADODB.Recordset
-        rs.Open(selstr, conn, 2, 3)
+        rs.Open(selstr, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs.EOF And rs.BOF Then
         Else
             rs.MoveFirst()
@@ -292,7 +292,7 @@ Module dsp_Modül
         Dim selstr As String
         selstr = "Select * from cezamaddeleri WHERE okultürü='ORTAOKUL'"
         rs = New ADODB.Recordset
-        rs.Open(selstr, conn, 2, 3)
+        rs.Open(selstr, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' The whole ORTAOKUL set is inserted only when not a single ORTAOKUL row exists. If even
         ' one such row is present nothing is added, so a partly loaded set is never completed and
         ' changed article texts are never rewritten here.

@@ -22,7 +22,7 @@ Public Class DatabaseTests
 
     Private Function Sayı(sql As String) As Integer
         Dim r As New ADODB.Recordset
-        r.Open(sql, conn, 2, 3)
+        r.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Sayı = r.Fields(0).Value
         r.Close()
     End Function
@@ -33,7 +33,7 @@ Public Class DatabaseTests
         For Each ad As String In {"Genelbilgiler", "Olaylar", "Ögrenciler", "OlayÖgrenciler", "cezamaddeleri", "gündemmaddeleri", "toplantitutanak", "ödülcezasayilari"}
             If Not TabloKontrol(ad) Then sonuç.Add(ad & ":yok") : Continue For
             Dim r As New ADODB.Recordset
-            r.Open("select * from " & ad, conn, 2, 3)
+            r.Open("select * from " & ad, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             sonuç.Add(ad & ":" & r.Fields.Count & ":" & Sayı("SELECT COUNT(*) FROM " & ad))
             r.Close()
         Next

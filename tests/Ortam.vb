@@ -35,7 +35,7 @@ Public Module Ortam
     ' The first row a query gives, its values joined by spaces; "(yok)" when there is none.
     Public Function Değer(sql As String) As String
         Dim r As New ADODB.Recordset
-        r.Open(sql, conn, 2, 3)
+        r.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Değer = If(r.EOF, "(yok)", String.Join(" ", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
         r.Close()
     End Function

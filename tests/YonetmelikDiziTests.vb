@@ -106,7 +106,7 @@ Public Class YonetmelikDiziTests
     ' The rows of a query, fields joined by "|", rows by a new line.
     Private Function Satırlar(sql As String) As String
         Dim r As New ADODB.Recordset, sonuç As New List(Of String)
-        r.Open(sql, conn, 2, 3)
+        r.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While Not r.EOF
             sonuç.Add(String.Join("|", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
             r.MoveNext()
