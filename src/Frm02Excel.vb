@@ -753,10 +753,6 @@ AtlaSonra:
         BtnGöster2.Enabled = True
     End Sub
 
-    ''' <summary>
-    ''' Releases one COM reference. Errors are ignored so cleanup of the remaining objects
-    ''' continues.
-    ''' </summary>
     Private Sub ExcelKapat(ByVal wb As Excel.Workbook, ByVal uyg As Excel.Application)
         Try
             If wb IsNot Nothing Then wb.Close(False)
@@ -770,6 +766,10 @@ AtlaSonra:
         If uyg IsNot Nothing Then ReleaseObject(uyg)
     End Sub
 
+    ''' <summary>
+    ''' Releases one COM reference. Errors are ignored so cleanup of the remaining objects
+    ''' continues.
+    ''' </summary>
     Private Sub ReleaseObject(ByVal obj As Object)
         Try
             System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
