@@ -71,8 +71,4 @@ Public Class KararTests
             Assert.Greater(New FileInfo(Path.Combine(Application.StartupPath, "karar-tutanak0.pdf")).Length, 0, tür)
         Next
     End Sub
-
-    Private Function Denetim(frm As Form, ad As String) As Object
-        Return frm.Controls.Find(ad, True)(0)
-    End Function
 End Class

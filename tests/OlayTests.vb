@@ -170,13 +170,12 @@ Public Class OlayTests
             conn.Execute("INSERT INTO OlayÖgrenciler (ögretimyılı, olaykodu, olayadı, adsoyad, okulno, durumu) VALUES ('2026-2027', 'OLAY001', 'KAVGA', 'ALİ YILMAZ', '12', 'TANIK')")
             Dim frm As Form = If(tür = "LİSE", New Frm04OlayögrenciEkle, CType(New Frm04OlayÖgrenciEkleOrta, Form))
             frm.Show()
-            Dim denetim = Function(ad As String) CObj(frm.Controls.Find(ad, True)(0))
             Runner.OnDialog = ÖğrenciSeç("AYŞE")
-            denetim("BtnÖgrAl").PerformClick()
-            denetim("BtnKaydet").PerformClick()
-            Assert.AreEqual({"AYŞE KAYA", 1}, {denetim("LBLögrenci").Text, denetim("GridÖgrenciler").CurrentCell.RowIndex}, tür)
+            Denetim(frm, "BtnÖgrAl").PerformClick()
+            Denetim(frm, "BtnKaydet").PerformClick()
+            Assert.AreEqual({"AYŞE KAYA", 1}, {Denetim(frm, "LBLögrenci").Text, Denetim(frm, "GridÖgrenciler").CurrentCell.RowIndex}, tür)
             Runner.Answer = DialogResult.Yes
-            denetim("BtnKaydet").PerformClick()
+            Denetim(frm, "BtnKaydet").PerformClick()
             Assert.AreEqual("2 2", Değer("select (select count(*) from OlayÖgrenciler), count(*) from Ögrenciler"), tür)
         Next
     End Sub

@@ -39,4 +39,9 @@ Public Module Ortam
         Değer = If(r.EOF, "(yok)", String.Join(" ", Enumerable.Range(0, r.Fields.Count).Select(Function(i) r.Fields(i).Value & "")))
         r.Close()
     End Function
+
+    ' A control of a form by its name, late bound.
+    Public Function Denetim(frm As Form, ad As String) As Object
+        Return frm.Controls.Find(ad, True)(0)
+    End Function
 End Module
