@@ -86,6 +86,7 @@ Public Class Frm09DavranisPuaniGirisi
         rs = New ADODB.Recordset
         rs.Open(KomutOluştur(sSQL, iögretimYılı), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.EOF And rs.BOF Then
+            GridÖgrenciler.Rows.Clear()
         Else
             Dim sira As Integer
             Dim dp As Integer
@@ -136,6 +137,7 @@ Public Class Frm09DavranisPuaniGirisi
         rs = New ADODB.Recordset
         rs.Open(KomutOluştur(sSQL, iögretimYılı), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If rs.EOF And rs.BOF Then
+            GridÖgrenciler.Rows.Clear()
         Else
             Dim sira As Integer
             Dim bSatır As Long

@@ -12,7 +12,7 @@ Public Class PuanIstatistikTests
     End Sub
 
     ' The ticked student's return date and status are saved, found by the stored decision number
-    ' ("01", shown as 1); a full score (100) is not listed.
+    ' ("01", shown as 1); a full score (100) is not listed; a year with no records lists nothing.
     <Test>
     Public Sub İadeGirişi_İşaretliÖğrenciKaydedilir()
         conn.Execute("UPDATE OlayÖgrenciler SET kararno='01' WHERE adsoyad='ALİ YILMAZ'")
@@ -29,6 +29,13 @@ Public Class PuanIstatistikTests
         Assert.AreEqual({New Date(2027, 6, 20).ToShortDateString, "İADE EDİLDİ"}, {rs.Fields("iadetarih").Value, rs.Fields("iadedurumu").Value})
         rs.Close()
         Assert.IsEmpty(Runner.Messages)
+        For Each tümü As Boolean In {False, True}
+            frm.OPTGöster1.Checked = tümü
+            frm.CboxÖgretimYılı.SelectedItem = "2026-2027"
+            Assert.AreEqual(If(tümü, 3, 2), frm.GridÖgrenciler.Rows.Count)
+            frm.CboxÖgretimYılı.SelectedItem = "2025-2026"
+            Assert.AreEqual(0, frm.GridÖgrenciler.Rows.Count, "tümü " & tümü)
+        Next
     End Sub
 
     ' A ticked student with no decision gets a warning; nothing is written, the row is left as it was.
