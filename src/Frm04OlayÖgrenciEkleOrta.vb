@@ -444,8 +444,8 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Loads one student's current-year record into the detail rows. If no record matches, the rows
-    ''' stay cleared but the buttons are still enabled for a non-empty name.
+    ''' Loads one student's current-year record into the detail rows. If no record matches, only the
+    ''' name and year rows are filled, and the buttons are still enabled for a non-empty name.
     ''' </summary>
     Public Sub ÖgrenciBilgiYükleGrid(ByVal xÖgrenciAdı As String, ByVal xResimYolu As String)
         GridÖgrenciBilgiTemizle()
@@ -495,6 +495,8 @@ L0:
                             End Using
                         End Using
                     End If
+                Else
+                    .Rows(1).Cells(1).Value = xÖgrenciAdı : .Rows(7).Cells(1).Value = ÖgretimYılı
                 End If
 
                 rs.Close()

@@ -199,6 +199,17 @@ Public Class OlayTests
         Assert.AreEqual({"Öğrencinin okul numarasını giriniz.", "Öğrencinin olaydaki durumunu giriniz.", "Kayıt tamamlandı."}, Runner.Messages)
         Assert.AreEqual("CAN ER 15 Deneme Lisesi", Değer("select adsoyad, okulno, okul from Ögrenciler"))
         Assert.AreEqual("MÜŞTEKİ", Değer("select durumu from OlayÖgrenciler"))
+        ' The ortaokul screen keeps the hand-typed student's name and year.
+        YeniVeritabanı("ORTAOKUL")
+        Olay("2026-2027", "OLAY001", "KAVGA")
+        Dim orta As New Frm04OlayÖgrenciEkleOrta
+        orta.Show()
+        orta.BtnYeniÖgrenci.PerformClick()
+        orta.GridÖgrenciBilgileri.Rows(4).Cells(1).Value = "15"
+        orta.GridÖgrenciBilgileri.Rows(0).Cells(1).Value = "MÜŞTEKİ"
+        orta.BtnKaydet.PerformClick()
+        Assert.AreEqual("CAN ER 15 2026-2027", Değer("select adsoyad, okulno, ögretimyılı from Ögrenciler"))
+        Assert.AreEqual("CAN ER MÜŞTEKİ", Değer("select adsoyad, durumu from OlayÖgrenciler"))
     End Sub
 
     <Test>
