@@ -367,6 +367,7 @@ b1:
         YeniOlay()
 
         With GridOlaylar
+            If .CurrentCell Is Nothing Then Exit Sub
             OlayÖgretimYılı = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             OlayKodu = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             OlayAdı = .Rows(.CurrentCell.RowIndex).Cells(3).Value
