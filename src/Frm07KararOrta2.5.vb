@@ -55,8 +55,8 @@ Tekrar:
             OlayKodu = Mid(ComboOlaylar.Text, 1, 7)
             ' This assumes the combo text is a 7-character code, one separator character, then the
             ' name. For example, a 20-character text gives OlayAdı as characters 9 to 20. Text
-            ' shorter than 8 characters makes the length negative, and Mid then throws.
-            OlayAdı = Mid(ComboOlaylar.Text, 9, Len(ComboOlaylar.Text) - 8)
+            ' of eight characters or fewer gives an empty name.
+            OlayAdı = Mid(ComboOlaylar.Text, 9)
             KararNo = (.Rows(0).Cells(1).Value & "")
             KararTarihi = (.Rows(1).Cells(1).Value & "")
             ÖgrenciAdı = LBLögrenci.Text
