@@ -85,14 +85,13 @@ Public Class Frm09DavranisPuaniGirisi
         sSQL = "Select * from olayÖgrenciler where ögretimyılı=?"
         rs = New ADODB.Recordset
         rs.Open(KomutOluştur(sSQL, iögretimYılı), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        GridÖgrenciler.Rows.Clear()
         If rs.EOF And rs.BOF Then
-            GridÖgrenciler.Rows.Clear()
         Else
             Dim sira As Integer
             Dim dp As Integer
             Dim bSatır As Long
             With GridÖgrenciler
-                .Rows.Clear()
                 While Not rs.EOF
                     dp = Val(rs.Fields("davranışpuanı").Value & "")
                     ' Val of an empty score gives 0, so a student with no score is listed as well.
@@ -136,13 +135,12 @@ Public Class Frm09DavranisPuaniGirisi
         sSQL = "Select * from olayÖgrenciler where ögretimyılı=?"
         rs = New ADODB.Recordset
         rs.Open(KomutOluştur(sSQL, iögretimYılı), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        GridÖgrenciler.Rows.Clear()
         If rs.EOF And rs.BOF Then
-            GridÖgrenciler.Rows.Clear()
         Else
             Dim sira As Integer
             Dim bSatır As Long
             With GridÖgrenciler
-                .Rows.Clear()
                 While Not rs.EOF
                     bSatır = .Rows.Count + 1
                     .Rows.Add(New String() {bSatır.ToString()})
